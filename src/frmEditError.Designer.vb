@@ -1,0 +1,41 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmEditError
+    Inherits COMMON.frmEditError
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
+        Me.SuspendLayout()
+        '
+        'HelpProvider1
+        '
+        Me.HelpProvider1.HelpNamespace = "HMDADES.chm"
+        '
+        'frmEditError
+        '
+        Me.AutoSize = True
+        Me.ControlBox = False
+        Me.HelpProvider1.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TableOfContents)
+        Me.Name = "frmEditError"
+        Me.HelpProvider1.SetShowHelp(Me, True)
+        Me.ShowIcon = False
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+End Class
