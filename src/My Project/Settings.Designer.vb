@@ -1,0 +1,83 @@
+'------------------------------------------------------------------------------
+' Settings of the program (defaults in app.config and Settings.settings).
+'------------------------------------------------------------------------------
+
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                Return defaultInstance
+            End Get
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>
+        Public Property UpdateRateSpread() As Boolean
+            Get
+                Return CType(Me("UpdateRateSpread"), Boolean)
+            End Get
+            Set(value As Boolean)
+                Me("UpdateRateSpread") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/files/YieldTableFixed.csv")>
+        Public ReadOnly Property FixedRatesUrl() As String
+            Get
+                Return CType(Me("FixedRatesUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/files/YieldTableAdjustable.csv")>
+        Public ReadOnly Property AdjustableRatesUrl() As String
+            Get
+                Return CType(Me("AdjustableRatesUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/files/version.txt")>
+        Public ReadOnly Property VersionURL() As String
+            Get
+                Return CType(Me("VersionURL"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/HmdaSubmit.asmx")>
+        Public ReadOnly Property HMDA_HmdaSubmitService_WeldeFenFileUpload() As String
+            Get
+                Return CType(Me("HMDA_HmdaSubmitService_WeldeFenFileUpload"), String)
+            End Get
+        End Property
+    End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.HMDA.My.MySettings
+            Get
+                Return Global.HMDA.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

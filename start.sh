@@ -1,0 +1,18 @@
+#!/usr/bin/env bash
+# Builds and starts the program under Mono, with the folder of the program as working directory.
+# Without a display it starts under Xvfb.
+set -euo pipefail
+here="$(cd "$(dirname "$0")" && pwd)"
+dotnet build "$here/src/HMDA.vbproj" -nologo -v q
+# Windows keeps this key; frmMain reads and restores it at start-up. Mono's registry starts empty.
+key="$HOME/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/wintrust/trust providers/software publishing"
+if [ ! -f "$key/values.xml" ]; then
+    mkdir -p "$key"
+    printf '<values>\n<value name="State"\ntype="int">146432</value>\n</values>\n' > "$key/values.xml"
+fi
+export MONO_IOMAP=all
+cd "$here/src/bin/Debug"
+if [ -z "${DISPLAY:-}" ]; then
+    exec xvfb-run -a -s "-screen 0 1280x1024x24" mono HMDA.exe "$@"
+fi
+exec mono HMDA.exe "$@"

@@ -1,0 +1,50 @@
+''' <summary>
+''' A fresh working folder for one test: it becomes the current directory, with a data/ folder
+''' holding databases made from the program's own schemas (src/data/*.sql).
+''' </summary>
+Public Class TestFolder
+    Implements IDisposable
+
+    Public ReadOnly Root As String
+    Private ReadOnly oldDirectory As String
+
+    Public Sub New()
+        Root = Path.Combine(Path.GetTempPath(), "hmda-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Root, "data"))
+        oldDirectory = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Root
+    End Sub
+
+    ''' <summary>Creates data/name.sdf from a schema ("template" or "census") and opens it.</summary>
+    Public Function MakeDatabase(ByVal name As String, ByVal schema As String) As SqlCeConnection
+        Dim connection As String = "Data Source=" & Path.Combine(Root, "data", name & ".sdf")
+        Using engine As New SqlCeEngine(connection)
+            engine.CreateDatabase()
+        End Using
+        Dim cn As New SqlCeConnection(connection)
+        cn.Open()
+        Dim sql = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema", schema & ".sql"))
+        Dim lines = sql.Split(ControlChars.Lf).Where(Function(l) Not l.TrimStart().StartsWith("--"))
+        For Each statement In String.Join(vbLf, lines).Split(";"c)
+            If statement.Trim() <> "" Then Execute(cn, statement)
+        Next
+        Return cn
+    End Function
+
+    ''' <summary>Runs one statement with its values bound to the ? markers in order.</summary>
+    Public Shared Function Execute(ByVal cn As SqlCeConnection, ByVal sql As String, ParamArray values() As Object) As Object
+        Dim cmd As New SqlCeCommand(sql, cn)
+        For i = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("p" & i, values(i))
+        Next
+        Return cmd.ExecuteScalar()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = oldDirectory
+        Try
+            Directory.Delete(Root, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+End Class
