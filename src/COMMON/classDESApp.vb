@@ -18,6 +18,12 @@ Namespace Global.COMMON
         End Enum
 
         Public Shared submission As classSubmission
+
+        ' The configuration options saved by frmConfigOptions apply from the start.
+        Shared Sub New()
+            LoadOptions()
+        End Sub
+
         Public Shared mode As UserMode
         Public Shared subChanged As Boolean
 

@@ -1,3 +1,6 @@
+' Tests change the working folder of the process, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' A fresh working folder for one test: it becomes the current directory, with a data/ folder
 ''' holding databases made from the program's own schemas (src/data/*.sql).

@@ -1,0 +1,55 @@
+Imports System.IO
+
+Namespace Global.COMMON
+
+    ''' <summary>
+    ''' Keeping the configuration options (frmConfigOptions) between runs: a plain key=value file
+    ''' "options.cfg" in the program folder.
+    ''' </summary>
+    Partial Public Class classDESApp
+
+        Private Shared ReadOnly Property OptionsFile As String
+            Get
+                Return Path.Combine(Application.StartupPath, "options.cfg")
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Reads the options file into the shared option fields. Without a file the fields keep
+        ''' their values; lines it doesn't know are skipped.
+        ''' </summary>
+        Friend Shared Sub LoadOptions()
+            If Not File.Exists(OptionsFile) Then Exit Sub
+            For Each line As String In File.ReadAllLines(OptionsFile)
+                Dim i As Integer = line.IndexOf("="c)
+                If i < 1 Then Continue For
+                Dim key As String = line.Substring(0, i).Trim
+                Dim value As String = line.Substring(i + 1).Trim
+                Select Case key
+                    Case "Branch"
+                        blnBranch = (value = "True")
+                    Case "BranchPrefix"
+                        strBranchPrefix = value
+                    Case "AutoTab"
+                        blnAutoTab = (value = "True")
+                    Case "DispLocNames"
+                        blnDispLocNames = (value = "True")
+                    Case "AutoBack"
+                        strAutoBack = value
+                End Select
+            Next
+        End Sub
+
+        ''' <summary>Writes the shared option fields to the options file.</summary>
+        Friend Shared Sub SaveOptions()
+            Dim lines As String() = {
+                "Branch=" & blnBranch.ToString,
+                "BranchPrefix=" & strBranchPrefix,
+                "AutoTab=" & blnAutoTab.ToString,
+                "DispLocNames=" & blnDispLocNames.ToString,
+                "AutoBack=" & strAutoBack}
+            File.WriteAllLines(OptionsFile, lines)
+        End Sub
+
+    End Class
+End Namespace

@@ -1,0 +1,45 @@
+Imports System.ComponentModel
+
+Namespace Global.COMMON
+
+    ' Members of classSubmission whose work belongs to later issues; each throws until then.
+    Partial Public Class classSubmission
+
+        ''' <summary>The legacy LAR record RepairDataBase works on (classBackupMaintenance).</summary>
+        Public mclsCurrentLAR As New classLAR
+
+        ''' <summary>Saves the edited transmittal sheet (issue 4).</summary>
+        Public Sub SaveCurrentTS()
+            Throw New NotImplementedException("issue 4")
+        End Sub
+
+        ''' <summary>Saves mclsCurrentLAR (issue 5).</summary>
+        Public Sub SaveCurrentLAR(Optional ByVal strYear As String = "")
+            Throw New NotImplementedException("issue 5")
+        End Sub
+
+        ''' <summary>Prints, or previews when preview is True, the transmittal sheet (issue 6).</summary>
+        Public Shared Sub printTransmittal(ByVal ts As classTransmittal, ByVal preview As Boolean)
+            Throw New NotImplementedException("issue 6")
+        End Sub
+
+        ''' <summary>
+        ''' Runs every edit check on the submission, reporting progress on worker and stopping when
+        ''' it is cancelled; False on error (issue 7).
+        ''' </summary>
+        Public Function BatchEdit(ByVal worker As BackgroundWorker) As Boolean
+            Throw New NotImplementedException("issue 7")
+        End Function
+
+        ''' <summary>Runs the edit checks on mclsCurrentLAR with these settings (issue 11).</summary>
+        Public Shared Sub Repair_LAR(ByVal errProcess As errorProcess)
+            Throw New NotImplementedException("issue 11")
+        End Sub
+
+        ''' <summary>Loads the transmittal sheet of that number; False when there is none (issue 11).</summary>
+        Public Function getTransmittalSheet(ByVal num As Object) As Boolean
+            Throw New NotImplementedException("issue 11")
+        End Function
+
+    End Class
+End Namespace

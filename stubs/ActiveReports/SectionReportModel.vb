@@ -1,0 +1,367 @@
+' Plain stand-in for the report engine (GrapeCity ActiveReports), written from the program's calls.
+' The report model: sections (page header/footer, group header/footer, detail) and the controls
+' placed on them (Label, TextBox, Line, ReportInfo, RichTextBox). Positions and sizes are in inches
+' from the top left corner of the section.
+
+Namespace GrapeCity.ActiveReports.SectionReportModel
+
+    Public Enum SummaryType
+        None = 0
+        GrandTotal = 1
+        SubTotal = 2
+        PageCount = 3
+        PageTotal = 4
+    End Enum
+
+    Public Enum SummaryRunning
+        None = 0
+        Group = 1
+        All = 2
+    End Enum
+
+    Public Enum SummaryFunc
+        Sum = 0
+        Avg = 1
+        Count = 2
+        Min = 3
+        Max = 4
+    End Enum
+
+    ''' <summary>Base of every control placed on a section.</summary>
+    Public MustInherit Class ARControl
+        Implements ISupportInitialize
+
+        Public Property Name As String = ""
+        Public Overridable Property Left As Single
+        Public Overridable Property Top As Single
+        Public Overridable Property Width As Single
+        Public Overridable Property Height As Single
+        Public Property Visible As Boolean = True
+        Public Property Tag As Object
+        ''' <summary>Column of the data row whose value the control shows (bound before Format).</summary>
+        Public Property DataField As String = ""
+
+        Public Property Location As PointF
+            Get
+                Return New PointF(Left, Top)
+            End Get
+            Set(value As PointF)
+                Left = value.X
+                Top = value.Y
+            End Set
+        End Property
+
+        Public Property Size As SizeF
+            Get
+                Return New SizeF(Width, Height)
+            End Get
+            Set(value As SizeF)
+                Width = value.Width
+                Height = value.Height
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ''' <summary>Takes the value of the bound field (or of a summary).</summary>
+        Friend Overridable Sub BindValue(value As Object)
+        End Sub
+
+        ''' <summary>Adds what the control draws, offset by (dx, dy), to items.</summary>
+        Friend MustOverride Sub Layout(items As List(Of PageItem), dx As Single, dy As Single)
+
+        Friend Shared Function FormatValue(value As Object, format As String) As String
+            If value Is Nothing OrElse value Is DBNull.Value Then Return ""
+            If Not String.IsNullOrEmpty(format) Then
+                Try
+                    If TypeOf value Is String Then
+                        Dim d As Decimal
+                        If Decimal.TryParse(CStr(value), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return d.ToString(format)
+                    ElseIf TypeOf value Is IFormattable Then
+                        Return DirectCast(value, IFormattable).ToString(format, CultureInfo.CurrentCulture)
+                    End If
+                Catch ex As FormatException
+                End Try
+            End If
+            Return Convert.ToString(value, CultureInfo.CurrentCulture)
+        End Function
+    End Class
+
+    ''' <summary>Base of the controls that show text.</summary>
+    Public MustInherit Class TextControl
+        Inherits ARControl
+
+        Public Overridable Property Text As String = ""
+        Public Property Font As Font
+        ''' <summary>CSS text, e.g. "font-size: 8pt; font-weight: bold; text-align: center".</summary>
+        Public Property Style As String = ""
+        Public Property Alignment As TextAlignment = TextAlignment.Left
+        Public Property VerticalAlignment As Integer
+        Public Property BackColor As Color = Color.Transparent
+        Public Property ForeColor As Color = Color.Black
+        Public Property WrapMode As WrapMode = WrapMode.WordWrap
+        Public Property CanGrow As Boolean = True
+        Public Property CanShrink As Boolean
+        Public Property MultiLine As Boolean = True
+
+        Private Function StyleValue(name As String) As String
+            If String.IsNullOrEmpty(Style) Then Return Nothing
+            Dim values = Global.DDCssLib.StyleSheetRule.Parse(Style)
+            Dim v As String = Nothing
+            Return If(values.TryGetValue(name, v), v, Nothing)
+        End Function
+
+        Friend ReadOnly Property FontSize As Single
+            Get
+                If Font IsNot Nothing Then Return Font.SizeInPoints
+                Dim s = StyleValue("font-size")
+                Dim size As Single
+                If s IsNot Nothing AndAlso Single.TryParse(s.Replace("pt", "").Trim(), NumberStyles.Float, CultureInfo.InvariantCulture, size) Then Return size
+                Return 10.0F
+            End Get
+        End Property
+
+        Friend ReadOnly Property IsBold As Boolean
+            Get
+                If Font IsNot Nothing Then Return Font.Bold
+                Return String.Equals(StyleValue("font-weight"), "bold", StringComparison.OrdinalIgnoreCase)
+            End Get
+        End Property
+
+        Friend ReadOnly Property EffectiveAlignment As TextAlignment
+            Get
+                If Alignment <> TextAlignment.Left Then Return Alignment
+                Select Case If(StyleValue("text-align"), "").ToLowerInvariant()
+                    Case "center" : Return TextAlignment.Center
+                    Case "right" : Return TextAlignment.Right
+                    Case "justify" : Return TextAlignment.Justify
+                End Select
+                Return TextAlignment.Left
+            End Get
+        End Property
+
+        ''' <summary>The text as output (ReportInfo computes its own).</summary>
+        Friend Overridable Function OutputText() As String
+            Return If(Text, "")
+        End Function
+
+        Friend Overrides Sub BindValue(value As Object)
+            Text = FormatValue(value, Nothing)
+        End Sub
+
+        ''' <summary>One item per line of text; lines longer than the box wrap at spaces unless NoWrap.</summary>
+        Friend Overrides Sub Layout(items As List(Of PageItem), dx As Single, dy As Single)
+            Dim size = FontSize
+            Dim lineHeight = size * 1.2F / 72.0F
+            Dim lines As New List(Of String)
+            Dim perLine = Math.Max(1, CInt(Math.Floor(Width * 72.0F / (size * 0.5F))))
+            For Each raw In OutputText().Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(ChrW(10))
+                If WrapMode = WrapMode.NoWrap OrElse Width <= 0 OrElse raw.Length <= perLine Then
+                    lines.Add(raw)
+                    Continue For
+                End If
+                Dim rest = raw
+                While rest.Length > perLine
+                    Dim cut = perLine
+                    If WrapMode <> WrapMode.CharWrap Then
+                        ' Break at the last space that fits; a single long word stays whole.
+                        cut = rest.LastIndexOf(" "c, perLine)
+                        If cut <= 0 Then cut = rest.IndexOf(" "c, perLine)
+                        If cut <= 0 Then cut = rest.Length
+                    End If
+                    lines.Add(rest.Substring(0, cut).TrimEnd())
+                    rest = rest.Substring(cut).TrimStart()
+                End While
+                If rest <> "" Then lines.Add(rest)
+            Next
+            If Not CanGrow AndAlso Height > 0 Then
+                Dim fit = Math.Max(1, CInt(Math.Floor(Height / lineHeight + 0.01)))
+                If lines.Count > fit Then lines.RemoveRange(fit, lines.Count - fit)
+            End If
+            For i = 0 To lines.Count - 1
+                items.Add(New PageItem() With {
+                    .Text = lines(i), .X = dx + Left, .Y = dy + Top + i * lineHeight, .Width = Width,
+                    .Height = If(lines.Count = 1, Math.Max(Height, lineHeight), lineHeight),
+                    .FontName = If(Font IsNot Nothing, Font.Name, "Arial"), .FontSize = size,
+                    .Bold = IsBold, .Alignment = EffectiveAlignment})
+            Next
+        End Sub
+    End Class
+
+    Public Class Label
+        Inherits TextControl
+        Public Property HyperLink As String
+    End Class
+
+    Public Class TextBox
+        Inherits TextControl
+
+        Public Property DistinctField As String
+        ''' <summary>.NET format string applied to numeric and date values, e.g. "#,##0".</summary>
+        Public Property OutputFormat As String
+        ''' <summary>Name of the GroupHeader whose rows a SubTotal adds up.</summary>
+        Public Property SummaryGroup As String = ""
+        Public Property SummaryRunning As SummaryRunning = SummaryRunning.None
+        Public Property SummaryType As SummaryType = SummaryType.None
+        Public Property SummaryFunc As SummaryFunc = SummaryFunc.Sum
+        ''' <summary>The last value bound (field value or summary).</summary>
+        Public Property Value As Object
+
+        Friend Overrides Sub BindValue(value As Object)
+            Me.Value = value
+            Text = FormatValue(value, OutputFormat)
+        End Sub
+    End Class
+
+    ''' <summary>Page number, page count or run date, from FormatString tokens
+    ''' {PageNumber}, {PageCount}, {RunDateTime} or {RunDateTime:format}; no FormatString shows the date.</summary>
+    Public Class ReportInfo
+        Inherits TextControl
+        Public Property FormatString As String
+
+        Friend Overrides Sub Layout(items As List(Of PageItem), dx As Single, dy As Single)
+            MyBase.Layout(items, dx, dy)
+            Dim item = items(items.Count - 1)
+            item.IsReportInfo = True
+            item.Template = FormatString
+        End Sub
+
+        Friend Shared Function Resolve(template As String, pageNumber As Integer, pageCount As Integer, runTime As Date) As String
+            If String.IsNullOrEmpty(template) Then Return runTime.ToString("M/d/yyyy", CultureInfo.InvariantCulture)
+            Return RegularExpressions.Regex.Replace(template, "\{(\w+)(?::([^}]*))?\}",
+                Function(m)
+                    Dim fmt = If(m.Groups(2).Success, m.Groups(2).Value, Nothing)
+                    Select Case m.Groups(1).Value.ToLowerInvariant()
+                        Case "pagenumber" : Return pageNumber.ToString(fmt, CultureInfo.InvariantCulture)
+                        Case "pagecount" : Return pageCount.ToString(fmt, CultureInfo.InvariantCulture)
+                        Case "rundatetime" : Return runTime.ToString(If(fmt, "G"), CultureInfo.InvariantCulture)
+                    End Select
+                    Return m.Value
+                End Function)
+        End Function
+    End Class
+
+    ''' <summary>Rich text; output is the RTF reduced to plain text.</summary>
+    Public Class RichTextBox
+        Inherits TextControl
+        Private _rtf As String = ""
+
+        Public Property AutoReplaceFields As Boolean
+        Public Property SelectedText As String = ""
+        Public Property SelectionAlignment As TextAlignment
+        Public Property SelectionBackColor As Color
+        Public Property SelectionBullet As Boolean
+        Public Property SelectionCharOffset As Single
+        Public Property SelectionColor As Color
+        Public Property SelectionFont As Font
+        Public Property SelectionHangingIndent As Single
+        Public Property SelectionIndent As Single
+        Public Property SelectionLength As Integer
+        Public Property SelectionRightIndent As Single
+        Public Property SelectionStart As Integer
+
+        Public Property RTF As String
+            Get
+                Return _rtf
+            End Get
+            Set(value As String)
+                _rtf = If(value, "")
+                Text = Export.Word.RtfText.ToPlainText(_rtf)
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>A straight line from (X1, Y1) to (X2, Y2), or across its box when no end points are set.</summary>
+    Public Class Line
+        Inherits ARControl
+        Public Property LineWeight As Single = 1.0F
+        Public Property X1 As Single
+        Public Property X2 As Single
+        Public Property Y1 As Single
+        Public Property Y2 As Single
+
+        Friend Overrides Sub Layout(items As List(Of PageItem), dx As Single, dy As Single)
+            Dim a = New PointF(X1, Y1), b = New PointF(X2, Y2)
+            If X1 = 0 AndAlso X2 = 0 AndAlso Y1 = 0 AndAlso Y2 = 0 Then
+                a = New PointF(Left, Top) : b = New PointF(Left + Width, Top + Height)
+            End If
+            items.Add(New PageItem() With {.Kind = PageItemKind.Line, .Text = "", .X = dx + a.X, .Y = dy + a.Y,
+                      .X2 = dx + b.X, .Y2 = dy + b.Y, .LineWeight = LineWeight})
+        End Sub
+    End Class
+
+    Public Class ControlCollection
+        Inherits Collection(Of ARControl)
+
+        Public Sub AddRange(controls As ARControl())
+            For Each c In controls
+                Add(c)
+            Next
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(name As String) As ARControl
+            Get
+                For Each c In Me
+                    If String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase) Then Return c
+                Next
+                Return Nothing
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>Base of every section. Format is raised after the section's controls are bound,
+    ''' before their text is taken.</summary>
+    Public MustInherit Class Section
+        Public Property Name As String = ""
+        Public Property Height As Single
+        Public Property Visible As Boolean = True
+        Public Property CanGrow As Boolean = True
+        Public Property CanShrink As Boolean
+        Public Property KeepTogether As Boolean
+        Public Property BackColor As Color = Color.Transparent
+        Public Property Tag As Object
+        Public ReadOnly Property Controls As New ControlCollection()
+
+        Public Event Format As EventHandler
+
+        Friend Sub RaiseFormat()
+            RaiseEvent Format(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    Public Class PageHeader
+        Inherits Section
+    End Class
+
+    Public Class PageFooter
+        Inherits Section
+    End Class
+
+    Public Class ReportHeader
+        Inherits Section
+    End Class
+
+    Public Class ReportFooter
+        Inherits Section
+    End Class
+
+    Public Class Detail
+        Inherits Section
+    End Class
+
+    ''' <summary>Starts a new group whenever the value of DataField changes; without DataField one group spans all rows.</summary>
+    Public Class GroupHeader
+        Inherits Section
+        Public Property DataField As String = ""
+    End Class
+
+    ''' <summary>Printed after the last row of its group (paired with the headers from the inside out).</summary>
+    Public Class GroupFooter
+        Inherits Section
+    End Class
+
+End Namespace
