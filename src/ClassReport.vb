@@ -18,7 +18,7 @@ Public Class ClassReport
 
     ''' <summary>Tables(0): ErrorNumber (primary key), ErrorType, ErrorMessage.</summary>
     Public Shared Function GetErrorLegend() As DataSet
-        Throw New NotImplementedException("issue 5")
+        Dim ds As New DataSet : ds.Tables.Add(Edits.Legend()) : ds.Tables(0).PrimaryKey = {ds.Tables(0).Columns("ErrorNumber")} : Return ds
     End Function
 
     ''' <summary>

@@ -1,5 +1,7 @@
 Imports System.ComponentModel
+Imports System.IO
 Imports System.Threading
+Imports System.Data.SqlServerCe
 
 ''' <summary>
 ''' Import of an HMDA data file (external or branch site) into a submission. ImportTS reads the
@@ -34,22 +36,188 @@ Public Class classImportHMDA
     Public Shared manageNumReplaced As Integer
     Public Shared manageNumIgnored As Integer
 
-    ''' <summary>Reads the transmittal record and selects or creates the submission; False = cancelled or failed.</summary>
+    ' Between ImportTS and the end of ImportLARs: the submission open before the import ("" for
+    ' none), the target database, whether the import created it, and the copy of it taken before
+    ' it was changed ("" for none), put back when the import is cancelled or fails.
+    Private Shared previousName As String = ""
+    Private Shared targetFile As String = ""
+    Private Shared created As Boolean
+    Private Shared backupFile As String = ""
+    ''' <summary>The lines of the audit trail (column Audit, as rptAuditTrail reads it).</summary>
+    Private Shared auditLines As DataTable
+
+    ''' <summary>
+    ''' Reads the transmittal record and selects or creates the submission; False = cancelled or failed.
+    ''' Normal imports into the open submission, or into the file's submission when none is open
+    ''' (created when it does not exist); Overwrite makes the file's submission anew.
+    ''' </summary>
     Public Shared Function ImportTS(ByVal filePath As String, ByVal style As ImportStyle, ByVal duplicateBehavior As ImportDuplicateBehavior,
                                     ByVal branchImport As Boolean, ByVal auditTrail As Boolean) As Boolean
-        Throw New NotImplementedException("issue 9")
+        Dim lines As String() = File.ReadAllLines(filePath)
+        Dim ts As classTransmittal = HmdaFileLayout.ReadTransmittal(If(lines.Length > 0, lines(0), Nothing))
+        If ts Is Nothing Then
+            MessageBox.Show(filePath & " does not begin with an HMDA transmittal record.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+
+        Dim current As classSubmission = classDESApp.submission
+        previousName = If(current.Transmittal Is Nothing, "", Path.GetFileNameWithoutExtension(current.Filename))
+        Dim name As String = ts.RID & "-" & ts.agencyCode & "-" & ts.year
+        If style = ImportStyle.Normal AndAlso previousName <> "" Then name = previousName
+        targetFile = Path.Combine(classDESApp.DataDir, name & ".sdf")
+        created = Not File.Exists(targetFile)
+        backupFile = ""
+        If Not created Then
+            If style = ImportStyle.Overwrite AndAlso MessageBox.Show("The submission " & name & " will be replaced by the import file." & Environment.NewLine &
+                    "Do you want to continue?", "W A R N I N G", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) <> DialogResult.Yes Then
+                Return False
+            End If
+            backupFile = targetFile & ".bak"
+            File.Copy(targetFile, backupFile, True)
+        End If
+        If created OrElse style = ImportStyle.Overwrite Then CreateSubmission(ts, targetFile)
+
+        current.Load(name)
+        If current.Transmittal Is Nothing Then
+            Restore()
+            Return False
+        End If
+        Return True
     End Function
 
     ''' <summary>Reads the LAR records into the submission, reporting progress and asking about duplicates.</summary>
     Public Shared Function ImportLARs(ByVal filePath As String, ByVal style As ImportStyle, ByVal duplicateBehavior As ImportDuplicateBehavior,
                                       ByVal branchImport As Boolean, ByVal auditTrail As Boolean,
                                       ByVal bw As BackgroundWorker, ByVal e As DoWorkEventArgs) As Boolean
-        Throw New NotImplementedException("issue 9")
+        manageNumAdded = 0 : manageNumReplaced = 0 : manageNumIgnored = 0
+        auditLines = New DataTable("Audit")
+        auditLines.Columns.Add("Audit")
+        auditLines.Rows.Add(If(branchImport, "Branch site file: ", "External file: ") & filePath)
+        auditLines.Rows.Add("Imported into submission: " & Path.GetFileNameWithoutExtension(classDESApp.submission.Filename))
+
+        Dim lines As String() = File.ReadAllLines(filePath)
+        Dim columns As String() = Enumerable.Range(0, classSubmission.LarColumns.GetLength(0)).Select(Function(i) classSubmission.LarColumns(i, 0)).ToArray()
+        Dim insertSql As String = "Insert into LAR (" & String.Join(", ", columns) & ") values (" & String.Join(", ", columns.Select(Function(c) "?")) & ")"
+        Dim updateSql As String = "Update LAR set " & String.Join(", ", columns.Skip(1).Select(Function(c) c & " = ?")) & " where LoanNumber = ?"
+        Dim percent As Integer = 0
+        Try
+            Using cn As SqlCeConnection = classDESApp.submission.Connect()
+                For i As Integer = 1 To lines.Length - 1
+                    If bw.CancellationPending Then
+                        e.Cancel = True
+                        Exit For
+                    End If
+                    Dim rid As String = "", agency As String = ""
+                    Dim loan As classLoan = HmdaFileLayout.ReadLar(lines(i), rid, agency)
+                    If loan IsNot Nothing Then
+                        Dim find As New SqlCeCommand("Select Count(*) from LAR where LoanNumber = ?", cn)
+                        find.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
+                        Dim action As String = "added"
+                        If CInt(find.ExecuteScalar()) > 0 Then
+                            Dim answer As DialogResult = If(duplicateBehavior = ImportDuplicateBehavior.ReplaceAll, DialogResult.Yes, DialogResult.No)
+                            If duplicateBehavior = ImportDuplicateBehavior.DecideAll Then
+                                answer = Ask("Loan number " & loan.loanNumber & " is already in the submission." & Environment.NewLine &
+                                             "Yes replaces it with the record of the import file, No keeps it, Cancel stops the import.", bw)
+                                If answer <> DialogResult.Cancel Then
+                                    Select Case Ask("Do the same for every other duplicate loan number in the file?", bw)
+                                        Case DialogResult.Yes
+                                            duplicateBehavior = If(answer = DialogResult.Yes, ImportDuplicateBehavior.ReplaceAll, ImportDuplicateBehavior.IgnoreAll)
+                                        Case DialogResult.Cancel
+                                            answer = DialogResult.Cancel
+                                    End Select
+                                End If
+                                If answer = DialogResult.Cancel Then
+                                    e.Cancel = True
+                                    Exit For
+                                End If
+                            End If
+                            action = If(answer = DialogResult.Yes, "replaced", "ignored")
+                        End If
+
+                        If action <> "ignored" Then
+                            ' Imported loans are incomplete until their next edit check.
+                            loan.status = CStr(CInt(Utilities.rowStatus.Incomplete))
+                            Dim save As New SqlCeCommand(If(action = "added", insertSql, updateSql), cn)
+                            For c As Integer = If(action = "added", 0, 1) To columns.Length - 1
+                                save.Parameters.AddWithValue(columns(c), GetType(classLoan).GetField(classSubmission.LarColumns(c, 1)).GetValue(loan))
+                            Next
+                            If action = "replaced" Then save.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
+                            save.ExecuteNonQuery()
+                        End If
+                        Select Case action
+                            Case "added" : manageNumAdded += 1
+                            Case "replaced" : manageNumReplaced += 1
+                            Case Else : manageNumIgnored += 1
+                        End Select
+                        auditLines.Rows.Add("LAR " & loan.loanNumber & " " & action)
+                    End If
+                    If i * 100 \ (lines.Length - 1) > percent Then
+                        percent = i * 100 \ (lines.Length - 1)
+                        bw.ReportProgress(percent)
+                    End If
+                Next
+            End Using
+        Catch ex As Exception
+            classSubmission.LogError("Import of " & filePath & " failed - " & ex.Message)
+            Restore()
+            Throw
+        End Try
+
+        If e.Cancel Then
+            Restore()
+            Return False
+        End If
+        If backupFile <> "" Then File.Delete(backupFile)
+        auditLines.Rows.Add(manageNumAdded & " LARs added, " & manageNumReplaced & " replaced, " & manageNumIgnored & " ignored.")
+        If percent < 100 Then bw.ReportProgress(100)
+        Return True
     End Function
 
     ''' <summary>Prints the audit trail of the last import.</summary>
     Public Shared Sub PrintAuditTrail()
-        Throw New NotImplementedException("issue 9")
+        Dim report As New rptAuditTrail
+        report.Document.Name = "HMDA Import Audit Trail Report"
+        report.DataSource = auditLines
+        report.Document.Printer.PrinterName = ""
+        report.Run()
+        GrapeCity.ActiveReports.PrintExtension.Print(report.Document, False, True)
+    End Sub
+
+    ''' <summary>Asks frmImportStatus (ReportProgress below 0) and waits for the Yes/No/Cancel answer.</summary>
+    Private Shared Function Ask(ByVal question As String, ByVal bw As BackgroundWorker) As DialogResult
+        manageSMsgDuplicate = question
+        bw.ReportProgress(-1)
+        manageSemlock.Wait()
+        Return manageDrDuplicate
+    End Function
+
+    ''' <summary>Makes target a new submission database (a copy of the template) holding the transmittal ts.</summary>
+    Private Shared Sub CreateSubmission(ByVal ts As classTransmittal, ByVal target As String)
+        File.Copy(Path.Combine(classDESApp.DataDir, "template.sdf"), target, True)
+        ts.status = CStr(CInt(Utilities.rowStatus.Incomplete))
+        Using cn As New SqlCeConnection("Data Source=" & target & ";Max Database Size = 4000;")
+            cn.Open()
+            Dim columns As New List(Of String)
+            Dim cmd As New SqlCeCommand("", cn)
+            For i As Integer = 0 To classSubmission.TransmittalColumns.GetUpperBound(0)
+                columns.Add(classSubmission.TransmittalColumns(i, 0))
+                cmd.Parameters.AddWithValue(columns(i), GetType(classTransmittal).GetField(classSubmission.TransmittalColumns(i, 1)).GetValue(ts))
+            Next
+            cmd.CommandText = "Insert into Transmittal (" & String.Join(", ", columns) & ") values (" & String.Join(", ", columns.Select(Function(c) "?")) & ")"
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Undoes the import: the target database as it was before (or gone, when the import created it) and the submission open before.</summary>
+    Private Shared Sub Restore()
+        classDESApp.submission.UnloadSubmission()
+        If backupFile <> "" Then
+            File.Copy(backupFile, targetFile, True)
+            File.Delete(backupFile)
+        ElseIf created Then
+            File.Delete(targetFile)
+        End If
+        If previousName <> "" Then classDESApp.submission.Load(previousName)
     End Sub
 
 End Class

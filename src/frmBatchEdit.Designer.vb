@@ -22,10 +22,16 @@ Partial Class frmBatchEdit
     'using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.bw = New System.ComponentModel.BackgroundWorker
         Me.lblMessage = New System.Windows.Forms.Label
         Me.prgBatchEdit = New System.Windows.Forms.ProgressBar
         Me.btnCancel = New System.Windows.Forms.Button
         Me.SuspendLayout()
+        '
+        'bw
+        '
+        Me.bw.WorkerReportsProgress = True
+        Me.bw.WorkerSupportsCancellation = True
         '
         'lblMessage
         '
@@ -44,7 +50,6 @@ Partial Class frmBatchEdit
         '
         'btnCancel
         '
-        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCancel.Location = New System.Drawing.Point(297, 85)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(75, 23)
@@ -56,8 +61,7 @@ Partial Class frmBatchEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(384, 130)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.prgBatchEdit)
@@ -71,6 +75,7 @@ Partial Class frmBatchEdit
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents bw As System.ComponentModel.BackgroundWorker
     Friend WithEvents lblMessage As System.Windows.Forms.Label
     Friend WithEvents prgBatchEdit As System.Windows.Forms.ProgressBar
     Friend WithEvents btnCancel As System.Windows.Forms.Button

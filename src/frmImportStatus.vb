@@ -66,7 +66,7 @@ Public Class frmImportStatus
         If Not e.Error Is Nothing Then
             Me.Close()
             MessageBox.Show("An import error has occurred." + Environment.NewLine + _
-                            "Please contact Technical Support for assistance." + Environment.NewLine + Environment.NewLine + "Export will now Terminate.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            "Please contact Technical Support for assistance." + Environment.NewLine + Environment.NewLine + "Import will now Terminate.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf e.Cancelled Then
             If COMMON.classDESApp.submission.Transmittal Is Nothing Then
                 frmSubmissionManager.RefreshSub()
@@ -98,7 +98,9 @@ Public Class frmImportStatus
                 frmMain.lblYearTxt.Text = COMMON.classDESApp.submission.Transmittal.year.ToString
                 frmMain.lblLARCountTxt.Text = COMMON.classDESApp.submission.GetLoanNumberList("").Count.ToString
                 frmFrontPage.Show()
-                frmSubmissionManager.Close()
+                ' Mono ignores Close on the manager while the import dialogs are open over it;
+                ' a dialog result ends its dialog once they are closed.
+                frmSubmissionManager.DialogResult = DialogResult.Cancel
             End If
             Me.Close()
         End If

@@ -57,6 +57,9 @@ Partial Public Class frmLoan
                 Me.tbsiEdit.Enabled = False
                 Me.tbsiUndo.Enabled = False
                 Me.tbsiSave.Enabled = False
+                Me.miEdit.Enabled = False
+                Me.miUndo.Enabled = False
+                Me.miSave.Enabled = False
                 Me.txtActionDate.Enabled = False
                 Me.txtActionDate.Enabled = False
                 Me.txtCounty.Enabled = False
@@ -341,32 +344,34 @@ Partial Public Class frmLoan
                 lblTractName.ResetText()
                 lblCountyName.ResetText()
                 lblMsaName.ResetText()
-                cboActionType.SelectedIndex = -1
-                cboAppEth.SelectedIndex = -1
-                cboAppRace1.SelectedIndex = -1
-                cboAppRace2.SelectedIndex = -1
-                cboAppRace3.SelectedIndex = -1
-                cboAppRace4.SelectedIndex = -1
-                cboAppRace5.SelectedIndex = -1
-                cboAppSex.SelectedIndex = -1
-                cboCoAppEth.SelectedIndex = -1
-                cboCoAppRace1.SelectedIndex = -1
-                cboCoAppRace2.SelectedIndex = -1
-                cboCoAppRace3.SelectedIndex = -1
-                cboCoAppRace4.SelectedIndex = -1
-                cboCoAppRace5.SelectedIndex = -1
-                cboCoAppSex.SelectedIndex = -1
-                cboDenialReason1.SelectedIndex = -1
-                cboDenialReason2.SelectedIndex = -1
-                cboDenialReason3.SelectedIndex = -1
-                cboHoepa.SelectedIndex = -1
-                cboLien.SelectedIndex = -1
-                cboLoanType.SelectedIndex = -1
-                cboOccupancy.SelectedIndex = -1
-                cboPreapproval.SelectedIndex = -1
-                cboPropertyType.SelectedIndex = -1
-                cboPurchaserType.SelectedIndex = -1
-                cboPurpose.SelectedIndex = -1
+                ' SetComboBox rather than SelectedIndex = -1: under Mono a bound list set to -1
+                ' from a later item lands on its first item; SetComboBox's lookup clears it.
+                SetComboBox(cboActionType, "")
+                SetComboBox(cboAppEth, "")
+                SetComboBox(cboAppRace1, "")
+                SetComboBox(cboAppRace2, "")
+                SetComboBox(cboAppRace3, "")
+                SetComboBox(cboAppRace4, "")
+                SetComboBox(cboAppRace5, "")
+                SetComboBox(cboAppSex, "")
+                SetComboBox(cboCoAppEth, "")
+                SetComboBox(cboCoAppRace1, "")
+                SetComboBox(cboCoAppRace2, "")
+                SetComboBox(cboCoAppRace3, "")
+                SetComboBox(cboCoAppRace4, "")
+                SetComboBox(cboCoAppRace5, "")
+                SetComboBox(cboCoAppSex, "")
+                SetComboBox(cboDenialReason1, "")
+                SetComboBox(cboDenialReason2, "")
+                SetComboBox(cboDenialReason3, "")
+                SetComboBox(cboHoepa, "")
+                SetComboBox(cboLien, "")
+                SetComboBox(cboLoanType, "")
+                SetComboBox(cboOccupancy, "")
+                SetComboBox(cboPreapproval, "")
+                SetComboBox(cboPropertyType, "")
+                SetComboBox(cboPurchaserType, "")
+                SetComboBox(cboPurpose, "")
 
             Case Else
 

@@ -13,23 +13,10 @@ Namespace Global.COMMON
             Throw New NotImplementedException("issue 4")
         End Sub
 
-        ''' <summary>Saves mclsCurrentLAR (issue 5).</summary>
-        Public Sub SaveCurrentLAR(Optional ByVal strYear As String = "")
-            Throw New NotImplementedException("issue 5")
-        End Sub
-
         ''' <summary>Prints, or previews when preview is True, the transmittal sheet (issue 6).</summary>
         Public Shared Sub printTransmittal(ByVal ts As classTransmittal, ByVal preview As Boolean)
             Throw New NotImplementedException("issue 6")
         End Sub
-
-        ''' <summary>
-        ''' Runs every edit check on the submission, reporting progress on worker and stopping when
-        ''' it is cancelled; False on error (issue 7).
-        ''' </summary>
-        Public Function BatchEdit(ByVal worker As BackgroundWorker) As Boolean
-            Throw New NotImplementedException("issue 7")
-        End Function
 
         ''' <summary>Runs the edit checks on mclsCurrentLAR with these settings (issue 11).</summary>
         Public Shared Sub Repair_LAR(ByVal errProcess As errorProcess)

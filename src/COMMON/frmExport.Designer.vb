@@ -163,7 +163,6 @@ Namespace Global.COMMON
             '
             'frmExport
             '
-            Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.ClientSize = New System.Drawing.Size(564, 402)
             Me.Controls.Add(Me.grpExOpts)

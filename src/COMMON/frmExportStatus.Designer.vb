@@ -65,7 +65,6 @@ Namespace Global.COMMON
             '
             'frmExportStatus
             '
-            Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.ClientSize = New System.Drawing.Size(606, 175)
             Me.Controls.Add(Me.lblTxtPctC)

@@ -276,7 +276,6 @@ Namespace Global.COMMON
             '
             'frmExportWebService
             '
-            Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.ClientSize = New System.Drawing.Size(611, 411)
             Me.Controls.Add(Me.grpCurSub)

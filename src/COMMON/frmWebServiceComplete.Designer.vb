@@ -60,7 +60,7 @@ Namespace Global.COMMON
             Me.MinimizeBox = False
             Me.Name = "frmWebServiceComplete"
             Me.ShowInTaskbar = False
-            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
             Me.Text = "Web Submission Complete"
             Me.ResumeLayout(False)
 

@@ -87,6 +87,15 @@ Namespace My
                 Return CType(Me("HMDA_HmdaSubmitService_WeldeFenFileUpload"), String)
             End Get
         End Property
+
+        ''' <summary>Key (Base64, 32 bytes) of the AES cipher of the encrypted export files (frmEncryptInProc).</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("MRjezjoUrwieAMeK+07mjRPD1wnqHvOJ67hvHuEwKM8=")>
+        Public ReadOnly Property EncryptionKey() As String
+            Get
+                Return CType(Me("EncryptionKey"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,4 +1,5 @@
 Imports HMDA
+Imports COMMON
 
 Public Class BatchEditTests
 
@@ -25,6 +26,87 @@ Public Class BatchEditTests
                 Assert.Equal("", codes("ON-FILE"))
                 Assert.Equal("V295, V290, ", codes("BAD-COUNTY"))
                 Assert.Equal("V280, ", codes("NO-MSA"))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>A submission with a clean loan, a loan in a county not on file and a loan with a syntax error.</summary>
+    Private Shared Function MakeSubmission(ByVal folder As TestFolder) As String
+        Using census = folder.MakeDatabase("CENSUS", "census")
+            TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
+            TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
+            TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", "001", "Alameda", "2016")
+            TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code) values (?, ?, ?, ?)", "2016", "06", "001", "41860")
+            TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", "001", "41860", "4001.00")
+        End Using
+        Using submission = folder.MakeDatabase("1234567890-7-2016", "template")
+            TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, InstAddress, InstCity, InstState, InstZip, ContactName, ContactPhone, ContactFax, ContactEmail) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
+                "1234567890", "7", "2016", "12-3456789", "First Test Bank", "1 Main St", "Oakland", "CA", "94612", "Pat Lee", "510-555-0100", "510-555-0101", "pat@example.com")
+            For Each loan In {({"CLEAN", "00200", "001"}), ({"BAD-COUNTY", "00200", "999"}), ({"BAD-AMOUNT", "2OO", "001"})}
+                TestFolder.Execute(submission, "insert into LAR (LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, CoAppRace1, AppSex, CoAppSex, ApplicantIncome, PurchaserType, RateSpread, HOEPAStatus, lienStatus) values (?, '20160115', '1', '1', '1', '1', ?, '3', '1', '20160301', '41860', '06', ?, '4001.00', '2', '5', '5', '8', '1', '5', '0100', '0', 'NA', '2', '1')",
+                    loan(0), loan(1), loan(2))
+            Next
+        End Using
+        classDESApp.submission = New classSubmission
+        classDESApp.submission.Load("1234567890-7-2016")
+        Return classDESApp.submission.Filename
+    End Function
+
+    <Fact>
+    Public Sub Batch_edit_stores_each_loans_codes_and_status_and_shows_the_status_report()
+        Using folder As New TestFolder()
+            MakeSubmission(folder)
+            Dim report As rptBatchEdit = Nothing
+            Dim watch As New Timer With {.Interval = 100}
+            AddHandler watch.Tick,
+                Sub()
+                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                        If TypeOf open Is frmReportViewer Then
+                            report = DirectCast(DirectCast(open, frmReportViewer).rpt, rptBatchEdit)
+                            open.Close()
+                        End If
+                    Next
+                End Sub
+            watch.Start()
+            ' The export checklist's "Run Batch Edit" opens the default instance.
+            Assert.Equal(DialogResult.OK, HMDA.My.MyProject.Forms.frmBatchEdit.ShowDialog())
+            watch.Stop()
+
+            Using cn = classDESApp.submission.Connect()
+                Dim row = Function(loan As String) TestFolder.Execute(cn, "select Status || '|' || SyntaxEditCodes || '|' || ValidityEditCodes from LAR where LoanNumber = ?", loan)
+                Assert.Equal("2||", row("CLEAN"))
+                Assert.Equal("1||V295 V290", row("BAD-COUNTY"))
+                Assert.Equal("1|S110|", row("BAD-AMOUNT"))
+                Assert.Equal("2", TestFolder.Execute(cn, "select Status from Transmittal"))
+                Assert.Equal(0L, TestFolder.Execute(cn, "select count(*) from TempLar"))
+            End Using
+            Assert.Equal("First Test Bank", report.lblInstitution.Text)
+            Assert.Equal({"0", "0", "1", "2", "3", "1"}, {report.lblTsS.Text, report.lblTsV.Text, report.lblLARS.Text, report.lblLARV.Text, report.lblTotalLar.Text, report.lblTotalVremain.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_cancelled_batch_edit_leaves_the_database_as_it_was()
+        Using folder As New TestFolder()
+            Dim file = MakeSubmission(folder)
+            Dim before = IO.File.ReadAllBytes(file)
+            Dim form As New frmBatchEdit
+            ' After the form's own Shown handler has started the run.
+            AddHandler form.Shown, Sub() form.btnCancel.PerformClick()
+            Assert.Equal(DialogResult.Cancel, form.ShowDialog())
+            Assert.Equal(before, IO.File.ReadAllBytes(file))
+            Assert.False(IO.File.Exists("betemp"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_reports_forced_batch_edit_runs_the_same_checks()
+        Using folder As New TestFolder()
+            MakeSubmission(folder)
+            ' frmErrReport and frmIRSReport open it when a LAR is incomplete.
+            Assert.Equal(DialogResult.OK, New frmErrRepBE().ShowDialog())
+            Using cn = classDESApp.submission.Connect()
+                Assert.Equal({"2", "1", "1"}, From loan In {"CLEAN", "BAD-COUNTY", "BAD-AMOUNT"} Select TestFolder.Execute(cn, "select Status from LAR where LoanNumber = ?", loan))
             End Using
         End Using
     End Sub
