@@ -7,6 +7,8 @@ dotnet build "$here/src/HMDA.vbproj" -nologo -v q
 # Stand-ins for explorer.exe and "Encryption Utility.exe": Mono's Process.Start finds a program named
 # without a folder in the working folder (the folder of HMDA.exe, below), so they are built there.
 for stub in Explorer EncryptionUtility; do dotnet build "$here/stubs/$stub/$stub.vbproj" -nologo -v q -o "$here/src/bin/Debug"; done
+# notepad.exe (View Error Log, the duplicate log of Move LARs), found the same way.
+dotnet build "$here/stubs/Notepad/Notepad.vbproj" -nologo -v q -o "$here/src/bin/Debug"
 # Windows keeps this key; frmMain reads and restores it at start-up. Mono's registry starts empty.
 key="$HOME/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/wintrust/trust providers/software publishing"
 if [ ! -f "$key/values.xml" ]; then

@@ -17,8 +17,57 @@ Public Class classRateSpread
     End Property
 
     ''' <summary>Loads the fixed-rate and adjustable-rate CSV files into the rate tables; False = failure.</summary>
+    ''' <remarks>
+    ''' Each file: a header line, then one line per week "week start date, rate for term 1, ...,
+    ''' rate for term 50". Both files are read before anything is stored: a line of another shape,
+    ''' or a file with no week, leaves the tables as they were and gives False. The weeks loaded
+    ''' replace the tables on file.
+    ''' </remarks>
     Public Shared Function Import(ByVal fixedCsv As String, ByVal adjCsv As String) As Boolean
-        Throw New NotImplementedException("issue 10")
+        Dim fixedWeeks = ReadTable(fixedCsv)
+        Dim adjWeeks = ReadTable(adjCsv)
+        If fixedWeeks Is Nothing OrElse adjWeeks Is Nothing Then Return False
+
+        Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")
+        Try
+            cn.Open()
+            Call New SqlCeCommand("Delete from RateTable", cn).ExecuteNonQuery()
+            ' One statement per week stores its 50 terms (the term numbers are the statement's own).
+            Dim cmd As New SqlCeCommand("Insert into RateTable (FixedRate, WeekStart, Term, Rate) " &
+                                        String.Join(" Union All ", Enumerable.Range(1, 50).Select(Function(term) "Select @FixedRate, @WeekStart, " & term & ", @Rate" & term)), cn)
+            For Each table In {New With {.Flag = "Y", .Weeks = fixedWeeks}, New With {.Flag = "N", .Weeks = adjWeeks}}
+                For Each week In table.Weeks
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@FixedRate", table.Flag)
+                    cmd.Parameters.AddWithValue("@WeekStart", week.Key)
+                    For term = 1 To 50
+                        cmd.Parameters.AddWithValue("@Rate" & term, week.Value(term - 1))
+                    Next
+                    cmd.ExecuteNonQuery()
+                Next
+            Next
+        Finally
+            cn.Close()
+        End Try
+        Return True
+    End Function
+
+    ''' <summary>The weeks of one rate file (start date as yyyy-MM-dd, the rates of terms 1-50); Nothing when the file is malformed.</summary>
+    Private Shared Function ReadTable(ByVal csvFile As String) As List(Of KeyValuePair(Of String, Double()))
+        Dim weeks As New List(Of KeyValuePair(Of String, Double()))
+        For Each line In File.ReadAllLines(csvFile).Skip(1)
+            If line.Trim = "" Then Continue For
+            Dim fields = line.Split(","c)
+            Dim weekStart As Date
+            If fields.Length <> 51 OrElse Not Date.TryParse(fields(0).Trim, CultureInfo.InvariantCulture, DateTimeStyles.None, weekStart) Then Return Nothing
+            Dim rates(49) As Double
+            For term = 1 To 50
+                If Not Double.TryParse(fields(term).Trim, NumberStyles.Float, CultureInfo.InvariantCulture, rates(term - 1)) Then Return Nothing
+            Next
+            weeks.Add(New KeyValuePair(Of String, Double())(weekStart.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture), rates))
+        Next
+        If weeks.Count = 0 Then Return Nothing
+        Return weeks
     End Function
 
     ''' <summary>True when the latest week on file covers d (or d is earlier).</summary>
@@ -43,9 +92,46 @@ Public Class classRateSpread
     End Function
 
     ''' <summary>The rate spread (APR minus the rate for the lock-in week and term) as text; Nothing when no rate applies.</summary>
+    ''' <remarks>
+    ''' The rate is the one of the latest week starting on or before the lock-in date, when that week
+    ''' covers it. The spread, rounded to hundredths, is given as "00.00" when it reaches 1.5
+    ''' points for a first lien (lien status 1) or 3.5 points for a subordinate lien (2); below
+    ''' that, and for lien status 3 or 4, "NA".
+    ''' </remarks>
     Public Shared Function CalculateRateSpread(ByVal lockInDate As Date, ByVal apr As Double, ByVal loanTerm As Integer,
                                                ByVal lienStatus As String, ByVal fixedRate As Boolean) As String
-        Throw New NotImplementedException("issue 10")
+        If Not File.Exists(DatabaseFile) Then Return Nothing
+        Dim weekStart As Date
+        Dim rate As Double
+        Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")
+        Try
+            cn.Open()
+            Dim cmd As New SqlCeCommand("Select WeekStart, Rate from RateTable where FixedRate = ? and Term = ? and WeekStart <= ? order by WeekStart desc", cn)
+            cmd.Parameters.AddWithValue("FixedRate", If(fixedRate, "Y", "N"))
+            cmd.Parameters.AddWithValue("Term", loanTerm)
+            cmd.Parameters.AddWithValue("WeekStart", lockInDate.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture))
+            Dim reader As SqlCeDataReader = cmd.ExecuteReader()
+            If Not reader.Read() Then Return Nothing
+            weekStart = Date.ParseExact(CStr(reader("WeekStart")), "yyyy-MM-dd", CultureInfo.InvariantCulture)
+            rate = CDbl(reader("Rate"))
+            reader.Close()
+        Finally
+            cn.Close()
+        End Try
+        If lockInDate.Date >= weekStart.AddDays(7) Then Return Nothing
+
+        Dim spread As Decimal = Math.Round(CDec(apr) - CDec(rate), 2, MidpointRounding.AwayFromZero)
+        Dim threshold As Decimal
+        Select Case lienStatus
+            Case "1"
+                threshold = 1.5D
+            Case "2"
+                threshold = 3.5D
+            Case Else
+                Return "NA"
+        End Select
+        If spread < threshold Then Return "NA"
+        Return spread.ToString("00.00", CultureInfo.InvariantCulture)
     End Function
 
 End Class

@@ -39,7 +39,7 @@ Public Class frmBackup
         Dim retVar As BackupReturn
         Dim auto As New Boolean
 
-        auto = True
+        auto = False
 
         subname = lbSubmissions.SelectedItem.ToString()
 

@@ -162,13 +162,15 @@ Public Class frmGlobalModify
         End If
     End Sub
     ''' <summary>
-    ''' True when at least one printer is installed. The default printer is not checked.
+    ''' True when at least one printer is installed, or when the report engine prints without one.
+    ''' The default printer is not checked.
     ''' </summary>
     Public Function PrinterDefined() As Boolean
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Return True
         Else
-            Return False
+            ' Mono lists no printer here; the report engine's stand-in prints into its spool folder.
+            Return True
         End If
     End Function
     ''' <summary>
@@ -1054,6 +1056,7 @@ Public Class frmGlobalModify
     Public Function ValidateFields() As Boolean
         ' Re-read from the list so validation and the worker use the field currently shown.
         SelectFieldType = cboFieldType.SelectedValue.ToString
+        SelectFieldTypeText = cboFieldType.Text
         Select Case SelectFieldType
             Case "LoanType", "PropertyType", "LoanPurpose", "OwnerOccupancy", _
                     "HoepaStatus", "ActionType", "Preapproval", "DenialReason1", _

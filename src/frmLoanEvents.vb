@@ -31,7 +31,7 @@ Partial Public Class frmLoan
             Exit Sub
         End Try
         COMMON.classDESApp.subChanged = True
-        frmMain.lblLARCountTxt.Text = submission.Transmittal.numLARs.ToString
+        frmMain.lblLARCountTxt.Text = submission.GetLoanNumberList("").Count.ToString
         If COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.Edit Then
             LoanNums(CurrentLoanIndex) = submission.CurrentLAR.loanNumber
         End If
@@ -51,7 +51,7 @@ Partial Public Class frmLoan
         If MessageBox.Show("Delete loan " & loanNumber & "?", "Q U E S T I O N", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
         COMMON.classDESApp.submission.DeleteLAR(loanNumber)
         COMMON.classDESApp.subChanged = True
-        frmMain.lblLARCountTxt.Text = COMMON.classDESApp.submission.Transmittal.numLARs.ToString
+        frmMain.lblLARCountTxt.Text = COMMON.classDESApp.submission.GetLoanNumberList("").Count.ToString
         LoanNums.RemoveAt(CurrentLoanIndex)
         If LoanNums.Count = 0 Then
             Me.Close()

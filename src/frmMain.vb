@@ -96,6 +96,8 @@ Public Class frmMain
                 mySafeStream.Write(myDataStream.ReadToEnd())
                 ' Closing the writer flushes and releases the file before Import reads it.
                 mySafeStream.Close()
+                ' Closing the response frees its connection for the next request.
+                myDataStream.Close()
 
                 myRequest = WebRequest.Create(adjTablesUrl)
 
@@ -106,6 +108,7 @@ Public Class frmMain
 
                 mySafeStream.Write(myDataStream.ReadToEnd())
                 mySafeStream.Close()
+                myDataStream.Close()
 
                 ' A False result becomes an exception so import failures take the same
                 ' log-and-message path as download failures.
@@ -499,7 +502,7 @@ Public Class frmMain
 
         ' Only the log in the program folder is looked for.
         If File.Exists(Application.StartupPath & "\error.log") Then
-            Process.Start("notepad.exe", Application.StartupPath & "\error.log")
+            Process.Start("notepad.exe", Path.Combine(Application.StartupPath, "error.log"))
         Else
             MessageBox.Show("There is no error log to view at this time.", "W A R N I N G", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If

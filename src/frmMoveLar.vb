@@ -64,7 +64,7 @@ Public Class frmMoveLar
         Dim response3 As Integer
         Dim strText As String = ""
         Dim appPath As String = Application.StartupPath
-        Dim errorFile As String = appPath + "\duplog.txt"
+        Dim errorFile As String = Path.Combine(appPath, "duplog.txt")
 
         btnStop.Visible = False
         If UpdateCount > 0 Then
@@ -250,9 +250,11 @@ Public Class frmMoveLar
         cboSubmissionFrom.Text = strSubmission
         cboSubmissionFrom.SelectedValue = strSubmission
 
-        ' The template submission is removed from both lists so it can be neither source nor
-        ' target.
+        ' The template, census and rate databases are removed from both lists so they can be
+        ' neither source nor target.
         cboSubmissionFrom.Items.Remove("template")
+        cboSubmissionFrom.Items.Remove("CENSUS")
+        cboSubmissionFrom.Items.Remove("SecuritiesTable")
 
         'A combobox could be bound the List(Of String) directly, however the requirement to remove the template
         ' from the submission list would mean creating a new list leading to double the memory used and no
@@ -263,6 +265,8 @@ Public Class frmMoveLar
         Next
 
         cboSubmissionTo.Items.Remove("template")
+        cboSubmissionTo.Items.Remove("CENSUS")
+        cboSubmissionTo.Items.Remove("SecuritiesTable")
 
         'Beginning Action Taken Year
         lrstartyear = Val(BgnActvYear)
@@ -494,13 +498,13 @@ Public Class frmMoveLar
 
         'log errors to the application folder duplog.txt
         appPath = Application.StartupPath
-        errorFile = appPath + "\duplog.txt"
+        errorFile = Path.Combine(appPath, "duplog.txt")
         RecCount = 0
 
         'first, delete any existing error log--------
-        finfo = New FileInfo("duplog.txt")
+        finfo = New FileInfo(errorFile)
         If finfo.Exists Then
-            File.Delete("duplog.txt")
+            File.Delete(errorFile)
         End If
 
         ' Assigning an integer to a String gives "3", which becomes the status of every moved
@@ -876,13 +880,13 @@ Public Class frmMoveLar
 
         'log errors to the application folder duplog.txt
         appPath = Application.StartupPath
-        errorFile = appPath + "\duplog.txt"
+        errorFile = Path.Combine(appPath, "duplog.txt")
         RecCount = 0
 
         'first, delete any existing error log--------
-        finfo = New FileInfo("duplog.txt")
+        finfo = New FileInfo(errorFile)
         If finfo.Exists Then
-            File.Delete("duplog.txt")
+            File.Delete(errorFile)
         End If
 
         LoanList = New ArrayList

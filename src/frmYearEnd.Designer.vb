@@ -34,7 +34,7 @@ Partial Class frmYearEnd
         Me.lblMessage.Name = "lblMessage"
         Me.lblMessage.Size = New System.Drawing.Size(360, 30)
         Me.lblMessage.TabIndex = 0
-        Me.lblMessage.Text = "Creates the transmittal sheet for the next activity year and moves the LARs into it."
+        Me.lblMessage.Text = "Creates the transmittal sheet for the next activity year and moves into it the LARs whose action was taken in that year."
         '
         'prgYearEnd
         '

@@ -40,7 +40,6 @@ Namespace Global.COMMON
                 If CurrentLARNumber <> "" Then cmd.Parameters.AddWithValue("OldLoanNumber", CurrentLARNumber)
                 cmd.ExecuteNonQuery()
             End Using
-            If CurrentLARNumber = "" Then mTransmittal.numLARs += 1
             CurrentLARNumber = CurrentLAR.loanNumber
             Return True
         End Function
@@ -50,7 +49,7 @@ Namespace Global.COMMON
             Using cn As SqlCeConnection = Connect()
                 Dim cmd As New SqlCeCommand("Delete from LAR where LoanNumber = ?", cn)
                 cmd.Parameters.AddWithValue("LoanNumber", loanNumber)
-                mTransmittal.numLARs -= cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
             End Using
         End Sub
 

@@ -13,11 +13,6 @@ Namespace Global.COMMON
             Throw New NotImplementedException("issue 4")
         End Sub
 
-        ''' <summary>Prints, or previews when preview is True, the transmittal sheet (issue 6).</summary>
-        Public Shared Sub printTransmittal(ByVal ts As classTransmittal, ByVal preview As Boolean)
-            Throw New NotImplementedException("issue 6")
-        End Sub
-
         ''' <summary>Runs the edit checks on mclsCurrentLAR with these settings (issue 11).</summary>
         Public Shared Sub Repair_LAR(ByVal errProcess As errorProcess)
             Throw New NotImplementedException("issue 11")

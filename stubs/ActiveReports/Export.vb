@@ -1,5 +1,5 @@
 ' Plain stand-in for the report engine (GrapeCity ActiveReports), written from the program's calls.
-' Exports of a run document: PDF (a minimal text PDF written by hand, Helvetica) and RTF (the pages'
+' Exports of a run document: PDF (a minimal text PDF written by hand, Helvetica or Times) and RTF (the pages'
 ' text laid out in a fixed-pitch font), plus the RTF-to-plain-text reduction RichTextBox uses.
 
 Namespace GrapeCity.ActiveReports.Export
@@ -120,7 +120,7 @@ Namespace GrapeCity.ActiveReports.Export.Pdf
         End Sub
     End Class
 
-    ''' <summary>The content stream of one page: text in Helvetica (F1, bold F2) and lines.</summary>
+    ''' <summary>The content stream of one page: text in Helvetica (F1, bold F2) or, for Times fonts, Times (F3, bold F4), and lines.</summary>
     Friend NotInheritable Class PdfPageContent
         Implements Extensibility.IPageRenderer
         Public ReadOnly Property Content As New StringBuilder()
@@ -134,12 +134,13 @@ Namespace GrapeCity.ActiveReports.Export.Pdf
                     Continue For
                 End If
                 If item.Text.Trim() = "" Then Continue For
-                Dim textWidth = item.Text.Length * item.FontSize * If(item.Bold, 0.55F, 0.5F)
+                Dim serif = item.FontName.IndexOf("Times", StringComparison.OrdinalIgnoreCase) >= 0
+                Dim textWidth = TextControl.TextWidth(item.Text, item.FontName, item.FontSize, item.Bold)
                 Dim x = item.X * 72
                 If item.Alignment = TextAlignment.Right Then x += Math.Max(0, item.Width * 72 - textWidth)
                 If item.Alignment = TextAlignment.Center Then x += Math.Max(0, (item.Width * 72 - textWidth) / 2)
                 Dim y = h - item.Y * 72 - item.FontSize * 0.9F
-                Content.Append("BT /" & If(item.Bold, "F2", "F1") & " " & PdfWriter.Num(item.FontSize) & " Tf " & PdfWriter.Num(x) & " " &
+                Content.Append("BT /F" & (If(serif, 3, 1) + If(item.Bold, 1, 0)) & " " & PdfWriter.Num(item.FontSize) & " Tf " & PdfWriter.Num(x) & " " &
                                PdfWriter.Num(y) & " Td " & PdfWriter.Str(item.Text) & " Tj ET" & vbLf)
             Next
         End Sub
@@ -166,7 +167,7 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
         Public Property Permissions As PdfPermissions = PdfPermissions.AllowPrint Or PdfPermissions.AllowCopy
     End Class
 
-    ''' <summary>Writes a document as a PDF: one PDF page per report page, its text in Helvetica.</summary>
+    ''' <summary>Writes a document as a PDF: one PDF page per report page, its text in Helvetica or Times.</summary>
     Public Class PdfExport
         Implements Global.GrapeCity.ActiveReports.Export.IDocumentExport
 
@@ -179,6 +180,8 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
             Dim pagesObj = pdf.Reserve()
             Dim font = pdf.Add("<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding /WinAnsiEncoding >>")
             Dim boldFont = pdf.Add("<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica-Bold /Encoding /WinAnsiEncoding >>")
+            Dim serifFont = pdf.Add("<< /Type /Font /Subtype /Type1 /BaseFont /Times-Roman /Encoding /WinAnsiEncoding >>")
+            Dim serifBoldFont = pdf.Add("<< /Type /Font /Subtype /Type1 /BaseFont /Times-Bold /Encoding /WinAnsiEncoding >>")
             Dim pages = If(document.Pages.Count > 0, document.Pages, New List(Of Page) From {New Page(1, 8.5F, 11.0F)})
             Dim kids As New List(Of String)
             For Each p In pages
@@ -187,7 +190,7 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
                 Dim contentObj = pdf.Add(PdfWriter.StreamBody(content.Content.ToString()))
                 Dim pageObj = pdf.Add("<< /Type /Page /Parent " & pagesObj & " 0 R /MediaBox [0 0 " & PdfWriter.Num(p.Width * 72) & " " &
                                       PdfWriter.Num(p.Height * 72) & "] /Resources << /Font << /F1 " & font & " 0 R /F2 " & boldFont &
-                                      " 0 R >> >> /Contents " & contentObj & " 0 R >>")
+                                      " 0 R /F3 " & serifFont & " 0 R /F4 " & serifBoldFont & " 0 R >> >> /Contents " & contentObj & " 0 R >>")
                 kids.Add(pageObj & " 0 R")
             Next
             pdf.SetBody(pagesObj, "<< /Type /Pages /Kids [" & String.Join(" ", kids) & "] /Count " & kids.Count & " >>")

@@ -115,7 +115,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
             Return If(values.TryGetValue(name, v), v, Nothing)
         End Function
 
-        Friend ReadOnly Property FontSize As Single
+        Friend Overridable ReadOnly Property FontSize As Single
             Get
                 If Font IsNot Nothing Then Return Font.SizeInPoints
                 Dim s = StyleValue("font-size")
@@ -124,6 +124,33 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 Return 10.0F
             End Get
         End Property
+
+        Friend ReadOnly Property FontName As String
+            Get
+                ' The name asked for: Mono's Font.Name is the installed family that stands in for it.
+                If Font IsNot Nothing Then Return If(Font.OriginalFontName, Font.Name)
+                Return If(StyleValue("font-family"), "Arial")
+            End Get
+        End Property
+
+        ''' <summary>Width of text in points, estimated by kind of character (capitals widest, spaces and
+        ''' narrow marks least); Times is narrower than Arial, bold a little wider.</summary>
+        Friend Shared Function TextWidth(text As String, fontName As String, size As Single, bold As Boolean) As Single
+            Dim serif = fontName.IndexOf("Times", StringComparison.OrdinalIgnoreCase) >= 0
+            Dim em = 0.0F
+            For Each ch In If(text, "")
+                If ch = " "c OrElse "Iijlft.,:;'|!()[]/-".IndexOf(ch) >= 0 Then
+                    em += If(serif, 0.27F, 0.29F)
+                ElseIf Char.IsUpper(ch) OrElse ch = "m"c OrElse ch = "w"c OrElse ch = "%"c Then
+                    em += 0.68F
+                ElseIf Char.IsDigit(ch) Then
+                    em += If(serif, 0.5F, 0.556F)
+                Else
+                    em += If(serif, 0.45F, 0.52F)
+                End If
+            Next
+            Return em * size * If(bold, 1.08F, 1.0F)
+        End Function
 
         Friend ReadOnly Property IsBold As Boolean
             Get
@@ -158,20 +185,24 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
             Dim size = FontSize
             Dim lineHeight = size * 1.2F / 72.0F
             Dim lines As New List(Of String)
-            Dim perLine = Math.Max(1, CInt(Math.Floor(Width * 72.0F / (size * 0.5F))))
+            Dim name = FontName, bold = IsBold, room = Width * 72.0F
+            Dim fits = Function(s As String) TextWidth(s, name, size, bold) <= room
             For Each raw In OutputText().Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(ChrW(10))
-                If WrapMode = WrapMode.NoWrap OrElse Width <= 0 OrElse raw.Length <= perLine Then
+                If WrapMode = WrapMode.NoWrap OrElse Width <= 0 OrElse fits(raw) Then
                     lines.Add(raw)
                     Continue For
                 End If
                 Dim rest = raw
-                While rest.Length > perLine
+                While rest <> "" AndAlso Not fits(rest)
+                    Dim perLine = 1
+                    While fits(rest.Substring(0, perLine + 1))
+                        perLine += 1
+                    End While
                     Dim cut = perLine
                     If WrapMode <> WrapMode.CharWrap Then
-                        ' Break at the last space that fits; a single long word stays whole.
+                        ' Break at the last space that fits; a word longer than the line breaks where the line is full.
                         cut = rest.LastIndexOf(" "c, perLine)
-                        If cut <= 0 Then cut = rest.IndexOf(" "c, perLine)
-                        If cut <= 0 Then cut = rest.Length
+                        If cut <= 0 Then cut = perLine
                     End If
                     lines.Add(rest.Substring(0, cut).TrimEnd())
                     rest = rest.Substring(cut).TrimStart()
@@ -186,7 +217,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 items.Add(New PageItem() With {
                     .Text = lines(i), .X = dx + Left, .Y = dy + Top + i * lineHeight, .Width = Width,
                     .Height = If(lines.Count = 1, Math.Max(Height, lineHeight), lineHeight),
-                    .FontName = If(Font IsNot Nothing, Font.Name, "Arial"), .FontSize = size,
+                    .FontName = FontName, .FontSize = size,
                     .Bold = IsBold, .Alignment = EffectiveAlignment})
             Next
         End Sub
@@ -245,10 +276,17 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         End Function
     End Class
 
-    ''' <summary>Rich text; output is the RTF reduced to plain text.</summary>
+    ''' <summary>Rich text; output is the RTF reduced to plain text, in the RTF's first font size (\fsN).</summary>
     Public Class RichTextBox
         Inherits TextControl
         Private _rtf As String = ""
+        Private _rtfSize As Single
+
+        Friend Overrides ReadOnly Property FontSize As Single
+            Get
+                Return If(_rtfSize > 0, _rtfSize, MyBase.FontSize)
+            End Get
+        End Property
 
         Public Property AutoReplaceFields As Boolean
         Public Property SelectedText As String = ""
@@ -271,6 +309,8 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
             Set(value As String)
                 _rtf = If(value, "")
                 Text = Export.Word.RtfText.ToPlainText(_rtf)
+                Dim fs = RegularExpressions.Regex.Match(_rtf, "\\fs(\d+)")
+                _rtfSize = If(fs.Success, CInt(fs.Groups(1).Value) / 2.0F, 0)
             End Set
         End Property
     End Class

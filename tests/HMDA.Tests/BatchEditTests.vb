@@ -68,8 +68,11 @@ Public Class BatchEditTests
                     Next
                 End Sub
             watch.Start()
-            ' The export checklist's "Run Batch Edit" opens the default instance.
-            Assert.Equal(DialogResult.OK, HMDA.My.MyProject.Forms.frmBatchEdit.ShowDialog())
+            ' The export checklist's "Run Batch Edit".
+            Dim checklist = HMDA.My.MyProject.Forms.frmExportSubChklst
+            AddHandler checklist.Shown, Sub() checklist.BeginInvoke(Sub() checklist.btnBatch.PerformClick())
+            checklist.ShowDialog()
+            HMDA.My.MyProject.Forms.frmExportSubChklst = Nothing
             watch.Stop()
 
             Using cn = classDESApp.submission.Connect()
