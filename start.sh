@@ -16,6 +16,8 @@ if [ ! -f "$key/values.xml" ]; then
     printf '<values>\n<value name="State"\ntype="int">146432</value>\n</values>\n' > "$key/values.xml"
 fi
 export MONO_IOMAP=all
+# Without an input method on the display (Xvfb), keys typed into the forms are otherwise lost.
+export MONO_WINFORMS_XIM_STYLE=disabled
 cd "$here/src/bin/Debug"
 if [ -z "${DISPLAY:-}" ]; then
     exec xvfb-run -a -s "-screen 0 1280x1024x24" mono HMDA.exe "$@"

@@ -3,6 +3,17 @@ Imports COMMON
 
 Public Class frmFrontPage
     Friend LoanCount As List(Of String)
+
+    ''' <summary>
+    ''' Mono makes the window before Load runs, and a window made outside frmMain does not become
+    ''' its MDI child: it never shows, and its stale window ends the program when it closes. So the
+    ''' MDI parent is set here, before the window is made.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        Me.MdiParent = frmMain
+    End Sub
+
     ''' <summary>
     ''' When the submission has changed, autosave it on close, unless the setting is "NB". The
     ''' backup file name is built from the labels on frmMain as RID-Agency-Year, so it names

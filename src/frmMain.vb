@@ -29,6 +29,10 @@ Public Class frmMain
         ' Created first because the other forms and handlers read classDESApp.submission.
         classDESApp.submission = New classSubmission()
 
+        ' Mono gives an auto-sized MDI container an empty client area (1 x 1), so the front page
+        ' and the entry screens would not show; the designed size is kept instead.
+        Me.AutoSize = False
+
         'This sets the form size and position to accommodate for larger monitor resolution
         If Me.CreateGraphics.DpiX > 96 Then
             ' Runs only above 96 DPI (100% scaling). It enlarges the form to 1124 × 768 and moves
@@ -130,6 +134,8 @@ Public Class frmMain
             Dim versionCheckRequest As HttpWebRequest = WebRequest.Create(My.Settings.VersionURL)
             Dim versionDataStream As StreamReader = New StreamReader(versionCheckRequest.GetResponse().GetResponseStream())
             Dim strLatestVersion = versionDataStream.ReadToEnd()
+            ' closing it frees the connection: one left open per start holds up the next ones
+            versionDataStream.Close()
 
             'A little confusing, but the 10 here represents the space between the versions in the text file itself, not the direct string. 
             'The number 10 makes the code significantly more reliable than simply taking the value out the substring. We can't simply add 

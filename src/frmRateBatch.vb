@@ -17,7 +17,7 @@ Public Class frmRateBatch
     ''' <summary>
     ''' Deleted at the start of each successful run, then appended once per rejected row.
     ''' </summary>
-    Private Shared errFile As String = Application.StartupPath & "\RSCErrorLog.txt"
+    Private Shared errFile As String = Path.Combine(Application.StartupPath, "RSCErrorLog.txt")
     Private Shared errorFlag As Boolean
 
     Private Sub btnBegin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalculate.Click

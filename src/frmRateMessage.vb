@@ -2,7 +2,7 @@ Public Class frmRateMessage
 
     Private Sub frmRateMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim sPath As String = Application.StartupPath & "\RSCErrorLog.txt"
+        Dim sPath As String = IO.Path.Combine(Application.StartupPath, "RSCErrorLog.txt")
         Dim sCRLF As String = Environment.NewLine
         lblMessage.Text = "Process complete.  Errors were found in the input file. " & sCRLF & "An error log file has been created in " & sPath & sCRLF & "Click Yes to return to main screen.  Click View to see the error log file."
     End Sub

@@ -440,6 +440,7 @@ Partial Class frmTransmittal
         Me.Controls.Add(Me.grpInstitution)
         Me.Controls.Add(Me.grpParent)
         Me.Name = "frmTransmittal"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Transmittal Sheet"
         Me.Controls.SetChildIndex(Me.grpParent, 0)
         Me.Controls.SetChildIndex(Me.grpInstitution, 0)

@@ -367,7 +367,7 @@ Partial Class rptDataListing
         Me.Label21.Location = New System.Drawing.PointF(6.9!, 1.13!)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.SizeF(0.3!, 0.3!)
-        Me.Label21.Text = "Co-App Eth"
+        Me.Label21.Text = "Co- App Eth"
         '
         'Label22
         '
@@ -383,7 +383,7 @@ Partial Class rptDataListing
         Me.Label23.Location = New System.Drawing.PointF(7.5!, 1.13!)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.SizeF(0.3!, 0.3!)
-        Me.Label23.Text = "Co-App Race"
+        Me.Label23.Text = "Co- App Race"
         '
         'Label24
         '
@@ -399,7 +399,7 @@ Partial Class rptDataListing
         Me.Label25.Location = New System.Drawing.PointF(8.1!, 1.13!)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.SizeF(0.3!, 0.3!)
-        Me.Label25.Text = "Co-App Sex"
+        Me.Label25.Text = "Co- App Sex"
         '
         'Label26
         '

@@ -8,6 +8,13 @@ Namespace Global.COMMON
     ''' </summary>
     Partial Public Class classDESApp
 
+        ''' <summary>
+        ''' The folders chosen for the import/export files, the encrypted submissions and the
+        ''' backups, by the name of their default folder under the working folder ("ImportExport",
+        ''' "EncryptedSubmissions", "Autobackup"). A folder not chosen (or empty) is the default.
+        ''' </summary>
+        Friend Shared ReadOnly Folders As New Dictionary(Of String, String)
+
         Private Shared ReadOnly Property OptionsFile As String
             Get
                 Return Path.Combine(Application.StartupPath, "options.cfg")
@@ -36,18 +43,23 @@ Namespace Global.COMMON
                         blnDispLocNames = (value = "True")
                     Case "AutoBack"
                         strAutoBack = value
+                    Case "ImportExportFolder", "EncryptedSubmissionsFolder", "AutobackupFolder"
+                        Folders(key.Substring(0, key.Length - "Folder".Length)) = value
                 End Select
             Next
         End Sub
 
-        ''' <summary>Writes the shared option fields to the options file.</summary>
+        ''' <summary>Writes the shared option fields and the chosen folders to the options file.</summary>
         Friend Shared Sub SaveOptions()
-            Dim lines As String() = {
+            Dim lines As New List(Of String) From {
                 "Branch=" & blnBranch.ToString,
                 "BranchPrefix=" & strBranchPrefix,
                 "AutoTab=" & blnAutoTab.ToString,
                 "DispLocNames=" & blnDispLocNames.ToString,
                 "AutoBack=" & strAutoBack}
+            For Each folder As KeyValuePair(Of String, String) In Folders
+                lines.Add(folder.Key & "Folder=" & folder.Value)
+            Next
             File.WriteAllLines(OptionsFile, lines)
         End Sub
 

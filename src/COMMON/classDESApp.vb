@@ -67,6 +67,8 @@ Namespace Global.COMMON
 
         Private Shared Function Folder(ByVal name As String) As String
             Dim dir As String = Path.Combine(Environment.CurrentDirectory, name)
+            ' one chosen in the configuration options (classDESApp.Options) comes first
+            If Folders.ContainsKey(name) AndAlso Folders(name) <> "" Then dir = Folders(name).TrimEnd(Path.DirectorySeparatorChar)
             Directory.CreateDirectory(dir)
             Return dir & Path.DirectorySeparatorChar
         End Function

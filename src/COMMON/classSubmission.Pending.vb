@@ -8,11 +8,6 @@ Namespace Global.COMMON
         ''' <summary>The legacy LAR record RepairDataBase works on (classBackupMaintenance).</summary>
         Public mclsCurrentLAR As New classLAR
 
-        ''' <summary>Saves the edited transmittal sheet (issue 4).</summary>
-        Public Sub SaveCurrentTS()
-            Throw New NotImplementedException("issue 4")
-        End Sub
-
         ''' <summary>Runs the edit checks on mclsCurrentLAR with these settings (issue 11).</summary>
         Public Shared Sub Repair_LAR(ByVal errProcess As errorProcess)
             Throw New NotImplementedException("issue 11")

@@ -29,10 +29,18 @@ Namespace Global.COMMON
             Me.chkBranch = New System.Windows.Forms.CheckBox()
             Me.lblBranchPrefix = New System.Windows.Forms.Label()
             Me.txtBranchPrefix = New System.Windows.Forms.TextBox()
+            Me.tpFolders = New System.Windows.Forms.TabPage()
+            Me.lblImExDir = New System.Windows.Forms.Label()
+            Me.txtImExDir = New System.Windows.Forms.TextBox()
+            Me.lblEncSubDir = New System.Windows.Forms.Label()
+            Me.txtEncSubDir = New System.Windows.Forms.TextBox()
+            Me.lblAutobackDir = New System.Windows.Forms.Label()
+            Me.txtAutobackDir = New System.Windows.Forms.TextBox()
             Me.btnOK = New System.Windows.Forms.Button()
             Me.btnCancel = New System.Windows.Forms.Button()
             Me.btnApply = New System.Windows.Forms.Button()
             Me.tcOptions.SuspendLayout()
+            Me.tpFolders.SuspendLayout()
             Me.tpGeneral.SuspendLayout()
             Me.grpDataEntry.SuspendLayout()
             Me.grpBackup.SuspendLayout()
@@ -42,6 +50,7 @@ Namespace Global.COMMON
             'tcOptions
             '
             Me.tcOptions.Controls.Add(Me.tpGeneral)
+            Me.tcOptions.Controls.Add(Me.tpFolders)
             Me.tcOptions.Location = New System.Drawing.Point(12, 12)
             Me.tcOptions.Name = "tcOptions"
             Me.tcOptions.SelectedIndex = 0
@@ -152,6 +161,70 @@ Namespace Global.COMMON
             Me.txtBranchPrefix.Size = New System.Drawing.Size(50, 20)
             Me.txtBranchPrefix.TabIndex = 2
             '
+            'tpFolders
+            '
+            Me.tpFolders.Controls.Add(Me.lblImExDir)
+            Me.tpFolders.Controls.Add(Me.txtImExDir)
+            Me.tpFolders.Controls.Add(Me.lblEncSubDir)
+            Me.tpFolders.Controls.Add(Me.txtEncSubDir)
+            Me.tpFolders.Controls.Add(Me.lblAutobackDir)
+            Me.tpFolders.Controls.Add(Me.txtAutobackDir)
+            Me.tpFolders.Location = New System.Drawing.Point(4, 22)
+            Me.tpFolders.Name = "tpFolders"
+            Me.tpFolders.Padding = New System.Windows.Forms.Padding(3)
+            Me.tpFolders.Size = New System.Drawing.Size(539, 246)
+            Me.tpFolders.TabIndex = 1
+            Me.tpFolders.Text = "Folders"
+            Me.tpFolders.UseVisualStyleBackColor = True
+            '
+            'lblImExDir
+            '
+            Me.lblImExDir.AutoSize = True
+            Me.lblImExDir.Location = New System.Drawing.Point(16, 15)
+            Me.lblImExDir.Name = "lblImExDir"
+            Me.lblImExDir.Size = New System.Drawing.Size(120, 13)
+            Me.lblImExDir.TabIndex = 0
+            Me.lblImExDir.Text = "Import and export files:"
+            '
+            'txtImExDir
+            '
+            Me.txtImExDir.Location = New System.Drawing.Point(19, 33)
+            Me.txtImExDir.Name = "txtImExDir"
+            Me.txtImExDir.Size = New System.Drawing.Size(500, 20)
+            Me.txtImExDir.TabIndex = 1
+            '
+            'lblEncSubDir
+            '
+            Me.lblEncSubDir.AutoSize = True
+            Me.lblEncSubDir.Location = New System.Drawing.Point(16, 68)
+            Me.lblEncSubDir.Name = "lblEncSubDir"
+            Me.lblEncSubDir.Size = New System.Drawing.Size(130, 13)
+            Me.lblEncSubDir.TabIndex = 2
+            Me.lblEncSubDir.Text = "Encrypted submissions:"
+            '
+            'txtEncSubDir
+            '
+            Me.txtEncSubDir.Location = New System.Drawing.Point(19, 86)
+            Me.txtEncSubDir.Name = "txtEncSubDir"
+            Me.txtEncSubDir.Size = New System.Drawing.Size(500, 20)
+            Me.txtEncSubDir.TabIndex = 3
+            '
+            'lblAutobackDir
+            '
+            Me.lblAutobackDir.AutoSize = True
+            Me.lblAutobackDir.Location = New System.Drawing.Point(16, 121)
+            Me.lblAutobackDir.Name = "lblAutobackDir"
+            Me.lblAutobackDir.Size = New System.Drawing.Size(80, 13)
+            Me.lblAutobackDir.TabIndex = 4
+            Me.lblAutobackDir.Text = "Backups:"
+            '
+            'txtAutobackDir
+            '
+            Me.txtAutobackDir.Location = New System.Drawing.Point(19, 139)
+            Me.txtAutobackDir.Name = "txtAutobackDir"
+            Me.txtAutobackDir.Size = New System.Drawing.Size(500, 20)
+            Me.txtAutobackDir.TabIndex = 5
+            '
             'btnOK
             '
             Me.btnOK.Location = New System.Drawing.Point(322, 296)
@@ -184,7 +257,7 @@ Namespace Global.COMMON
             '
             Me.AcceptButton = Me.btnOK
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-            Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+            Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
             Me.CancelButton = Me.btnCancel
             Me.ClientSize = New System.Drawing.Size(571, 331)
             Me.Controls.Add(Me.tcOptions)
@@ -199,6 +272,8 @@ Namespace Global.COMMON
             Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
             Me.Text = "Configuration Options"
             Me.tcOptions.ResumeLayout(False)
+            Me.tpFolders.ResumeLayout(False)
+            Me.tpFolders.PerformLayout()
             Me.tpGeneral.ResumeLayout(False)
             Me.grpDataEntry.ResumeLayout(False)
             Me.grpDataEntry.PerformLayout()
@@ -221,6 +296,13 @@ Namespace Global.COMMON
         Friend WithEvents chkBranch As System.Windows.Forms.CheckBox
         Friend WithEvents lblBranchPrefix As System.Windows.Forms.Label
         Friend WithEvents txtBranchPrefix As System.Windows.Forms.TextBox
+        Friend WithEvents tpFolders As System.Windows.Forms.TabPage
+        Friend WithEvents lblImExDir As System.Windows.Forms.Label
+        Friend WithEvents txtImExDir As System.Windows.Forms.TextBox
+        Friend WithEvents lblEncSubDir As System.Windows.Forms.Label
+        Friend WithEvents txtEncSubDir As System.Windows.Forms.TextBox
+        Friend WithEvents lblAutobackDir As System.Windows.Forms.Label
+        Friend WithEvents txtAutobackDir As System.Windows.Forms.TextBox
         Friend WithEvents btnOK As System.Windows.Forms.Button
         Friend WithEvents btnCancel As System.Windows.Forms.Button
         Friend WithEvents btnApply As System.Windows.Forms.Button

@@ -2,7 +2,8 @@ Namespace Global.COMMON
 
     ''' <summary>
     ''' The configuration options: branch mode and its loan number prefix, auto-tab, location
-    ''' names and the automatic backup. OK and Apply store them in classDESApp and in the options
+    ''' names, the automatic backup and the folders of the import/export files, the encrypted
+    ''' submissions and the backups. OK and Apply store them in classDESApp and in the options
     ''' file; the program's subclass adds its own options on tpGeneral.
     ''' </summary>
     Partial Public Class frmConfigOptions
@@ -22,6 +23,9 @@ Namespace Global.COMMON
             chkAutoTab.Checked = classDESApp.blnAutoTab
             chkDispLocNames.Checked = classDESApp.blnDispLocNames
             chkAutoBackup.Checked = (classDESApp.strAutoBack <> "NB")
+            txtImExDir.Text = classDESApp.strImExDir.TrimEnd(IO.Path.DirectorySeparatorChar)
+            txtEncSubDir.Text = classDESApp.strEncSubDir.TrimEnd(IO.Path.DirectorySeparatorChar)
+            txtAutobackDir.Text = classDESApp.strAutobackDir.TrimEnd(IO.Path.DirectorySeparatorChar)
             frmChanged = False
         End Sub
 
@@ -30,7 +34,8 @@ Namespace Global.COMMON
             frmChanged = True
         End Sub
 
-        Private Sub txtBranchPrefix_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtBranchPrefix.TextChanged
+        Private Sub txtBranchPrefix_TextChanged(ByVal sender As Object, ByVal e As EventArgs) _
+                Handles txtBranchPrefix.TextChanged, txtImExDir.TextChanged, txtEncSubDir.TextChanged, txtAutobackDir.TextChanged
             frmChanged = True
         End Sub
 
@@ -55,6 +60,9 @@ Namespace Global.COMMON
             classDESApp.blnAutoTab = chkAutoTab.Checked
             classDESApp.blnDispLocNames = chkDispLocNames.Checked
             classDESApp.strAutoBack = If(chkAutoBackup.Checked, "AB", "NB")
+            classDESApp.Folders("ImportExport") = txtImExDir.Text.Trim
+            classDESApp.Folders("EncryptedSubmissions") = txtEncSubDir.Text.Trim
+            classDESApp.Folders("Autobackup") = txtAutobackDir.Text.Trim
             Try
                 classDESApp.SaveOptions()
             Catch ex As Exception

@@ -191,9 +191,18 @@ Namespace GrapeCity.ActiveReports
             Next
             section.RaiseFormat()
             If Not section.Visible Then Return Nothing
+            ' A TextBox or RichTextBox that grows past its height pushes the controls below it down.
             Dim items As New List(Of PageItem)
-            For Each c In section.Controls
-                If c.Visible Then c.Layout(items, _report.PageSettings.Margins.Left, 0)
+            Dim pushes As New List(Of KeyValuePair(Of Single, Single))     ' (bottom as designed, growth)
+            For Each c In section.Controls.OrderBy(Function(x) x.Top)
+                If Not c.Visible Then Continue For
+                Dim shift = pushes.Where(Function(p) p.Key <= c.Top + 0.001F).Sum(Function(p) p.Value)
+                Dim first = items.Count
+                c.Layout(items, _report.PageSettings.Margins.Left, shift)
+                If (TypeOf c Is TextBox OrElse TypeOf c Is RichTextBox) AndAlso items.Count > first + 1 Then
+                    Dim growth = items(items.Count - 1).Y + items(items.Count - 1).Height - shift - (c.Top + c.Height)
+                    If growth > 0.001F Then pushes.Add(New KeyValuePair(Of Single, Single)(c.Top + c.Height, growth))
+                End If
             Next
             Return items
         End Function

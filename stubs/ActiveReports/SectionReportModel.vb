@@ -213,10 +213,17 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 Dim fit = Math.Max(1, CInt(Math.Floor(Height / lineHeight + 0.01)))
                 If lines.Count > fit Then lines.RemoveRange(fit, lines.Count - fit)
             End If
+            ' Style "vertical-align: bottom" or "middle" moves the text down within the box.
+            Dim spare = Math.Max(0, Height - lines.Count * lineHeight)
+            Select Case If(StyleValue("vertical-align"), "").ToLowerInvariant()
+                Case "bottom"
+                Case "middle" : spare /= 2
+                Case Else : spare = 0
+            End Select
             For i = 0 To lines.Count - 1
                 items.Add(New PageItem() With {
-                    .Text = lines(i), .X = dx + Left, .Y = dy + Top + i * lineHeight, .Width = Width,
-                    .Height = If(lines.Count = 1, Math.Max(Height, lineHeight), lineHeight),
+                    .Text = lines(i), .X = dx + Left, .Y = dy + Top + spare + i * lineHeight, .Width = Width,
+                    .Height = If(lines.Count = 1, Math.Max(Height - spare, lineHeight), lineHeight),
                     .FontName = FontName, .FontSize = size,
                     .Bold = IsBold, .Alignment = EffectiveAlignment})
             Next

@@ -33,13 +33,16 @@ Public Class RateSpreadTests
     Private Shared Sub Run(ByVal start As Action, ByVal answer As Action(Of Form), ByVal finished As Func(Of Boolean))
         Dim kick As New Timer With {.Interval = 100}
         Dim watch As New Timer With {.Interval = 200}
+        Dim begun As Boolean = False
         AddHandler kick.Tick,
             Sub()
                 kick.Stop()
+                begun = True
                 start()
             End Sub
         AddHandler watch.Tick,
             Sub()
+                If Not begun Then Return
                 If finished() Then
                     watch.Stop()
                     Application.ExitThread()
@@ -57,21 +60,22 @@ Public Class RateSpreadTests
     ''' <summary>Utilities > import rate tables with two files; the captions of the message boxes shown.</summary>
     Private Shared Function ImportWithForm(ByVal fixedCsv As String, ByVal adjCsv As String) As List(Of String)
         Dim captions As New List(Of String)
+        Dim importForm = Forms.frmRateImport
         Run(Sub()
-                Forms.frmRateImport.Show()
-                Forms.frmRateImport.txtFixedFilename.Text = fixedCsv
-                Forms.frmRateImport.txtAdjustableFilename.Text = adjCsv
-                Forms.frmRateImport.btnBegin.PerformClick()
+                importForm.Show()
+                importForm.txtFixedFilename.Text = fixedCsv
+                importForm.txtAdjustableFilename.Text = adjCsv
+                importForm.btnBegin.PerformClick()
             End Sub,
             Sub(open)
-                If TypeOf open IsNot frmRateImport Then
+                If open.Modal Then
                     captions.Add(open.Text)
                     open.Close()
-                ElseIf Application.OpenForms.Count = 1 Then
+                ElseIf open Is importForm AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal) Then
                     open.Close()
                 End If
             End Sub,
-            Function() Application.OpenForms.Count = 0)
+            Function() importForm.IsDisposed)
         Return captions
     End Function
 
@@ -120,7 +124,7 @@ Public Class RateSpreadTests
             Assert.True(classRateSpread.Import("fixed.csv", "adjustable.csv"))
             Dim day = ThisWeek.ToString("yyyy-MM-dd")
             IO.File.WriteAllLines("input.csv", {"A1,1," & day & ",5.00,30,1", "A2,3," & day & ",5.00,30,1"})
-            Dim errorLog = Application.StartupPath & "\RSCErrorLog.txt"
+            Dim errorLog = IO.Path.Combine(Application.StartupPath, "RSCErrorLog.txt")
 
             Dim batch As New frmRateBatch
             Run(Sub()
@@ -157,7 +161,8 @@ Public Class RateSpreadTests
 
             Dim managerClosed, loanOpened As Boolean
             Dim spread As String = Nothing
-            Run(Sub() Forms.frmMain.Show(),
+            Dim main = Forms.frmMain
+            Run(Sub() main.Show(),
                 Sub(open)
                     If TypeOf open Is frmRateQuick Then
                         Dim quick = DirectCast(open, frmRateQuick)
@@ -169,12 +174,12 @@ Public Class RateSpreadTests
                     ElseIf TypeOf open Is frmSubmissionManager Then
                         open.Close()
                         managerClosed = True
-                    ElseIf open IsNot Forms.frmMain AndAlso TypeOf open IsNot frmLoan Then
+                    ElseIf open IsNot main AndAlso TypeOf open IsNot frmLoan Then
                         open.Close()
                     ElseIf managerClosed AndAlso Not loanOpened Then
                         loanOpened = True
                         ' Posted, so the calculator's modal loop runs outside this tick.
-                        Forms.frmMain.BeginInvoke(New MethodInvoker(
+                        main.BeginInvoke(New MethodInvoker(
                             Sub()
                                 COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.add
                                 Forms.frmLoan.Show()
@@ -185,11 +190,11 @@ Public Class RateSpreadTests
                                 Forms.frmLoan.btnRateSpread.PerformClick()
                                 spread = Forms.frmLoan.txtRateSpread.Text
                                 Forms.frmLoan.Close()
-                                Forms.frmMain.Close()
+                                main.Close()
                             End Sub))
                     End If
                 End Sub,
-                Function() spread IsNot Nothing AndAlso Application.OpenForms.Count = 0)
+                Function() main.IsDisposed)
 
             Assert.Equal("01.70", spread)
         End Using
@@ -223,19 +228,20 @@ Public Class RateSpreadTests
                 For Each url In urls
                     settings(url.Key) = url.Value.Replace("127.0.0.1:8765", "127.0.0.1:" & port)
                 Next
-                Run(Sub() Forms.frmMain.Show(),
+                Dim main = Forms.frmMain
+                Run(Sub() main.Show(),
                     Sub(open)
                         If TypeOf open Is frmSubmissionManager Then
                             open.Close()
                             managerClosed = True
-                        ElseIf open Is Forms.frmMain Then
-                            If managerClosed Then Forms.frmMain.Close()
+                        ElseIf open Is main Then
+                            If managerClosed Then main.Close()
                         Else
                             captions.Add(open.Text)
                             open.Close()
                         End If
                     End Sub,
-                    Function() managerClosed AndAlso Application.OpenForms.Count = 0)
+                    Function() main.IsDisposed)
             Finally
                 For Each url In urls
                     settings(url.Key) = url.Value

@@ -45,7 +45,11 @@ Public Class ReportTests
                 End If
             End Sub
         watch.Start()
-        Application.Run(form)
+        Try
+            Application.Run(form)
+        Finally
+            watch.Dispose()
+        End Try
     End Sub
 
     ''' <summary>The text of the PDF files written so far into that folder, oldest first (pdftotext -layout).</summary>
@@ -245,7 +249,8 @@ Public Class ReportTests
                 End Sub
             watch.Start()
             form.tbsiPrint.PerformClick()
-            watch.Stop()
+            watch.Dispose()
+            Application.DoEvents()      ' the screen's pending paints, before it is gone
             form.Close()
             HMDA.My.MyProject.Forms.frmMain = Nothing
 
