@@ -75,7 +75,11 @@ Public Class classImportHMDA
             backupFile = targetFile & ".bak"
             File.Copy(targetFile, backupFile, True)
         End If
-        If created OrElse style = ImportStyle.Overwrite Then CreateSubmission(ts, targetFile)
+        If created OrElse style = ImportStyle.Overwrite Then
+            ts.status = CStr(CInt(Utilities.rowStatus.Incomplete))
+            File.Delete(targetFile)
+            classSubmission.CreateSubmission(ts)
+        End If
 
         current.Load(name)
         If current.Transmittal Is Nothing Then
@@ -96,9 +100,6 @@ Public Class classImportHMDA
         auditLines.Rows.Add("Imported into submission: " & Path.GetFileNameWithoutExtension(classDESApp.submission.Filename))
 
         Dim lines As String() = File.ReadAllLines(filePath)
-        Dim columns As String() = Enumerable.Range(0, classSubmission.LarColumns.GetLength(0)).Select(Function(i) classSubmission.LarColumns(i, 0)).ToArray()
-        Dim insertSql As String = "Insert into LAR (" & String.Join(", ", columns) & ") values (" & String.Join(", ", columns.Select(Function(c) "?")) & ")"
-        Dim updateSql As String = "Update LAR set " & String.Join(", ", columns.Skip(1).Select(Function(c) c & " = ?")) & " where LoanNumber = ?"
         Dim percent As Integer = 0
         Try
             Using cn As SqlCeConnection = classDESApp.submission.Connect()
@@ -135,14 +136,10 @@ Public Class classImportHMDA
                         End If
 
                         If action <> "ignored" Then
-                            ' Imported loans are incomplete until their next edit check.
-                            loan.status = CStr(CInt(Utilities.rowStatus.Incomplete))
-                            Dim save As New SqlCeCommand(If(action = "added", insertSql, updateSql), cn)
-                            For c As Integer = If(action = "added", 0, 1) To columns.Length - 1
-                                save.Parameters.AddWithValue(columns(c), GetType(classLoan).GetField(classSubmission.LarColumns(c, 1)).GetValue(loan))
-                            Next
-                            If action = "replaced" Then save.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
-                            save.ExecuteNonQuery()
+                            ' Stored as the loan screen stores a loan: incomplete until its next edit check.
+                            classDESApp.submission.CurrentLAR = loan
+                            classDESApp.submission.CurrentLARNumber = If(action = "added", "", loan.loanNumber)
+                            classDESApp.submission.SaveCurrentLAR()
                         End If
                         Select Case action
                             Case "added" : manageNumAdded += 1
@@ -190,23 +187,6 @@ Public Class classImportHMDA
         manageSemlock.Wait()
         Return manageDrDuplicate
     End Function
-
-    ''' <summary>Makes target a new submission database (a copy of the template) holding the transmittal ts.</summary>
-    Private Shared Sub CreateSubmission(ByVal ts As classTransmittal, ByVal target As String)
-        File.Copy(Path.Combine(classDESApp.DataDir, "template.sdf"), target, True)
-        ts.status = CStr(CInt(Utilities.rowStatus.Incomplete))
-        Using cn As New SqlCeConnection("Data Source=" & target & ";Max Database Size = 4000;")
-            cn.Open()
-            Dim columns As New List(Of String)
-            Dim cmd As New SqlCeCommand("", cn)
-            For i As Integer = 0 To classSubmission.TransmittalColumns.GetUpperBound(0)
-                columns.Add(classSubmission.TransmittalColumns(i, 0))
-                cmd.Parameters.AddWithValue(columns(i), GetType(classTransmittal).GetField(classSubmission.TransmittalColumns(i, 1)).GetValue(ts))
-            Next
-            cmd.CommandText = "Insert into Transmittal (" & String.Join(", ", columns) & ") values (" & String.Join(", ", columns.Select(Function(c) "?")) & ")"
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
 
     ''' <summary>Undoes the import: the target database as it was before (or gone, when the import created it) and the submission open before.</summary>
     Private Shared Sub Restore()
