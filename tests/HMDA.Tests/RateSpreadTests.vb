@@ -54,7 +54,11 @@ Public Class RateSpreadTests
             End Sub
         kick.Start()
         watch.Start()
-        Application.Run()
+        ' A quit left over from an earlier loop ends Run at once: run again until finished.
+        Do
+            Application.Run()
+        Loop Until begun AndAlso finished()
+        watch.Dispose()
     End Sub
 
     ''' <summary>Utilities > import rate tables with two files; the captions of the message boxes shown.</summary>
