@@ -66,8 +66,12 @@ Namespace Global.COMMON
 
         ''' <summary>Moves the bar to lngProcessed; True when the user has closed the window.</summary>
         Public Function fctUpdateProgress(ByVal lngProcessed As Long) As Boolean
-            If mProgress Is Nothing Then Return False
-            If mProgress.IsDisposed Then Return True
+            If mProgress Is Nothing Then
+                Return False
+            End If
+            If mProgress.IsDisposed Then
+                Return True
+            End If
             If mBar.Style <> ProgressBarStyle.Marquee Then mBar.Value = CInt(Math.Min(lngProcessed, mBar.Maximum))
             Application.DoEvents()
             Return mProgress.IsDisposed

@@ -136,16 +136,30 @@ Namespace Global.COMMON
         End Function
 
         Private Shared Function Blank(ByVal ParamArray values() As String) As Boolean
-            Return values.Any(Function(v) v.Trim = "")
+            For Each value As String In values
+                If value.Trim = "" Then
+                    Return True
+                End If
+            Next
+            Return False
         End Function
 
         ' The codes found of one type (S or V), separated by single spaces.
         Private Shared Function Join(ByVal found As List(Of String), ByVal type As String) As String
-            Return String.Join(" ", found.Where(Function(c) c.StartsWith(type)))
+            Dim lstCodes As New List(Of String)
+            For Each strCode As String In found
+                If strCode.StartsWith(type) Then
+                    lstCodes.Add(strCode)
+                End If
+            Next
+            Return String.Join(" ", lstCodes)
         End Function
 
         Private Shared Function Status(ByVal found As List(Of String)) As String
-            Return CStr(CInt(If(found.Count > 0, Utilities.rowStatus.Error, Utilities.rowStatus.Complete)))
+            If found.Count > 0 Then
+                Return CStr(CInt(Utilities.rowStatus.Error))
+            End If
+            Return CStr(CInt(Utilities.rowStatus.Complete))
         End Function
 
     End Class

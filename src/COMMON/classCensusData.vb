@@ -89,7 +89,9 @@ Namespace Global.COMMON
 
         ''' <summary>A column value as text ("" for NULL).</summary>
         Friend Shared Function AsText(ByVal value As Object) As String
-            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            If value Is Nothing OrElse IsDBNull(value) Then
+                Return ""
+            End If
             Return CStr(value).Trim
         End Function
 

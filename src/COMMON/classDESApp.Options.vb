@@ -29,7 +29,9 @@ Namespace Global.COMMON
             If Not File.Exists(OptionsFile) Then Exit Sub
             For Each line As String In File.ReadAllLines(OptionsFile)
                 Dim i As Integer = line.IndexOf("="c)
-                If i < 1 Then Continue For
+                If i < 1 Then
+                    Continue For
+                End If
                 Dim key As String = line.Substring(0, i).Trim
                 Dim value As String = line.Substring(i + 1).Trim
                 Select Case key
@@ -51,12 +53,12 @@ Namespace Global.COMMON
 
         ''' <summary>Writes the shared option fields and the chosen folders to the options file.</summary>
         Friend Shared Sub SaveOptions()
-            Dim lines As New List(Of String) From {
-                "Branch=" & blnBranch.ToString,
-                "BranchPrefix=" & strBranchPrefix,
-                "AutoTab=" & blnAutoTab.ToString,
-                "DispLocNames=" & blnDispLocNames.ToString,
-                "AutoBack=" & strAutoBack}
+            Dim lines As New List(Of String)
+            lines.Add("Branch=" & blnBranch.ToString)
+            lines.Add("BranchPrefix=" & strBranchPrefix)
+            lines.Add("AutoTab=" & blnAutoTab.ToString)
+            lines.Add("DispLocNames=" & blnDispLocNames.ToString)
+            lines.Add("AutoBack=" & strAutoBack)
             For Each folder As KeyValuePair(Of String, String) In Folders
                 lines.Add(folder.Key & "Folder=" & folder.Value)
             Next

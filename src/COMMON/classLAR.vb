@@ -58,7 +58,9 @@ Namespace Global.COMMON
 
         Private Shared Function Column(ByVal reader As SqlCeDataReader, ByVal name As String) As String
             Dim value As Object = reader(name)
-            If IsDBNull(value) Then Return ""
+            If IsDBNull(value) Then
+                Return ""
+            End If
             Return CStr(value)
         End Function
 

@@ -22,9 +22,15 @@ Namespace Global.COMMON
                 LogError("Backup of " & subName & " failed - " & ex.Message)
                 Return BackupReturn.DirectoryNotFound
             End Try
-            If Not Directory.Exists(dir) Then Return BackupReturn.DirectoryNotFound
+            If Not Directory.Exists(dir) Then
+                Return BackupReturn.DirectoryNotFound
+            End If
             Try
-                Dim backup As String = subName & "-" & Date.Now.ToString("yyyyMMddHHmmss") & If(auto, ".abk", ".mbk")
+                Dim strExtension As String = ".mbk"
+                If auto Then
+                    strExtension = ".abk"
+                End If
+                Dim backup As String = subName & "-" & Date.Now.ToString("yyyyMMddHHmmss") & strExtension
                 File.Copy(Path.Combine(classDESApp.DataDir, subName & ".sdf"), Path.Combine(dir, backup), True)
                 Return BackupReturn.BackupSuccess
             Catch ex As Exception

@@ -20,7 +20,9 @@ Namespace Global.COMMON
                         cmd.Parameters.AddWithValue("p", value)
                     Next
                     cmd.ExecuteNonQuery()
-                    If Not Progress(worker, 1) Then Return False
+                    If Not Progress(worker, 1) Then
+                        Return False
+                    End If
 
                     Dim loans As New List(Of classLoan)
                     Dim reader As SqlCeDataReader = New SqlCeCommand("Select * from LAR order by EntryOrder", cn).ExecuteReader()
@@ -30,12 +32,16 @@ Namespace Global.COMMON
                         loans.Add(loan)
                     End While
                     reader.Close()
-                    If Not Progress(worker, 2) Then Return False
+                    If Not Progress(worker, 2) Then
+                        Return False
+                    End If
 
                     For Each loan As classLoan In loans
                         Edits.CheckLoan(loan, mTransmittal)
                     Next
-                    If Not Progress(worker, 3) Then Return False
+                    If Not Progress(worker, 3) Then
+                        Return False
+                    End If
 
                     ' TempLar holds the validity codes as classBatchEdit writes them: "Vxxx, ".
                     Dim clear As New SqlCeCommand("Delete from TempLar", cn)
@@ -43,24 +49,40 @@ Namespace Global.COMMON
                     For Each loan As classLoan In loans
                         cmd = New SqlCeCommand("Insert into TempLar (LoanNumber, ValidityEditCodes) values (?, ?)", cn)
                         cmd.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
-                        cmd.Parameters.AddWithValue("ValidityEditCodes", If(loan.validityEdits = "", "", loan.validityEdits.Replace(" ", ", ") & ", "))
+                        Dim strCodes As String = ""
+                        If loan.validityEdits <> "" Then
+                            strCodes = loan.validityEdits.Replace(" ", ", ") & ", "
+                        End If
+                        cmd.Parameters.AddWithValue("ValidityEditCodes", strCodes)
                         cmd.ExecuteNonQuery()
                     Next
-                    If Not Progress(worker, 4) Then Return False
+                    If Not Progress(worker, 4) Then
+                        Return False
+                    End If
 
                     For Each loan As classLoan In loans
                         Global.HMDA.classBatchEdit.CheckCensusData(loan.msa, loan.state, loan.county, loan.tract, mTransmittal.year, cn, loan.loanNumber)
-                        If worker.CancellationPending Then Return False
+                        If worker.CancellationPending Then
+                            Return False
+                        End If
                     Next
-                    If Not Progress(worker, 5) Then Return False
+                    If Not Progress(worker, 5) Then
+                        Return False
+                    End If
 
                     For Each loan As classLoan In loans
                         cmd = New SqlCeCommand("Select ValidityEditCodes from TempLar where LoanNumber = ?", cn)
                         cmd.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
                         loan.validityEdits = String.Join(" ", CStr(cmd.ExecuteScalar()).Split({","c, " "c}, StringSplitOptions.RemoveEmptyEntries))
-                        loan.status = If(loan.syntaxEdits <> "" Or loan.validityEdits <> "", "1", "2")
+                        If loan.syntaxEdits <> "" Or loan.validityEdits <> "" Then
+                            loan.status = "1"
+                        Else
+                            loan.status = "2"
+                        End If
                     Next
-                    If Not Progress(worker, 6) Then Return False
+                    If Not Progress(worker, 6) Then
+                        Return False
+                    End If
 
                     For Each loan As classLoan In loans
                         cmd = New SqlCeCommand("Update LAR set SyntaxEditCodes = ?, QualityEditCodes = ?, ValidityEditCodes = ?, LocalEditCodes = ?, Status = ? where LoanNumber = ?", cn)
@@ -69,7 +91,9 @@ Namespace Global.COMMON
                         Next
                         cmd.ExecuteNonQuery()
                     Next
-                    If Not Progress(worker, 7) Then Return False
+                    If Not Progress(worker, 7) Then
+                        Return False
+                    End If
 
                     clear.ExecuteNonQuery()
                     Return Progress(worker, 8)

@@ -21,17 +21,23 @@ Namespace Global.COMMON
                 If CurrentLAR.loanNumber <> CurrentLARNumber Then
                     Dim taken As New SqlCeCommand("Select Count(*) from LAR where LoanNumber = ?", cn)
                     taken.Parameters.AddWithValue("LoanNumber", CurrentLAR.loanNumber)
-                    If Convert.ToInt32(taken.ExecuteScalar()) > 0 Then Return False
+                    If Convert.ToInt32(taken.ExecuteScalar()) > 0 Then
+                        Return False
+                    End If
                 End If
                 Dim names As New List(Of String)
+                Dim lstMarks As New List(Of String)
+                Dim lstSets As New List(Of String)
                 For i As Integer = 0 To LarColumns.GetUpperBound(0)
                     names.Add(LarColumns(i, 0))
+                    lstMarks.Add("?")
+                    lstSets.Add(LarColumns(i, 0) & " = ?")
                 Next
                 Dim sql As String
                 If CurrentLARNumber = "" Then
-                    sql = "Insert into LAR (" & String.Join(", ", names) & ") values (" & String.Join(", ", names.Select(Function(n) "?")) & ")"
+                    sql = "Insert into LAR (" & String.Join(", ", names) & ") values (" & String.Join(", ", lstMarks) & ")"
                 Else
-                    sql = "Update LAR set " & String.Join(", ", names.Select(Function(n) n & " = ?")) & " where LoanNumber = ?"
+                    sql = "Update LAR set " & String.Join(", ", lstSets) & " where LoanNumber = ?"
                 End If
                 Dim cmd As New SqlCeCommand(sql, cn)
                 For i As Integer = 0 To LarColumns.GetUpperBound(0)

@@ -32,13 +32,15 @@ Namespace Global.COMMON
                 Dim cmd As New SqlCeCommand("Delete from Transmittal", cn)
                 cmd.ExecuteNonQuery()
                 Dim columns As New List(Of String)
+                Dim lstMarks As New List(Of String)
                 cmd = New SqlCeCommand("", cn)
                 For i As Integer = 0 To TransmittalColumns.GetUpperBound(0)
                     columns.Add(TransmittalColumns(i, 0))
+                    lstMarks.Add("?")
                     cmd.Parameters.AddWithValue(TransmittalColumns(i, 0), GetType(classTransmittal).GetField(TransmittalColumns(i, 1)).GetValue(ts))
                 Next
                 cmd.CommandText = "Insert into Transmittal (" & String.Join(", ", columns) & ") values (" & _
-                    String.Join(", ", Enumerable.Repeat("?", columns.Count)) & ")"
+                    String.Join(", ", lstMarks) & ")"
                 cmd.ExecuteNonQuery()
             End Using
         End Sub

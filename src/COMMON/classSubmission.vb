@@ -97,12 +97,16 @@ Namespace Global.COMMON
             UnloadSubmission()
             Try
                 Dim file As String = Path.Combine(classDESApp.DataDir, name & ".sdf")
-                If Not IO.File.Exists(file) Then Throw New FileNotFoundException("No database " & file)
+                If Not IO.File.Exists(file) Then
+                    Throw New FileNotFoundException("No database " & file)
+                End If
                 mFilename = file
                 Using cn As SqlCeConnection = Connect()
                     Dim cmd As New SqlCeCommand("Select * from Transmittal", cn)
                     Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-                    If Not reader.Read() Then Throw New InvalidDataException("No transmittal sheet in " & name)
+                    If Not reader.Read() Then
+                        Throw New InvalidDataException("No transmittal sheet in " & name)
+                    End If
                     Dim ts As New classTransmittal
                     Fill(ts, TransmittalColumns, reader)
                     reader.Close()
@@ -135,13 +139,18 @@ Namespace Global.COMMON
 
         Private Function LoanNumbers(ByVal filter As String) As List(Of String)
             Dim list As New List(Of String)
-            If mTransmittal Is Nothing Then Return list
+            If mTransmittal Is Nothing Then
+                Return list
+            End If
             Dim sql As String = "Select LoanNumber from LAR"
             If filter <> "" Then sql &= " where " & filter
             Select Case sortOrder
-                Case enumLoanSortOrder.LoanNumberOrder : sql &= " order by LoanNumber"
-                Case enumLoanSortOrder.ActionTakenDate : sql &= " order by ActionDate, EntryOrder"
-                Case Else : sql &= " order by EntryOrder"
+                Case enumLoanSortOrder.LoanNumberOrder
+                    sql &= " order by LoanNumber"
+                Case enumLoanSortOrder.ActionTakenDate
+                    sql &= " order by ActionDate, EntryOrder"
+                Case Else
+                    sql &= " order by EntryOrder"
             End Select
             Using cn As SqlCeConnection = Connect()
                 Dim reader As SqlCeDataReader = New SqlCeCommand(sql, cn).ExecuteReader()
@@ -162,7 +171,9 @@ Namespace Global.COMMON
                     Dim cmd As New SqlCeCommand(sql, cn)
                     cmd.Parameters.AddWithValue("LoanNumber", loanNumber)
                     Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-                    If Not reader.Read() Then Return Nothing
+                    If Not reader.Read() Then
+                        Return Nothing
+                    End If
                     Dim loan As New classLoan
                     Fill(loan, LarColumns, reader)
                     reader.Close()
@@ -178,7 +189,10 @@ Namespace Global.COMMON
         Friend Shared Sub Fill(ByVal target As Object, ByVal columns As String(,), ByVal reader As SqlCeDataReader)
             For i As Integer = 0 To columns.GetUpperBound(0)
                 Dim value As Object = reader(columns(i, 0))
-                target.GetType().GetField(columns(i, 1)).SetValue(target, If(IsDBNull(value), "", CStr(value)))
+                If IsDBNull(value) Then
+                    value = ""
+                End If
+                target.GetType().GetField(columns(i, 1)).SetValue(target, CStr(value))
             Next
         End Sub
 

@@ -47,34 +47,50 @@ Namespace Global.COMMON
         Public Function Export(ByVal filePath As String, ByVal worker As BackgroundWorker) As ExportResult
             datFilePath = filePath
             Dim result As ExportResult = GetInstData()
-            If Not result.success Then Return result
-            If worker.CancellationPending Then Return Cancel()
+            If Not result.success Then
+                Return result
+            End If
+            If worker.CancellationPending Then
+                Return Cancel()
+            End If
 
             result = Open()
-            If Not result.success Then Return result
+            If Not result.success Then
+                Return result
+            End If
             worker.ReportProgress(20)
 
             Using fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
                 Dim total As Long = fs.Length
                 Dim done As Long = 0
                 Do
-                    If worker.CancellationPending Then Return Cancel()
+                    If worker.CancellationPending Then
+                        Return Cancel()
+                    End If
                     Dim block(BlockSize - 1) As Byte
                     Dim count As Integer = fs.Read(block, 0, BlockSize)
                     ReDim Preserve block(count - 1)
                     buffer = block
                     done += count
                     ' The last block stays in buffer: Close sends it.
-                    If done >= total OrElse count = 0 Then Exit Do
+                    If done >= total OrElse count = 0 Then
+                        Exit Do
+                    End If
                     result = SendBlock()
-                    If Not result.success Then Return result
+                    If Not result.success Then
+                        Return result
+                    End If
                     worker.ReportProgress(21 + CInt(78 * done \ total))
                 Loop
             End Using
 
-            If worker.CancellationPending Then Return Cancel()
+            If worker.CancellationPending Then
+                Return Cancel()
+            End If
             result = Close()
-            If Not result.success Then Return result
+            If Not result.success Then
+                Return result
+            End If
             worker.ReportProgress(100)
             Return result
         End Function

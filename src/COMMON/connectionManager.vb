@@ -53,7 +53,11 @@ Namespace Global.COMMON
             WriteLine(fs, String.Join(",", fields))
             While r.Read()
                 For i As Integer = 0 To r.FieldCount - 1
-                    fields(i) = Quote(If(r.IsDBNull(i), "", CStr(r(i))))
+                    If r.IsDBNull(i) Then
+                        fields(i) = Quote("")
+                    Else
+                        fields(i) = Quote(CStr(r(i)))
+                    End If
                 Next
                 WriteLine(fs, String.Join(",", fields))
             End While

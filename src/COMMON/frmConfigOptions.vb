@@ -56,10 +56,18 @@ Namespace Global.COMMON
             End If
 
             classDESApp.blnBranch = chkBranch.Checked
-            classDESApp.strBranchPrefix = If(chkBranch.Checked, txtBranchPrefix.Text.Trim, "")
+            If chkBranch.Checked Then
+                classDESApp.strBranchPrefix = txtBranchPrefix.Text.Trim
+            Else
+                classDESApp.strBranchPrefix = ""
+            End If
             classDESApp.blnAutoTab = chkAutoTab.Checked
             classDESApp.blnDispLocNames = chkDispLocNames.Checked
-            classDESApp.strAutoBack = If(chkAutoBackup.Checked, "AB", "NB")
+            If chkAutoBackup.Checked Then
+                classDESApp.strAutoBack = "AB"
+            Else
+                classDESApp.strAutoBack = "NB"
+            End If
             classDESApp.Folders("ImportExport") = txtImExDir.Text.Trim
             classDESApp.Folders("EncryptedSubmissions") = txtEncSubDir.Text.Trim
             classDESApp.Folders("Autobackup") = txtAutobackDir.Text.Trim

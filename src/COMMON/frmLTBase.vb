@@ -37,7 +37,9 @@ Namespace Global.COMMON
         ''' (Yes saves). False when the user cancels or the save does not succeed.
         ''' </summary>
         Protected Function ChangesSettled() As Boolean
-            If Not FormChanged Then Return True
+            If Not FormChanged Then
+                Return True
+            End If
             Select Case MessageBox.Show("Do you want to save the changes to this record?", "Q U E S T I O N", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Yes
                     tbsiSave_Click(Me, EventArgs.Empty)

@@ -70,7 +70,11 @@ Namespace Global.COMMON
             Dim cmd As New SqlCeCommand(sql & " order by County_Code", cn)
             cmd.Parameters.AddWithValue("Year", classDESApp.validYears)
             cmd.Parameters.AddWithValue("State_Code", State)
-            If MSA <> "" Then cmd.Parameters.AddWithValue("MSA_Code", If(MSA = "NA", "00000", MSA))
+            If MSA = "NA" Then
+                cmd.Parameters.AddWithValue("MSA_Code", "00000")
+            ElseIf MSA <> "" Then
+                cmd.Parameters.AddWithValue("MSA_Code", MSA)
+            End If
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
             While reader.Read()
                 Dim msaCode As String = classCensusData.AsText(reader("MSA_Code"))

@@ -53,7 +53,9 @@ Namespace Global.COMMON
                     cn.Open()
                     Dim cmd As New SqlCeCommand("Select InstName from Transmittal", cn)
                     Dim result As Object = cmd.ExecuteScalar()
-                    If result Is Nothing OrElse IsDBNull(result) Then Return ""
+                    If result Is Nothing OrElse IsDBNull(result) Then
+                        Return ""
+                    End If
                     Return CStr(result)
                 End Using
             Catch ex As Exception
