@@ -20,7 +20,10 @@ Public Class ClassReport
 
     ''' <summary>Tables(0): ErrorNumber (primary key), ErrorType, ErrorMessage.</summary>
     Public Shared Function GetErrorLegend() As DataSet
-        Dim ds As New DataSet : ds.Tables.Add(Edits.Legend()) : ds.Tables(0).PrimaryKey = {ds.Tables(0).Columns("ErrorNumber")} : Return ds
+        Dim ds As New DataSet
+        ds.Tables.Add(Edits.Legend())
+        ds.Tables(0).PrimaryKey = {ds.Tables(0).Columns("ErrorNumber")}
+        Return ds
     End Function
 
     ''' <summary>
@@ -43,10 +46,14 @@ Public Class ClassReport
                 values.AddRange({p7, p8})
         End Select
         Select Case sortBy
-            Case "LoanNum" : sql &= " order by LoanNumber, EntryOrder"
-            Case "Property" : sql &= " order by MSA_Code, State_Code, County_Code, Tract_Code, EntryOrder"
-            Case "ActionDate" : sql &= " order by ActionDate, EntryOrder"
-            Case Else : sql &= " order by EntryOrder"
+            Case "LoanNum"
+                sql &= " order by LoanNumber, EntryOrder"
+            Case "Property"
+                sql &= " order by MSA_Code, State_Code, County_Code, Tract_Code, EntryOrder"
+            Case "ActionDate"
+                sql &= " order by ActionDate, EntryOrder"
+            Case Else
+                sql &= " order by EntryOrder"
         End Select
         Return Query(classDESApp.submission.Filename, "LoanData", sql, values.ToArray())
     End Function
@@ -54,11 +61,17 @@ Public Class ClassReport
     ''' <summary>Table "ErrorReport" (LoanNumber, ErrorDesc); count receives the number of loans listed.</summary>
     Public Function getErrorData(ByVal orderBy As String, ByVal messageType As String, ByVal reportType As String, ByRef count As Integer) As DataSet
         Dim columns As String = "SyntaxEditCodes, ValidityEditCodes, QualityEditCodes, LocalEditCodes"
-        If messageType = "Validity" Then columns = "ValidityEditCodes"
-        If messageType = "Quality" Then columns = "QualityEditCodes"
+        If messageType = "Validity" Then
+            columns = "ValidityEditCodes"
+        End If
+        If messageType = "Quality" Then
+            columns = "QualityEditCodes"
+        End If
         Dim lars As DataTable = Query(classDESApp.submission.Filename, "LAR", "Select EntryOrder, LoanNumber, " & columns & " from LAR " & orderBy).Tables(0)
         Dim legend As DataTable = Nothing
-        If reportType = "ErrorMessage" Then legend = GetErrorLegend().Tables(0)
+        If reportType = "ErrorMessage" Then
+            legend = GetErrorLegend().Tables(0)
+        End If
 
         Dim ds As New DataSet
         Dim table As DataTable = ds.Tables.Add("ErrorReport")
@@ -74,13 +87,17 @@ Public Class ClassReport
                     Dim desc As String = code
                     If legend IsNot Nothing Then
                         Dim entry As DataRow = legend.Rows.Find(code)
-                        If entry IsNot Nothing Then desc = code & "  " & Convert.ToString(entry("ErrorMessage"))
+                        If entry IsNot Nothing Then
+                            desc = code & "  " & Convert.ToString(entry("ErrorMessage"))
+                        End If
                     End If
                     table.Rows.Add(lar("EntryOrder"), lar("LoanNumber"), desc)
                     listed = True
                 Next
             Next
-            If listed Then count += 1
+            If listed Then
+                count += 1
+            End If
         Next
         Return ds
     End Function
@@ -100,7 +117,9 @@ Public Class ClassReport
                                        classDESApp.submission.Transmittal.year).Tables(0)
         For Each row As DataRow In ds.Tables(0).Rows
             Dim name As DataRow() = names.Select("MSA_Code = '" & Convert.ToString(row("MSA_Code")).Replace("'", "''") & "'")
-            If name.Length > 0 Then row("MSA_Name") = name(0)("MSA_Name")
+            If name.Length > 0 Then
+                row("MSA_Name") = name(0)("MSA_Name")
+            End If
         Next
         Return ds
     End Function

@@ -28,9 +28,16 @@ Friend Module HmdaFileLayout
             Dim name As String = TransmittalFields(i, 0), width As Integer = TransmittalFields(i, 1)
             Dim value As String
             Select Case name
-                Case "" : value = If(width = 12, stamp.ToString("yyyyMMddHHmm"), "")
-                Case "#" : value = larCount.ToString("0000000")
-                Case Else : value = CStr(GetType(classTransmittal).GetField(name).GetValue(ts))
+                Case ""
+                    If width = 12 Then
+                        value = stamp.ToString("yyyyMMddHHmm")
+                    Else
+                        value = ""
+                    End If
+                Case "#"
+                    value = larCount.ToString("0000000")
+                Case Else
+                    value = CStr(GetType(classTransmittal).GetField(name).GetValue(ts))
             End Select
             line.Append(Fixed(value, width))
         Next
@@ -49,7 +56,9 @@ Friend Module HmdaFileLayout
 
     ''' <summary>Reads a transmittal record; Nothing when the line is not one.</summary>
     Friend Function ReadTransmittal(ByVal line As String) As classTransmittal
-        If line Is Nothing OrElse Not line.StartsWith("1") OrElse line.Length < 76 Then Return Nothing
+        If line Is Nothing OrElse Not line.StartsWith("1") OrElse line.Length < 76 Then
+            Return Nothing
+        End If
         Dim ts As New classTransmittal
         Dim pos As Integer = 1
         For i As Integer = 0 To TransmittalFields.GetUpperBound(0)
@@ -67,14 +76,21 @@ Friend Module HmdaFileLayout
 
     ''' <summary>Reads a LAR record; Nothing when the line is not one. rid and agency get the record's respondent.</summary>
     Friend Function ReadLar(ByVal line As String, ByRef rid As String, ByRef agency As String) As classLoan
-        If line Is Nothing OrElse Not line.StartsWith("2") Then Return Nothing
+        If line Is Nothing OrElse Not line.StartsWith("2") Then
+            Return Nothing
+        End If
         rid = Field(line, 1, 10)
         agency = Field(line, 11, 1)
         Dim loan As New classLoan
         Dim pos As Integer = 12
         For i As Integer = 0 To LarFields.GetUpperBound(0)
             ' A one-character code keeps its blank (" " is how an empty code is stored).
-            Dim value As String = If(LarFields(i, 1) = 1 AndAlso pos < line.Length, line.Substring(pos, 1), Field(line, pos, LarFields(i, 1)))
+            Dim value As String
+            If LarFields(i, 1) = 1 AndAlso pos < line.Length Then
+                value = line.Substring(pos, 1)
+            Else
+                value = Field(line, pos, LarFields(i, 1))
+            End If
             GetType(classLoan).GetField(LarFields(i, 0)).SetValue(loan, value)
             pos += LarFields(i, 1)
         Next
@@ -83,13 +99,20 @@ Friend Module HmdaFileLayout
 
     ''' <summary>value cut or padded with spaces to width.</summary>
     Private Function Fixed(ByVal value As String, ByVal width As Integer) As String
-        If value Is Nothing Then value = ""
-        Return If(value.Length > width, value.Substring(0, width), value.PadRight(width))
+        If value Is Nothing Then
+            value = ""
+        End If
+        If value.Length > width Then
+            Return value.Substring(0, width)
+        End If
+        Return value.PadRight(width)
     End Function
 
     ''' <summary>The trimmed text at pos of that width ("" past the end of the line).</summary>
     Private Function Field(ByVal line As String, ByVal pos As Integer, ByVal width As Integer) As String
-        If pos >= line.Length Then Return ""
+        If pos >= line.Length Then
+            Return ""
+        End If
         Return line.Substring(pos, Math.Min(width, line.Length - pos)).Trim
     End Function
 

@@ -46,8 +46,12 @@ Public Class classExportHMDA
         End If
         completed = False
         Using status As New frmExportStatus
-            status.setiExTo = exTo : status.setsFilePath = filePath : status.setiExType = exType
-            status.setsFldSep = fldSep : status.setsTxtDelim = txtDelim : status.setbIncTmtl = incTransmittal
+            status.setiExTo = exTo
+            status.setsFilePath = filePath
+            status.setiExType = exType
+            status.setsFldSep = fldSep
+            status.setsTxtDelim = txtDelim
+            status.setbIncTmtl = incTransmittal
             status.ShowDialog()
         End Using
         Return completed
@@ -61,11 +65,19 @@ Public Class classExportHMDA
         Dim ts As classTransmittal = submission.Transmittal
         Dim loans As New List(Of classLoan)
         Using cn As SqlCeConnection = submission.Connect()
-            Dim reader As SqlCeDataReader = New SqlCeCommand("Select * from LAR order by " & If(exTo = 4, "ActionDate, EntryOrder", "EntryOrder"), cn).ExecuteReader()
+            Dim strOrderBy As String = "EntryOrder"
+            If exTo = 4 Then
+                strOrderBy = "ActionDate, EntryOrder"
+            End If
+            Dim reader As SqlCeDataReader = New SqlCeCommand("Select * from LAR order by " & strOrderBy, cn).ExecuteReader()
             While reader.Read()
                 Dim loan As New classLoan
                 classSubmission.Fill(loan, classSubmission.LarColumns, reader)
-                If exTo = 3 Then loan.loanNumber = "" : loan.loanDate = "" : loan.actionTakenDate = ""
+                If exTo = 3 Then
+                    loan.loanNumber = ""
+                    loan.loanDate = ""
+                    loan.actionTakenDate = ""
+                End If
                 loans.Add(loan)
             End While
             reader.Close()
@@ -90,7 +102,9 @@ Public Class classExportHMDA
                     w.WriteLine(Delimited({"2", ts.RID, ts.agencyCode}, loan, classSubmission.LarColumns, fldSep, txtDelim))
                 End If
                 done += 1
-                If 99 * done \ loans.Count > 99 * (done - 1) \ loans.Count Then worker.ReportProgress(99 * done \ loans.Count)
+                If 99 * done \ loans.Count > 99 * (done - 1) \ loans.Count Then
+                    worker.ReportProgress(99 * done \ loans.Count)
+                End If
             Next
         End Using
         If e.Cancel Then
@@ -108,10 +122,16 @@ Public Class classExportHMDA
     Private Shared Function Delimited(ByVal leading As String(), ByVal record As Object, ByVal columns As String(,), ByVal fldSep As String, ByVal txtDelim As String) As String
         Dim fields As New List(Of String)(leading)
         For i As Integer = 0 To columns.GetUpperBound(0)
-            If columns(i, 1) = "syntaxEdits" Then Exit For
+            If columns(i, 1) = "syntaxEdits" Then
+                Exit For
+            End If
             fields.Add(CStr(record.GetType().GetField(columns(i, 1)).GetValue(record)))
         Next
-        Return String.Join(fldSep, fields.Select(Function(f) txtDelim & f.Trim & txtDelim))
+        Dim strFields(fields.Count - 1) As String
+        For i As Integer = 0 To fields.Count - 1
+            strFields(i) = txtDelim & fields(i).Trim & txtDelim
+        Next
+        Return String.Join(fldSep, strFields)
     End Function
 
 End Class

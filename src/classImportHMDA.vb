@@ -54,16 +54,26 @@ Public Class classImportHMDA
     Public Shared Function ImportTS(ByVal filePath As String, ByVal style As ImportStyle, ByVal duplicateBehavior As ImportDuplicateBehavior,
                                     ByVal branchImport As Boolean, ByVal auditTrail As Boolean) As Boolean
         Dim lines As String() = File.ReadAllLines(filePath)
-        Dim ts As classTransmittal = HmdaFileLayout.ReadTransmittal(If(lines.Length > 0, lines(0), Nothing))
+        Dim strFirstLine As String = Nothing
+        If lines.Length > 0 Then
+            strFirstLine = lines(0)
+        End If
+        Dim ts As classTransmittal = HmdaFileLayout.ReadTransmittal(strFirstLine)
         If ts Is Nothing Then
             MessageBox.Show(filePath & " does not begin with an HMDA transmittal record.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
 
         Dim current As classSubmission = classDESApp.submission
-        previousName = If(current.Transmittal Is Nothing, "", Path.GetFileNameWithoutExtension(current.Filename))
+        If current.Transmittal Is Nothing Then
+            previousName = ""
+        Else
+            previousName = Path.GetFileNameWithoutExtension(current.Filename)
+        End If
         Dim name As String = ts.RID & "-" & ts.agencyCode & "-" & ts.year
-        If style = ImportStyle.Normal AndAlso previousName <> "" Then name = previousName
+        If style = ImportStyle.Normal AndAlso previousName <> "" Then
+            name = previousName
+        End If
         targetFile = Path.Combine(classDESApp.DataDir, name & ".sdf")
         created = Not File.Exists(targetFile)
         backupFile = ""
@@ -93,10 +103,16 @@ Public Class classImportHMDA
     Public Shared Function ImportLARs(ByVal filePath As String, ByVal style As ImportStyle, ByVal duplicateBehavior As ImportDuplicateBehavior,
                                       ByVal branchImport As Boolean, ByVal auditTrail As Boolean,
                                       ByVal bw As BackgroundWorker, ByVal e As DoWorkEventArgs) As Boolean
-        manageNumAdded = 0 : manageNumReplaced = 0 : manageNumIgnored = 0
+        manageNumAdded = 0
+        manageNumReplaced = 0
+        manageNumIgnored = 0
         auditLines = New DataTable("Audit")
         auditLines.Columns.Add("Audit")
-        auditLines.Rows.Add(If(branchImport, "Branch site file: ", "External file: ") & filePath)
+        If branchImport Then
+            auditLines.Rows.Add("Branch site file: " & filePath)
+        Else
+            auditLines.Rows.Add("External file: " & filePath)
+        End If
         auditLines.Rows.Add("Imported into submission: " & Path.GetFileNameWithoutExtension(classDESApp.submission.Filename))
 
         Dim lines As String() = File.ReadAllLines(filePath)
@@ -115,14 +131,21 @@ Public Class classImportHMDA
                         find.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
                         Dim action As String = "added"
                         If CInt(find.ExecuteScalar()) > 0 Then
-                            Dim answer As DialogResult = If(duplicateBehavior = ImportDuplicateBehavior.ReplaceAll, DialogResult.Yes, DialogResult.No)
+                            Dim answer As DialogResult = DialogResult.No
+                            If duplicateBehavior = ImportDuplicateBehavior.ReplaceAll Then
+                                answer = DialogResult.Yes
+                            End If
                             If duplicateBehavior = ImportDuplicateBehavior.DecideAll Then
                                 answer = Ask("Loan number " & loan.loanNumber & " is already in the submission." & Environment.NewLine &
                                              "Yes replaces it with the record of the import file, No keeps it, Cancel stops the import.", bw)
                                 If answer <> DialogResult.Cancel Then
                                     Select Case Ask("Do the same for every other duplicate loan number in the file?", bw)
                                         Case DialogResult.Yes
-                                            duplicateBehavior = If(answer = DialogResult.Yes, ImportDuplicateBehavior.ReplaceAll, ImportDuplicateBehavior.IgnoreAll)
+                                            If answer = DialogResult.Yes Then
+                                                duplicateBehavior = ImportDuplicateBehavior.ReplaceAll
+                                            Else
+                                                duplicateBehavior = ImportDuplicateBehavior.IgnoreAll
+                                            End If
                                         Case DialogResult.Cancel
                                             answer = DialogResult.Cancel
                                     End Select
@@ -132,19 +155,30 @@ Public Class classImportHMDA
                                     Exit For
                                 End If
                             End If
-                            action = If(answer = DialogResult.Yes, "replaced", "ignored")
+                            If answer = DialogResult.Yes Then
+                                action = "replaced"
+                            Else
+                                action = "ignored"
+                            End If
                         End If
 
                         If action <> "ignored" Then
                             ' Stored as the loan screen stores a loan: incomplete until its next edit check.
                             classDESApp.submission.CurrentLAR = loan
-                            classDESApp.submission.CurrentLARNumber = If(action = "added", "", loan.loanNumber)
+                            If action = "added" Then
+                                classDESApp.submission.CurrentLARNumber = ""
+                            Else
+                                classDESApp.submission.CurrentLARNumber = loan.loanNumber
+                            End If
                             classDESApp.submission.SaveCurrentLAR()
                         End If
                         Select Case action
-                            Case "added" : manageNumAdded += 1
-                            Case "replaced" : manageNumReplaced += 1
-                            Case Else : manageNumIgnored += 1
+                            Case "added"
+                                manageNumAdded += 1
+                            Case "replaced"
+                                manageNumReplaced += 1
+                            Case Else
+                                manageNumIgnored += 1
                         End Select
                         auditLines.Rows.Add("LAR " & loan.loanNumber & " " & action)
                     End If
@@ -164,9 +198,13 @@ Public Class classImportHMDA
             Restore()
             Return False
         End If
-        If backupFile <> "" Then File.Delete(backupFile)
+        If backupFile <> "" Then
+            File.Delete(backupFile)
+        End If
         auditLines.Rows.Add(manageNumAdded & " LARs added, " & manageNumReplaced & " replaced, " & manageNumIgnored & " ignored.")
-        If percent < 100 Then bw.ReportProgress(100)
+        If percent < 100 Then
+            bw.ReportProgress(100)
+        End If
         Return True
     End Function
 
@@ -197,7 +235,9 @@ Public Class classImportHMDA
         ElseIf created Then
             File.Delete(targetFile)
         End If
-        If previousName <> "" Then classDESApp.submission.Load(previousName)
+        If previousName <> "" Then
+            classDESApp.submission.Load(previousName)
+        End If
     End Sub
 
 End Class

@@ -26,19 +26,30 @@ Public Class classRateSpread
     Public Shared Function Import(ByVal fixedCsv As String, ByVal adjCsv As String) As Boolean
         Dim fixedWeeks = ReadTable(fixedCsv)
         Dim adjWeeks = ReadTable(adjCsv)
-        If fixedWeeks Is Nothing OrElse adjWeeks Is Nothing Then Return False
+        If fixedWeeks Is Nothing OrElse adjWeeks Is Nothing Then
+            Return False
+        End If
 
         Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")
         Try
             cn.Open()
-            Call New SqlCeCommand("Delete from RateTable", cn).ExecuteNonQuery()
+            Dim deleteCmd As New SqlCeCommand("Delete from RateTable", cn)
+            deleteCmd.ExecuteNonQuery()
             ' One statement per week stores its 50 terms (the term numbers are the statement's own).
-            Dim cmd As New SqlCeCommand("Insert into RateTable (FixedRate, WeekStart, Term, Rate) " &
-                                        String.Join(" Union All ", Enumerable.Range(1, 50).Select(Function(term) "Select @FixedRate, @WeekStart, " & term & ", @Rate" & term)), cn)
-            For Each table In {New With {.Flag = "Y", .Weeks = fixedWeeks}, New With {.Flag = "N", .Weeks = adjWeeks}}
-                For Each week In table.Weeks
+            Dim strSql As String = "Insert into RateTable (FixedRate, WeekStart, Term, Rate) "
+            For term = 1 To 50
+                If term > 1 Then
+                    strSql &= " Union All "
+                End If
+                strSql &= "Select @FixedRate, @WeekStart, " & term & ", @Rate" & term
+            Next
+            Dim cmd As New SqlCeCommand(strSql, cn)
+            Dim strFlags As String() = {"Y", "N"}
+            Dim tables As List(Of KeyValuePair(Of String, Double()))() = {fixedWeeks, adjWeeks}
+            For i As Integer = 0 To 1
+                For Each week In tables(i)
                     cmd.Parameters.Clear()
-                    cmd.Parameters.AddWithValue("@FixedRate", table.Flag)
+                    cmd.Parameters.AddWithValue("@FixedRate", strFlags(i))
                     cmd.Parameters.AddWithValue("@WeekStart", week.Key)
                     For term = 1 To 50
                         cmd.Parameters.AddWithValue("@Rate" & term, week.Value(term - 1))
@@ -55,36 +66,52 @@ Public Class classRateSpread
     ''' <summary>The weeks of one rate file (start date as yyyy-MM-dd, the rates of terms 1-50); Nothing when the file is malformed.</summary>
     Private Shared Function ReadTable(ByVal csvFile As String) As List(Of KeyValuePair(Of String, Double()))
         Dim weeks As New List(Of KeyValuePair(Of String, Double()))
-        For Each line In File.ReadAllLines(csvFile).Skip(1)
-            If line.Trim = "" Then Continue For
+        Dim lines As String() = File.ReadAllLines(csvFile)
+        For i As Integer = 1 To lines.Length - 1
+            Dim line As String = lines(i)
+            If line.Trim = "" Then
+                Continue For
+            End If
             Dim fields = line.Split(","c)
             Dim weekStart As Date
-            If fields.Length <> 51 OrElse Not Date.TryParse(fields(0).Trim, CultureInfo.InvariantCulture, DateTimeStyles.None, weekStart) Then Return Nothing
+            If fields.Length <> 51 OrElse Not Date.TryParse(fields(0).Trim, CultureInfo.InvariantCulture, DateTimeStyles.None, weekStart) Then
+                Return Nothing
+            End If
             Dim rates(49) As Double
             For term = 1 To 50
-                If Not Double.TryParse(fields(term).Trim, NumberStyles.Float, CultureInfo.InvariantCulture, rates(term - 1)) Then Return Nothing
+                If Not Double.TryParse(fields(term).Trim, NumberStyles.Float, CultureInfo.InvariantCulture, rates(term - 1)) Then
+                    Return Nothing
+                End If
             Next
             weeks.Add(New KeyValuePair(Of String, Double())(weekStart.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture), rates))
         Next
-        If weeks.Count = 0 Then Return Nothing
+        If weeks.Count = 0 Then
+            Return Nothing
+        End If
         Return weeks
     End Function
 
     ''' <summary>True when the latest week on file covers d (or d is earlier).</summary>
     Public Shared Function CheckDate(ByVal d As Date) As Boolean
         Dim latest As Date = GetLatestDateOnFile()
-        If latest = Date.MinValue Then Return False
+        If latest = Date.MinValue Then
+            Return False
+        End If
         Return d.Date < latest.AddDays(7)
     End Function
 
     ''' <summary>The start of the latest week on file; Date.MinValue when there is none.</summary>
     Public Shared Function GetLatestDateOnFile() As Date
-        If Not File.Exists(DatabaseFile) Then Return Date.MinValue
+        If Not File.Exists(DatabaseFile) Then
+            Return Date.MinValue
+        End If
         Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")
         Try
             cn.Open()
             Dim value As Object = New SqlCeCommand("Select Max(WeekStart) from RateTable", cn).ExecuteScalar()
-            If value Is Nothing OrElse value Is DBNull.Value Then Return Date.MinValue
+            If value Is Nothing OrElse value Is DBNull.Value Then
+                Return Date.MinValue
+            End If
             Return Date.ParseExact(CStr(value), "yyyy-MM-dd", CultureInfo.InvariantCulture)
         Finally
             cn.Close()
@@ -100,25 +127,35 @@ Public Class classRateSpread
     ''' </remarks>
     Public Shared Function CalculateRateSpread(ByVal lockInDate As Date, ByVal apr As Double, ByVal loanTerm As Integer,
                                                ByVal lienStatus As String, ByVal fixedRate As Boolean) As String
-        If Not File.Exists(DatabaseFile) Then Return Nothing
+        If Not File.Exists(DatabaseFile) Then
+            Return Nothing
+        End If
         Dim weekStart As Date
         Dim rate As Double
         Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")
         Try
             cn.Open()
             Dim cmd As New SqlCeCommand("Select WeekStart, Rate from RateTable where FixedRate = ? and Term = ? and WeekStart <= ? order by WeekStart desc", cn)
-            cmd.Parameters.AddWithValue("FixedRate", If(fixedRate, "Y", "N"))
+            If fixedRate Then
+                cmd.Parameters.AddWithValue("FixedRate", "Y")
+            Else
+                cmd.Parameters.AddWithValue("FixedRate", "N")
+            End If
             cmd.Parameters.AddWithValue("Term", loanTerm)
             cmd.Parameters.AddWithValue("WeekStart", lockInDate.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture))
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-            If Not reader.Read() Then Return Nothing
+            If Not reader.Read() Then
+                Return Nothing
+            End If
             weekStart = Date.ParseExact(CStr(reader("WeekStart")), "yyyy-MM-dd", CultureInfo.InvariantCulture)
             rate = CDbl(reader("Rate"))
             reader.Close()
         Finally
             cn.Close()
         End Try
-        If lockInDate.Date >= weekStart.AddDays(7) Then Return Nothing
+        If lockInDate.Date >= weekStart.AddDays(7) Then
+            Return Nothing
+        End If
 
         Dim spread As Decimal = Math.Round(CDec(apr) - CDec(rate), 2, MidpointRounding.AwayFromZero)
         Dim threshold As Decimal
@@ -130,7 +167,9 @@ Public Class classRateSpread
             Case Else
                 Return "NA"
         End Select
-        If spread < threshold Then Return "NA"
+        If spread < threshold Then
+            Return "NA"
+        End If
         Return spread.ToString("00.00", CultureInfo.InvariantCulture)
     End Function
 

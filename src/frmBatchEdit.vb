@@ -74,7 +74,9 @@ Public Class frmBatchEdit
                 syntax += CountCodes(reader("SyntaxEditCodes").ToString)
                 validity += CountCodes(reader("ValidityEditCodes").ToString)
                 quality += CountCodes(reader("QualityEditCodes").ToString)
-                If CountCodes(reader("ValidityEditCodes").ToString) > 0 Then validityRemain += 1
+                If CountCodes(reader("ValidityEditCodes").ToString) > 0 Then
+                    validityRemain += 1
+                End If
             End While
             reader.Close()
         End Using

@@ -138,7 +138,7 @@ Public Class frmBatchMSA
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Return True
         End If
-        ' Mono lists no printer here; the report engine's stand-in prints into its spool folder.
+        ' Mono lists no printer here; the report engine then prints into its spool folder.
         Return True
     End Function
 

@@ -169,7 +169,7 @@ Public Class frmGlobalModify
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Return True
         Else
-            ' Mono lists no printer here; the report engine's stand-in prints into its spool folder.
+            ' Mono lists no printer here; the report engine then prints into its spool folder.
             Return True
         End If
     End Function

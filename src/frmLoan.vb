@@ -48,7 +48,9 @@ Partial Public Class frmLoan
         ' Under Mono a window made before its MDI parent is set (as Load sets it) is never shown
         ' right and its stale window ends the program on closing; so with frmMain on screen the
         ' parent is set here, before the window is made (see frmFrontPage.New).
-        If frmMain.Visible Then Me.MdiParent = frmMain
+        If frmMain.Visible Then
+            Me.MdiParent = frmMain
+        End If
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -18,7 +18,11 @@ Partial Public Class frmLoan
         MyBase.tbsiSave_Click(sender, e)
         Dim submission As COMMON.classSubmission = COMMON.classDESApp.submission
         submission.CurrentLAR = GatherLoanFormFields()
-        submission.CurrentLARNumber = If(COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.Add, "", LoanNums(CurrentLoanIndex))
+        If COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.Add Then
+            submission.CurrentLARNumber = ""
+        Else
+            submission.CurrentLARNumber = LoanNums(CurrentLoanIndex)
+        End If
         Try
             If Not submission.SaveCurrentLAR() Then
                 MessageBox.Show("Loan number " & submission.CurrentLAR.loanNumber & " is already in this submission.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -48,7 +52,9 @@ Partial Public Class frmLoan
     Protected Overrides Sub tbsiDelete_Click(ByVal sender As Object, ByVal e As EventArgs)
         MyBase.tbsiDelete_Click(sender, e)
         Dim loanNumber As String = LoanNums(CurrentLoanIndex)
-        If MessageBox.Show("Delete loan " & loanNumber & "?", "Q U E S T I O N", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+        If MessageBox.Show("Delete loan " & loanNumber & "?", "Q U E S T I O N", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+            Exit Sub
+        End If
         COMMON.classDESApp.submission.DeleteLAR(loanNumber)
         COMMON.classDESApp.subChanged = True
         frmMain.lblLARCountTxt.Text = COMMON.classDESApp.submission.GetLoanNumberList("").Count.ToString
@@ -80,16 +86,22 @@ Partial Public Class frmLoan
     ''' <summary>frmFindLoan moves this form itself; its Front Page button closes this form too.</summary>
     Protected Overrides Sub tbsiFind_Click(ByVal sender As Object, ByVal e As EventArgs)
         MyBase.tbsiFind_Click(sender, e)
-        If Not ChangesSettled() Then Exit Sub
+        If Not ChangesSettled() Then
+            Exit Sub
+        End If
         Using find As New frmFindLoan
-            If find.ShowDialog(Me) = DialogResult.Yes Then Me.Close()
+            If find.ShowDialog(Me) = DialogResult.Yes Then
+                Me.Close()
+            End If
         End Using
     End Sub
 
     ''' <summary>After frmSort, the loans are listed in the new order and the loan shown stays.</summary>
     Protected Overrides Sub tbsiSort_Click(ByVal sender As Object, ByVal e As EventArgs)
         MyBase.tbsiSort_Click(sender, e)
-        If Not ChangesSettled() Then Exit Sub
+        If Not ChangesSettled() Then
+            Exit Sub
+        End If
         Using sort As New frmSort
             If sort.ShowDialog(Me) = DialogResult.OK Then
                 Dim loanNumber As String = LoanNums(CurrentLoanIndex)
@@ -127,14 +139,20 @@ Partial Public Class frmLoan
     ' The census codes of the loan's location, by the rules of classBatchEdit.CheckCensusData.
     Private Function CensusEdits(ByVal loan As classLoan) As String
         Dim codes As New List(Of String)
-        If loan.msa = "" OrElse (loan.msa <> "NA" AndAlso COMMON.classCensusData.GetMSAName(loan.msa) = "") Then codes.Add("V280")
+        If loan.msa = "" OrElse (loan.msa <> "NA" AndAlso COMMON.classCensusData.GetMSAName(loan.msa) = "") Then
+            codes.Add("V280")
+        End If
         If loan.state = "" OrElse loan.state = "NA" OrElse COMMON.classCensusData.GetStateName(loan.state) = "" Then
             codes.Add("V285")
         Else
             Dim countyAndMsa As String = COMMON.classCensusData.GetCountyandMSA(loan.state, loan.county)
+            Dim strMsa As String = loan.msa
+            If strMsa = "NA" Then
+                strMsa = "00000"
+            End If
             If countyAndMsa = "" Then
                 codes.Add("V295")
-            ElseIf countyAndMsa.Split(";"c)(1) <> If(loan.msa = "NA", "00000", loan.msa) Then
+            ElseIf countyAndMsa.Split(";"c)(1) <> strMsa Then
                 codes.Add("V290")
             ElseIf loan.tract <> "NA" AndAlso COMMON.classCensusData.GetTractName(loan.msa, loan.state, loan.county, loan.tract) = "" Then
                 codes.Add("V300")
@@ -164,15 +182,24 @@ Partial Public Class frmLoan
 
         If sender Is cboActionType Then
             ' Denial reasons belong to action taken 3 or 7 only; Delete mode keeps every field closed.
-            Dim action As String = If(cboActionType.SelectedIndex >= 0, CStr(cboActionType.SelectedValue), cboActionType.Text)
+            Dim action As String
+            If cboActionType.SelectedIndex >= 0 Then
+                action = CStr(cboActionType.SelectedValue)
+            Else
+                action = cboActionType.Text
+            End If
             Dim open As Boolean = COMMON.classDESApp.mode <> COMMON.classDESApp.UserMode.Delete AndAlso
                                   (action.StartsWith("3") OrElse action.StartsWith("7"))
             cboDenialReason1.Enabled = open
             cboDenialReason2.Enabled = open
             cboDenialReason3.Enabled = open
         End If
-        If sender Is txtLoanDate Then stopLoanDateInput = (txtLoanDate.Mask = "")
-        If formSetting OrElse blnMaskChange Then Exit Sub
+        If sender Is txtLoanDate Then
+            stopLoanDateInput = (txtLoanDate.Mask = "")
+        End If
+        If formSetting OrElse blnMaskChange Then
+            Exit Sub
+        End If
 
         FormChanged = True
         If COMMON.classDESApp.blnDispLocNames AndAlso (sender Is txtMSA OrElse sender Is txtState OrElse sender Is txtCounty OrElse sender Is txtTract) Then
@@ -181,7 +208,9 @@ Partial Public Class frmLoan
 
         ' Auto-tab: a field the user has filled passes the focus on.
         Dim field As Control = DirectCast(sender, Control)
-        If Not COMMON.classDESApp.blnAutoTab OrElse Not field.Focused Then Exit Sub
+        If Not COMMON.classDESApp.blnAutoTab OrElse Not field.Focused Then
+            Exit Sub
+        End If
         Dim full As Boolean
         If TypeOf field Is ComboBox Then
             full = DirectCast(field, ComboBox).SelectedIndex >= 0
@@ -190,7 +219,9 @@ Partial Public Class frmLoan
         Else
             full = field.Text.Length = DirectCast(field, TextBox).MaxLength
         End If
-        If full Then Me.SelectNextControl(field, True, True, True, True)
+        If full Then
+            Me.SelectNextControl(field, True, True, True, True)
+        End If
     End Sub
 
     ' A typed key picks the item of the list whose code starts with it; other keys are refused.
@@ -203,11 +234,15 @@ Partial Public Class frmLoan
             cboLoanType.KeyPress, cboOccupancy.KeyPress, cboPreapproval.KeyPress, cboPropertyType.KeyPress,
             cboPurchaserType.KeyPress, cboPurpose.KeyPress
 
-        If Char.IsControl(e.KeyChar) Then Exit Sub
+        If Char.IsControl(e.KeyChar) Then
+            Exit Sub
+        End If
         e.Handled = True
         Dim cbo As ComboBox = DirectCast(sender, ComboBox)
         Dim index As Integer = cbo.FindString(e.KeyChar.ToString)
-        If index >= 0 Then cbo.SelectedIndex = index
+        If index >= 0 Then
+            cbo.SelectedIndex = index
+        End If
     End Sub
 
     ' Digits, and "NA" where the field may be not applicable; everything else is refused.
@@ -216,9 +251,15 @@ Partial Public Class frmLoan
             txtTract.KeyPress, txtRateSpread.KeyPress
 
         Dim allowed As String = "0123456789"
-        If sender IsNot txtState AndAlso sender IsNot txtCounty Then allowed &= "NAna"
-        If sender Is txtTract OrElse sender Is txtRateSpread Then allowed &= "."
-        If Not Char.IsControl(e.KeyChar) AndAlso Not allowed.Contains(e.KeyChar) Then e.Handled = True
+        If sender IsNot txtState AndAlso sender IsNot txtCounty Then
+            allowed &= "NAna"
+        End If
+        If sender Is txtTract OrElse sender Is txtRateSpread Then
+            allowed &= "."
+        End If
+        If Not Char.IsControl(e.KeyChar) AndAlso Not allowed.Contains(e.KeyChar) Then
+            e.Handled = True
+        End If
     End Sub
 
     ' Leaving a box puts its code in the stored form: "NA" in capitals, state and county with their
@@ -253,12 +294,18 @@ Partial Public Class frmLoan
 
     ' NA takes no more input; a digit or Backspace on it puts the mask back.
     Private Sub txtLoanDate_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtLoanDate.KeyPress
-        If Not stopLoanDateInput Then Exit Sub
+        If Not stopLoanDateInput Then
+            Exit Sub
+        End If
         e.Handled = True
         If Char.IsDigit(e.KeyChar) OrElse e.KeyChar = ControlChars.Back Then
             blnMaskChange = True
             txtLoanDate.Mask = "00/00/0000"
-            txtLoanDate.Text = If(Char.IsDigit(e.KeyChar), e.KeyChar.ToString, "")
+            If Char.IsDigit(e.KeyChar) Then
+                txtLoanDate.Text = e.KeyChar.ToString
+            Else
+                txtLoanDate.Text = ""
+            End If
             blnMaskChange = False
             FormChanged = True
             txtLoanDate.SelectionStart = txtLoanDate.Text.TrimEnd(" "c, "/"c).Length

@@ -134,7 +134,7 @@ Public Class frmMain
             Dim versionCheckRequest As HttpWebRequest = WebRequest.Create(My.Settings.VersionURL)
             Dim versionDataStream As StreamReader = New StreamReader(versionCheckRequest.GetResponse().GetResponseStream())
             Dim strLatestVersion = versionDataStream.ReadToEnd()
-            ' closing it frees the connection: one left open per start holds up the next ones
+            ' Closing the reader releases the response's connection.
             versionDataStream.Close()
 
             'A little confusing, but the 10 here represents the space between the versions in the text file itself, not the direct string. 

@@ -71,10 +71,16 @@ Public Class frmTransmittal
     Private Function CheckSheet() As Boolean
         For Each box As TextBox In New TextBox() {txtRID, txtYear, txtTaxID, txtInstName, txtInstAddress, txtInstCity, txtInstState, _
                 txtInstZip, txtContactName, txtContactPhone, txtContactFax, txtContactEmail}
-            If box.Text.Trim = "" Then Return Refuse("The transmittal sheet must be completed in its entirety.", box)
+            If box.Text.Trim = "" Then
+                Return Refuse("The transmittal sheet must be completed in its entirety.", box)
+            End If
         Next
-        If txtRID.Text.Trim.Length <> 10 Then Return Refuse("The Respondent ID must be 10 characters.", txtRID)
-        If cboAgency.SelectedIndex < 0 Then Return Refuse("Please select an Agency Code.", cboAgency)
+        If txtRID.Text.Trim.Length <> 10 Then
+            Return Refuse("The Respondent ID must be 10 characters.", txtRID)
+        End If
+        If cboAgency.SelectedIndex < 0 Then
+            Return Refuse("Please select an Agency Code.", cboAgency)
+        End If
         If Not txtYear.Text Like "####" OrElse txtYear.Text < Strings.Left(classDESApp.validYears, 4) _
                 OrElse txtYear.Text > Strings.Right(classDESApp.validYears, 4) Then
             Return Refuse("The Activity Year must be " & classDESApp.validYears & ".", txtYear)
@@ -117,7 +123,9 @@ Public Class frmTransmittal
     ''' </summary>
     Protected Overrides Sub tbsiSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         MyBase.tbsiSave_Click(sender, e)
-        If Not CheckSheet() Then Exit Sub
+        If Not CheckSheet() Then
+            Exit Sub
+        End If
 
         Try
             If tsMode = classDESApp.UserMode.Update Then
@@ -152,7 +160,9 @@ Public Class frmTransmittal
 
         ' in update mode the front page stayed open under this screen
         Me.Close()
-        If tsMode <> classDESApp.UserMode.Update Then frmFrontPage.Show()
+        If tsMode <> classDESApp.UserMode.Update Then
+            frmFrontPage.Show()
+        End If
     End Sub
 
     ''' <summary>
@@ -161,7 +171,9 @@ Public Class frmTransmittal
     ''' </summary>
     Protected Overrides Sub tbsiClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         MyBase.tbsiClose_Click(sender, e)
-        If tsMode = classDESApp.UserMode.Update Then Exit Sub
+        If tsMode = classDESApp.UserMode.Update Then
+            Exit Sub
+        End If
         If tsMode = classDESApp.UserMode.Add AndAlso classDESApp.submission.Transmittal IsNot Nothing Then
             frmFrontPage.Show()
         Else

@@ -28,9 +28,12 @@ Public Class frmYearEnd
                     Dim field As String = classSubmission.TransmittalColumns(i, 1)
                     Dim value As Object = GetType(classTransmittal).GetField(field).GetValue(ts)
                     Select Case field
-                        Case "year" : value = newYear
-                        Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits" : value = ""
-                        Case "status" : value = "3"
+                        Case "year"
+                            value = newYear
+                        Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits"
+                            value = ""
+                        Case "status"
+                            value = "3"
                     End Select
                     tsCmd.Parameters.AddWithValue(field, value)
                 Next
@@ -54,8 +57,10 @@ Public Class frmYearEnd
                     For i As Integer = 0 To classSubmission.LarColumns.GetUpperBound(0)
                         Dim value As Object = reader(classSubmission.LarColumns(i, 0))
                         Select Case classSubmission.LarColumns(i, 1)
-                            Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits" : value = ""
-                            Case "status" : value = "3"
+                            Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits"
+                                value = ""
+                            Case "status"
+                                value = "3"
                         End Select
                         larCmd.Parameters.AddWithValue(classSubmission.LarColumns(i, 0), value)
                     Next
@@ -101,11 +106,13 @@ Public Class frmYearEnd
     ''' <summary>The insert of one row into table, a "?" for each of the columns (first column of the list).</summary>
     Private Shared Function InsertSql(ByVal table As String, ByVal columns As String(,)) As String
         Dim names As New List(Of String)
+        Dim marks As New List(Of String)
         For i As Integer = 0 To columns.GetUpperBound(0)
             names.Add(columns(i, 0))
+            marks.Add("?")
         Next
         Return "Insert into " & table & " (" & String.Join(", ", names) & ") values (" &
-               String.Join(", ", names.Select(Function(n) "?")) & ")"
+               String.Join(", ", marks) & ")"
     End Function
 
 End Class
