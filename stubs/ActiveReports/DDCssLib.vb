@@ -3,26 +3,14 @@
 
 Namespace DDCssLib
 
-    ''' <summary>A named style: CSS declarations, optionally based on another named rule.</summary>
+    ''' <summary>A named style: CSS declarations, optionally based on another named rule. The layout
+    ''' reads only each control's own Style, so the rule keeps nothing.</summary>
     Public Class StyleSheetRule
         Public Sub New(cssText As String, name As String)
-            Me.New(cssText, name, Nothing)
         End Sub
 
         Public Sub New(cssText As String, name As String, basedOn As String)
-            Me.CssText = If(cssText, "")
-            Me.Name = name
-            Me.BasedOn = basedOn
         End Sub
-
-        Public ReadOnly Property CssText As String
-        Public ReadOnly Property Name As String
-        Public ReadOnly Property BasedOn As String
-
-        ''' <summary>The declarations of the rule, e.g. "font-size" -> "10pt".</summary>
-        Public Function GetDeclarations() As Dictionary(Of String, String)
-            Return Parse(CssText)
-        End Function
 
         ''' <summary>Parses "name: value; name: value" (names lower-cased, ignoring case on lookup).</summary>
         Public Shared Function Parse(css As String) As Dictionary(Of String, String)
@@ -33,17 +21,6 @@ Namespace DDCssLib
             Next
             Return result
         End Function
-    End Class
-
-    ''' <summary>The report's style sheet: its rules, found by name.</summary>
-    Public Class StyleSheet
-        Inherits Collection(Of StyleSheetRule)
-
-        Default Public Overloads ReadOnly Property Item(name As String) As StyleSheetRule
-            Get
-                Return Me.FirstOrDefault(Function(r) String.Equals(r.Name, name, StringComparison.OrdinalIgnoreCase))
-            End Get
-        End Property
     End Class
 
 End Namespace

@@ -52,13 +52,11 @@ Namespace GrapeCity.ActiveReports.Document.Section
         Left = 0
         Center = 1
         Right = 2
-        Justify = 3
     End Enum
 
     Public Enum WrapMode
         NoWrap = 0
         WordWrap = 1
-        CharWrap = 2
     End Enum
 
     Public Class Margins
@@ -140,10 +138,6 @@ Namespace GrapeCity.ActiveReports.Document.Drawing
         ''' <summary>A ReportInfo format, filled in when the page count is known.</summary>
         Friend Property Template As String
         Friend Property IsReportInfo As Boolean
-
-        Public Overrides Function ToString() As String
-            Return String.Format(CultureInfo.InvariantCulture, "{0} ({1:0.##}, {2:0.##}) {3}", Kind, X, Y, Text)
-        End Function
     End Class
 
 End Namespace

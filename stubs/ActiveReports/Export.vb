@@ -2,15 +2,6 @@
 ' Exports of a run document: PDF (a minimal text PDF written by hand, Helvetica or Times) and RTF (the pages'
 ' text laid out in a fixed-pitch font), plus the RTF-to-plain-text reduction RichTextBox uses.
 
-Namespace GrapeCity.ActiveReports.Export
-
-    ''' <summary>Writes a run document to a file.</summary>
-    Public Interface IDocumentExport
-        Sub Export(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, filePath As String)
-    End Interface
-
-End Namespace
-
 Namespace GrapeCity.ActiveReports.Export.Text
 
     ''' <summary>Turns a page into lines of text: items in rows by their Y, placed in columns by their X.</summary>
@@ -122,10 +113,9 @@ Namespace GrapeCity.ActiveReports.Export.Pdf
 
     ''' <summary>The content stream of one page: text in Helvetica (F1, bold F2) or, for Times fonts, Times (F3, bold F4), and lines.</summary>
     Friend NotInheritable Class PdfPageContent
-        Implements Extensibility.IPageRenderer
         Public ReadOnly Property Content As New StringBuilder()
 
-        Public Sub Render(page As Page) Implements Extensibility.IPageRenderer.Render
+        Public Sub Render(page As Page)
             Dim h = page.Height * 72.0F
             For Each item In page.Items
                 If item.Kind = PageItemKind.Line Then
@@ -153,7 +143,6 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
     ''' <summary>Permissions asked for the PDF. Kept only: the stand-in writes an unencrypted PDF.</summary>
     <Flags>
     Public Enum PdfPermissions
-        None = 0
         AllowPrint = 1
         AllowModifyContents = 2
         AllowCopy = 4
@@ -169,11 +158,9 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
 
     ''' <summary>Writes a document as a PDF: one PDF page per report page, its text in Helvetica or Times.</summary>
     Public Class PdfExport
-        Implements Global.GrapeCity.ActiveReports.Export.IDocumentExport
-
         Public ReadOnly Property Security As New PdfSecurity()
 
-        Public Sub Export(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, filePath As String) Implements Global.GrapeCity.ActiveReports.Export.IDocumentExport.Export
+        Public Sub Export(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, filePath As String)
             document.EnsureRun()
             Dim pdf As New PdfWriter()
             Dim catalog = pdf.Add("<< /Type /Catalog /Pages 2 0 R >>")
@@ -279,9 +266,7 @@ Namespace GrapeCity.ActiveReports.Export.Word.Section
 
     ''' <summary>Writes a document as RTF: each page's text in rows and columns (Courier New 8pt), a page break between pages.</summary>
     Public Class RtfExport
-        Implements Global.GrapeCity.ActiveReports.Export.IDocumentExport
-
-        Public Sub Export(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, filePath As String) Implements Global.GrapeCity.ActiveReports.Export.IDocumentExport.Export
+        Public Sub Export(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, filePath As String)
             document.EnsureRun()
             Dim sb As New StringBuilder("{\rtf1\ansi\ansicpg1252\deff0{\fonttbl{\f0\fmodern Courier New;}}" & vbLf)
             If document.Pages.Count > 0 Then

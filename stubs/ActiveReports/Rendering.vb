@@ -1,20 +1,10 @@
 ' Plain stand-in for the report engine (GrapeCity ActiveReports), written from the program's calls.
 ' Drawing pages (on a Graphics, for the Viewer), "printing" to the spool folder, and the Viewer control.
 
-Namespace GrapeCity.ActiveReports.Extensibility
-
-    ''' <summary>Something that draws one page (the PDF content writer, the screen renderer).</summary>
-    Public Interface IPageRenderer
-        Sub Render(page As Page)
-    End Interface
-
-End Namespace
-
 Namespace GrapeCity.ActiveReports.Extensibility.Rendering
 
     ''' <summary>Draws a page on a Graphics: white sheet at (originX, originY) pixels, pixelsPerInch scale.</summary>
     Public Class GraphicsRenderer
-        Implements IPageRenderer
         Private ReadOnly _g As Graphics
         Private ReadOnly _x, _y, _ppi As Single
 
@@ -22,7 +12,7 @@ Namespace GrapeCity.ActiveReports.Extensibility.Rendering
             _g = g : _x = originX : _y = originY : _ppi = pixelsPerInch
         End Sub
 
-        Public Sub Render(page As Page) Implements IPageRenderer.Render
+        Public Sub Render(page As Page)
             Dim sheet As New RectangleF(_x, _y, page.Width * _ppi, page.Height * _ppi)
             _g.FillRectangle(Brushes.White, sheet)
             _g.DrawRectangle(Pens.DimGray, sheet.X, sheet.Y, sheet.Width, sheet.Height)
@@ -103,7 +93,8 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         Private Const Gap As Integer = 12
         Private ReadOnly _canvas As New PageCanvas()
         Private _document As Global.GrapeCity.ActiveReports.Document.SectionDocument
-        Private _zoom As Single = 1.0F
+        ''' <summary>Scale of the pages.</summary>
+        Private Const PixelsPerInch As Single = 96.0F
 
         Private NotInheritable Class PageCanvas
             Inherits System.Windows.Forms.Control
@@ -131,23 +122,6 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             Get
                 Return _document
             End Get
-        End Property
-
-        Private ReadOnly Property PixelsPerInch As Single
-            Get
-                Return 96.0F * _zoom
-            End Get
-        End Property
-
-        ''' <summary>Scale of the pages (1 = 96 pixels per inch).</summary>
-        Public Property Zoom As Single
-            Get
-                Return _zoom
-            End Get
-            Set(value As Single)
-                _zoom = Math.Max(0.1F, value)
-                Relayout()
-            End Set
         End Property
 
         ''' <summary>Shows the report's pages, running the report first if it has not run.</summary>

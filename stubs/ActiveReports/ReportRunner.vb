@@ -4,9 +4,9 @@
 Namespace GrapeCity.ActiveReports
 
     ''' <summary>
-    ''' One run of a report. Order: ReportStart; first page (PageHeader); ReportHeader; then for each
+    ''' One run of a report. Order: ReportStart; first page (PageHeader); then for each
     ''' row: group footers of the groups that ended (with the previous row's fields), group headers of
-    ''' the groups that start, Detail; after the last row all group footers, ReportFooter, PageFooter.
+    ''' the groups that start, Detail; after the last row all group footers, PageFooter.
     ''' For each section printed: bind every control's DataField from the row (or its summary), raise
     ''' Format, then, if the section is visible, place the visible controls' text. A section that does
     ''' not fit above the page footer goes to a new page. No DataSource: Detail prints once, unbound.
@@ -19,8 +19,6 @@ Namespace GrapeCity.ActiveReports
         Private ReadOnly _sums As New Dictionary(Of TextBox, Accumulator)
         Private _pageHeader As PageHeader
         Private _pageFooter As PageFooter
-        Private _reportHeader As ReportHeader
-        Private _reportFooter As ReportFooter
         Private _detail As Detail
         Private _page As Page
         Private _y, _bodyTop, _bodyBottom As Single
@@ -28,21 +26,19 @@ Namespace GrapeCity.ActiveReports
         Private _stopped As Boolean
         Private ReadOnly _runTime As Date = Date.Now
 
-        ''' <summary>Sum/count/min/max of a TextBox's DataField over its scope: a group level (0 = outermost
-        ''' GroupHeader), AllRows (GrandTotal) or OnePage (PageTotal/PageCount).</summary>
+        ''' <summary>Sum of a TextBox's DataField over its scope: a group level (0 = outermost
+        ''' GroupHeader) or AllRows.</summary>
         Private NotInheritable Class Accumulator
-            Public Const AllRows As Integer = -1, OnePage As Integer = -2
+            Public Const AllRows As Integer = -1
             Public Scope As Integer
-            Public Func As SummaryFunc
-            Public Sum As Decimal, Count As Integer, Min As Decimal?, Max As Decimal?
+            Public Sum As Decimal
 
             Public Sub Reset()
-                Sum = 0 : Count = 0 : Min = Nothing : Max = Nothing
+                Sum = 0
             End Sub
 
             Public Sub Add(value As Object)
                 If value Is Nothing OrElse value Is DBNull.Value Then Return
-                Count += 1
                 Dim d As Decimal
                 If TypeOf value Is String Then
                     If Not Decimal.TryParse(CStr(value), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return
@@ -54,21 +50,7 @@ Namespace GrapeCity.ActiveReports
                     End Try
                 End If
                 Sum += d
-                If Not Min.HasValue OrElse d < Min.Value Then Min = d
-                If Not Max.HasValue OrElse d > Max.Value Then Max = d
             End Sub
-
-            Public ReadOnly Property Value As Object
-                Get
-                    Select Case Func
-                        Case SummaryFunc.Count : Return Count
-                        Case SummaryFunc.Avg : Return If(Count = 0, CObj(0D), Sum / Count)
-                        Case SummaryFunc.Min : Return If(Min.HasValue, CObj(Min.Value), Nothing)
-                        Case SummaryFunc.Max : Return If(Max.HasValue, CObj(Max.Value), Nothing)
-                    End Select
-                    Return Sum
-                End Get
-            End Property
         End Class
 
         Public Sub New(report As SectionReport)
@@ -81,8 +63,6 @@ Namespace GrapeCity.ActiveReports
             For Each s In _report.Sections
                 If TypeOf s Is PageHeader Then _pageHeader = DirectCast(s, PageHeader)
                 If TypeOf s Is PageFooter Then _pageFooter = DirectCast(s, PageFooter)
-                If TypeOf s Is ReportHeader Then _reportHeader = DirectCast(s, ReportHeader)
-                If TypeOf s Is ReportFooter Then _reportFooter = DirectCast(s, ReportFooter)
                 If TypeOf s Is Detail Then _detail = DirectCast(s, Detail)
                 If TypeOf s Is GroupHeader Then _headers.Add(DirectCast(s, GroupHeader))
                 If TypeOf s Is GroupFooter Then footers.Add(DirectCast(s, GroupFooter))
@@ -97,7 +77,6 @@ Namespace GrapeCity.ActiveReports
             If rows Is Nothing Then rows = New List(Of ReportRow) From {Nothing}
             _row = If(rows.Count > 0, rows(0), Nothing)
             NewPage()
-            PrintSection(_reportHeader)
             Dim keys(_headers.Count - 1) As String
             For r = 0 To rows.Count - 1
                 If _stopped Then Exit For
@@ -123,7 +102,6 @@ Namespace GrapeCity.ActiveReports
                 PrintSection(_detail)
             Next
             If rows.Count > 0 Then PrintFooters(0)
-            PrintSection(_reportFooter)
             FinishPage()
 
             For Each p In _pages
@@ -147,22 +125,16 @@ Namespace GrapeCity.ActiveReports
             Next
         End Sub
 
-        ''' <summary>Every TextBox with a SummaryType gets an accumulator. SubTotal adds up over the group
+        ''' <summary>Every TextBox with a SummaryType (SubTotal) gets an accumulator: it adds up over the group
         ''' named by SummaryGroup, else over the group the TextBox sits in (innermost for Detail).</summary>
         Private Sub CollectSummaries()
             For Each s In _report.Sections
                 For Each c In s.Controls
                     Dim t = TryCast(c, TextBox)
                     If t Is Nothing OrElse t.SummaryType = SummaryType.None OrElse String.IsNullOrEmpty(t.DataField) Then Continue For
-                    Dim acc As New Accumulator() With {.Func = t.SummaryFunc, .Scope = Accumulator.AllRows}
-                    Select Case t.SummaryType
-                        Case SummaryType.PageTotal, SummaryType.PageCount
-                            acc.Scope = Accumulator.OnePage
-                            If t.SummaryType = SummaryType.PageCount Then acc.Func = SummaryFunc.Count
-                        Case SummaryType.SubTotal
-                            acc.Scope = _headers.FindIndex(Function(h) String.Equals(h.Name, t.SummaryGroup, StringComparison.OrdinalIgnoreCase))
-                            If acc.Scope < 0 Then acc.Scope = SectionLevel(s)
-                    End Select
+                    Dim acc As New Accumulator()
+                    acc.Scope = _headers.FindIndex(Function(h) String.Equals(h.Name, t.SummaryGroup, StringComparison.OrdinalIgnoreCase))
+                    If acc.Scope < 0 Then acc.Scope = SectionLevel(s)
                     _sums(t) = acc
                 Next
             Next
@@ -184,7 +156,7 @@ Namespace GrapeCity.ActiveReports
                 Dim t = TryCast(c, TextBox)
                 Dim v As Object = Nothing
                 If t IsNot Nothing AndAlso _sums.TryGetValue(t, acc) Then
-                    c.BindValue(acc.Value)
+                    c.BindValue(acc.Sum)
                 ElseIf Not String.IsNullOrEmpty(c.DataField) AndAlso _row IsNot Nothing AndAlso _row.TryGetField(c.DataField, v) Then
                     c.BindValue(v)
                 End If
@@ -209,11 +181,9 @@ Namespace GrapeCity.ActiveReports
 
         Private Shared Function Extent(section As SectionReportModel.Section, items As List(Of PageItem)) As Single
             Dim h = section.Height
-            If section.CanGrow Then
-                For Each item In items
-                    h = Math.Max(h, If(item.Kind = PageItemKind.Line, Math.Max(item.Y, item.Y2), item.Y + item.Height))
-                Next
-            End If
+            For Each item In items
+                h = Math.Max(h, If(item.Kind = PageItemKind.Line, Math.Max(item.Y, item.Y2), item.Y + item.Height))
+            Next
             Return h
         End Function
 
@@ -248,9 +218,6 @@ Namespace GrapeCity.ActiveReports
             Dim ps = _report.PageSettings
             _page = New Page(_pages.Count + 1, ps.PageWidth, ps.PageHeight)
             _pages.Add(_page)
-            For Each acc In _sums.Values
-                If acc.Scope = Accumulator.OnePage Then acc.Reset()
-            Next
             _y = ps.Margins.Top
             If _pageHeader IsNot Nothing Then
                 Dim items = Prepare(_pageHeader)

@@ -14,8 +14,6 @@ Namespace GrapeCity.ActiveReports
 
         ''' <summary>Raised first thing in Run, before the page settings and data are read.</summary>
         Public Event ReportStart As EventHandler
-        ''' <summary>Raised at the end of Run, once the pages are in Document.</summary>
-        Public Event ReportEnd As EventHandler
 
         Public Sub New()
             _document.Owner = Me
@@ -30,12 +28,12 @@ Namespace GrapeCity.ActiveReports
         Public ReadOnly Property PageSettings As New PageSettings()
         ''' <summary>Width of the designed layout (inches); kept, not used for layout.</summary>
         Public Property PrintWidth As Single = 6.5F
-        Public ReadOnly Property Sections As New SectionCollection()
+        Public ReadOnly Property Sections As New Collection(Of SectionReportModel.Section)()
         Public Property MasterReport As Boolean = True
-        Public ReadOnly Property StyleSheet As New Global.DDCssLib.StyleSheet()
+        Public ReadOnly Property StyleSheet As New Collection(Of Global.DDCssLib.StyleSheetRule)()
         ''' <summary>Most pages Run produces; 0 means no limit.</summary>
         Public Property MaxPages As Integer
-        ''' <summary>A DataSet (with DataMember naming the table), DataTable, DataView or list of objects.</summary>
+        ''' <summary>A DataSet (with DataMember naming the table) or DataTable.</summary>
         Public Property DataSource As Object
         Public Property DataMember As String = ""
 
@@ -45,7 +43,6 @@ Namespace GrapeCity.ActiveReports
                 Dim pages = New ReportRunner(Me).Execute()
                 _document.SetPages(pages)
             End SyncLock
-            RaiseEvent ReportEnd(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub OnReportStart()
@@ -64,21 +61,6 @@ Namespace GrapeCity.ActiveReports
         End Sub
     End Class
 
-    ''' <summary>The report's sections in print order (PageHeader, GroupHeaders outer to inner, Detail,
-    ''' GroupFooters inner to outer, PageFooter).</summary>
-    Public Class SectionCollection
-        Inherits Collection(Of SectionReportModel.Section)
-
-        Default Public Overloads ReadOnly Property Item(name As String) As SectionReportModel.Section
-            Get
-                For Each s In Me
-                    If String.Equals(s.Name, name, StringComparison.OrdinalIgnoreCase) Then Return s
-                Next
-                Return Nothing
-            End Get
-        End Property
-    End Class
-
     ''' <summary>Printing. There is no printer here: Print writes the document as a PDF into the spool
     ''' folder (see Extensibility.Printing.SpoolPrinter) and never shows a dialog.</summary>
     Public NotInheritable Class PrintExtension
@@ -94,40 +76,23 @@ Namespace GrapeCity.ActiveReports
     End Class
 
     ''' <summary>One data row: field values looked up by name, ignoring case.</summary>
-    Friend MustInherit Class ReportRow
-        Public MustOverride Function TryGetField(name As String, ByRef value As Object) As Boolean
+    Friend NotInheritable Class ReportRow
+        Private ReadOnly _row As DataRow
 
-        Private NotInheritable Class TableRow
-            Inherits ReportRow
-            Private ReadOnly _row As DataRow
-            Public Sub New(row As DataRow)
-                _row = row
-            End Sub
-            Public Overrides Function TryGetField(name As String, ByRef value As Object) As Boolean
-                Dim i = _row.Table.Columns.IndexOf(name)   ' case-insensitive when the name is unique
-                If i < 0 Then Return False
-                value = _row(i)
-                Return True
-            End Function
-        End Class
+        Private Sub New(row As DataRow)
+            _row = row
+        End Sub
 
-        Private NotInheritable Class ObjectRow
-            Inherits ReportRow
-            Private ReadOnly _item As Object
-            Public Sub New(item As Object)
-                _item = item
-            End Sub
-            Public Overrides Function TryGetField(name As String, ByRef value As Object) As Boolean
-                Dim p = _item.GetType().GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                If p Is Nothing OrElse p.GetIndexParameters().Length > 0 Then Return False
-                value = p.GetValue(_item, Nothing)
-                Return True
-            End Function
-        End Class
+        Public Function TryGetField(name As String, ByRef value As Object) As Boolean
+            Dim i = _row.Table.Columns.IndexOf(name)   ' case-insensitive when the name is unique
+            If i < 0 Then Return False
+            value = _row(i)
+            Return True
+        End Function
 
         ''' <summary>The rows of a data source; Nothing when there is no source (unbound report).
         ''' DataMember picks the table of a DataSet (first table if it names none); it is ignored for
-        ''' other sources.</summary>
+        ''' a DataTable.</summary>
         Public Shared Function Read(source As Object, member As String) As List(Of ReportRow)
             If source Is Nothing Then Return Nothing
             Dim rows As New List(Of ReportRow)
@@ -141,16 +106,8 @@ Namespace GrapeCity.ActiveReports
                     Return rows
                 End If
             End If
-            If TypeOf source Is DataTable Then source = DirectCast(source, DataTable).DefaultView
-            If TypeOf source Is IListSource Then source = DirectCast(source, IListSource).GetList()
-            For Each item In DirectCast(source, System.Collections.IEnumerable)
-                If TypeOf item Is DataRowView Then
-                    rows.Add(New TableRow(DirectCast(item, DataRowView).Row))
-                ElseIf TypeOf item Is DataRow Then
-                    If DirectCast(item, DataRow).RowState <> DataRowState.Deleted Then rows.Add(New TableRow(DirectCast(item, DataRow)))
-                ElseIf item IsNot Nothing Then
-                    rows.Add(New ObjectRow(item))
-                End If
+            For Each item As DataRowView In DirectCast(source, DataTable).DefaultView
+                rows.Add(New ReportRow(item.Row))
             Next
             Return rows
         End Function

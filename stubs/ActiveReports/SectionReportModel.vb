@@ -7,24 +7,12 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
 
     Public Enum SummaryType
         None = 0
-        GrandTotal = 1
         SubTotal = 2
-        PageCount = 3
-        PageTotal = 4
     End Enum
 
     Public Enum SummaryRunning
         None = 0
         Group = 1
-        All = 2
-    End Enum
-
-    Public Enum SummaryFunc
-        Sum = 0
-        Avg = 1
-        Count = 2
-        Min = 3
-        Max = 4
     End Enum
 
     ''' <summary>Base of every control placed on a section.</summary>
@@ -37,7 +25,6 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Public Overridable Property Width As Single
         Public Overridable Property Height As Single
         Public Property Visible As Boolean = True
-        Public Property Tag As Object
         ''' <summary>Column of the data row whose value the control shows (bound before Format).</summary>
         Public Property DataField As String = ""
 
@@ -100,13 +87,10 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         ''' <summary>CSS text, e.g. "font-size: 8pt; font-weight: bold; text-align: center".</summary>
         Public Property Style As String = ""
         Public Property Alignment As TextAlignment = TextAlignment.Left
-        Public Property VerticalAlignment As Integer
         Public Property BackColor As Color = Color.Transparent
         Public Property ForeColor As Color = Color.Black
         Public Property WrapMode As WrapMode = WrapMode.WordWrap
-        Public Property CanGrow As Boolean = True
         Public Property CanShrink As Boolean
-        Public Property MultiLine As Boolean = True
 
         Private Function StyleValue(name As String) As String
             If String.IsNullOrEmpty(Style) Then Return Nothing
@@ -165,7 +149,6 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 Select Case If(StyleValue("text-align"), "").ToLowerInvariant()
                     Case "center" : Return TextAlignment.Center
                     Case "right" : Return TextAlignment.Right
-                    Case "justify" : Return TextAlignment.Justify
                 End Select
                 Return TextAlignment.Left
             End Get
@@ -198,21 +181,14 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                     While fits(rest.Substring(0, perLine + 1))
                         perLine += 1
                     End While
-                    Dim cut = perLine
-                    If WrapMode <> WrapMode.CharWrap Then
-                        ' Break at the last space that fits; a word longer than the line breaks where the line is full.
-                        cut = rest.LastIndexOf(" "c, perLine)
-                        If cut <= 0 Then cut = perLine
-                    End If
+                    ' Break at the last space that fits; a word longer than the line breaks where the line is full.
+                    Dim cut = rest.LastIndexOf(" "c, perLine)
+                    If cut <= 0 Then cut = perLine
                     lines.Add(rest.Substring(0, cut).TrimEnd())
                     rest = rest.Substring(cut).TrimStart()
                 End While
                 If rest <> "" Then lines.Add(rest)
             Next
-            If Not CanGrow AndAlso Height > 0 Then
-                Dim fit = Math.Max(1, CInt(Math.Floor(Height / lineHeight + 0.01)))
-                If lines.Count > fit Then lines.RemoveRange(fit, lines.Count - fit)
-            End If
             ' Style "vertical-align: bottom" or "middle" moves the text down within the box.
             Dim spare = Math.Max(0, Height - lines.Count * lineHeight)
             Select Case If(StyleValue("vertical-align"), "").ToLowerInvariant()
@@ -245,12 +221,8 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Public Property SummaryGroup As String = ""
         Public Property SummaryRunning As SummaryRunning = SummaryRunning.None
         Public Property SummaryType As SummaryType = SummaryType.None
-        Public Property SummaryFunc As SummaryFunc = SummaryFunc.Sum
-        ''' <summary>The last value bound (field value or summary).</summary>
-        Public Property Value As Object
 
         Friend Overrides Sub BindValue(value As Object)
-            Me.Value = value
             Text = FormatValue(value, OutputFormat)
         End Sub
     End Class
@@ -349,15 +321,6 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 Add(c)
             Next
         End Sub
-
-        Default Public Overloads ReadOnly Property Item(name As String) As ARControl
-            Get
-                For Each c In Me
-                    If String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase) Then Return c
-                Next
-                Return Nothing
-            End Get
-        End Property
     End Class
 
     ''' <summary>Base of every section. Format is raised after the section's controls are bound,
@@ -366,11 +329,6 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Public Property Name As String = ""
         Public Property Height As Single
         Public Property Visible As Boolean = True
-        Public Property CanGrow As Boolean = True
-        Public Property CanShrink As Boolean
-        Public Property KeepTogether As Boolean
-        Public Property BackColor As Color = Color.Transparent
-        Public Property Tag As Object
         Public ReadOnly Property Controls As New ControlCollection()
 
         Public Event Format As EventHandler
@@ -385,14 +343,6 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     End Class
 
     Public Class PageFooter
-        Inherits Section
-    End Class
-
-    Public Class ReportHeader
-        Inherits Section
-    End Class
-
-    Public Class ReportFooter
         Inherits Section
     End Class
 

@@ -7,15 +7,9 @@ Namespace System.Data.SqlServerCe
     ''' they were added, each "@name" the parameter of that name.
     ''' </summary>
     Public Class SqlCeCommand
-        Implements IDisposable
-
         Private _commandText As String = ""
 
         Public Sub New()
-        End Sub
-
-        Public Sub New(commandText As String)
-            Me.CommandText = commandText
         End Sub
 
         Public Sub New(commandText As String, connection As SqlCeConnection)
@@ -36,9 +30,6 @@ Namespace System.Data.SqlServerCe
 
         ''' <summary>Only CommandType.Text is supported.</summary>
         Public Property CommandType As CommandType = CommandType.Text
-
-        ''' <summary>Kept for callers that set it; SQLite waits up to 30 seconds for a locked file.</summary>
-        Public Property CommandTimeout As Integer = 30
 
         Public ReadOnly Property Parameters As New SqlCeParameterCollection()
 
@@ -70,15 +61,6 @@ Namespace System.Data.SqlServerCe
                 End Using
             End Using
         End Function
-
-        Public Function ExecuteReader(behavior As CommandBehavior) As SqlCeDataReader
-            Dim reader = ExecuteReader()
-            If (behavior And CommandBehavior.CloseConnection) <> 0 Then Connection.Close()
-            Return reader
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
 
         ''' <summary>The SQLite command for the current text and parameter values.</summary>
         Private Function MakeSqliteCommand() As SqliteCommand

@@ -12,9 +12,6 @@ Namespace System.Data.SqlServerCe
         Private _connectionString As String = ""
         Private _lite As SqliteConnection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(connectionString As String)
             Me.ConnectionString = connectionString
         End Sub
@@ -27,13 +24,6 @@ Namespace System.Data.SqlServerCe
                 If _lite IsNot Nothing Then Throw New InvalidOperationException("The connection string cannot be changed while the connection is open.")
                 _connectionString = If(value, "")
             End Set
-        End Property
-
-        ''' <summary>The Data Source value: trimmed, with "\" turned into "/".</summary>
-        Public ReadOnly Property DataSource As String
-            Get
-                Return DataSourceOf(_connectionString)
-            End Get
         End Property
 
         Public ReadOnly Property State As ConnectionState
@@ -127,9 +117,6 @@ Namespace System.Data.SqlServerCe
     ''' <summary>Makes new, empty database files.</summary>
     Public Class SqlCeEngine
         Implements IDisposable
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(connectionString As String)
             Me.LocalConnectionString = connectionString

@@ -7,9 +7,6 @@ Namespace System.Data.SqlServerCe
     ''' </summary>
     Public Class SqlCeParameter
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(parameterName As String, value As Object)
             Me.ParameterName = parameterName
             Me.Value = value
@@ -23,7 +20,6 @@ Namespace System.Data.SqlServerCe
 
         Public Sub New(parameterName As String, dbType As SqlDbType, size As Integer)
             Me.New(parameterName, dbType)
-            Me.Size = size
         End Sub
 
         Private _typed As Boolean
@@ -31,7 +27,6 @@ Namespace System.Data.SqlServerCe
 
         Public Property ParameterName As String = ""
         Public Property Value As Object
-        Public Property Size As Integer
 
         Public Property SqlDbType As SqlDbType
             Get
@@ -70,22 +65,12 @@ Namespace System.Data.SqlServerCe
 
     ''' <summary>The parameters of a command, in the order they were added.</summary>
     Public Class SqlCeParameterCollection
-        Implements IEnumerable(Of SqlCeParameter)
-
         Private ReadOnly _items As New List(Of SqlCeParameter)
 
         Public Function Add(parameter As SqlCeParameter) As SqlCeParameter
             If parameter Is Nothing Then Throw New ArgumentNullException(NameOf(parameter))
             _items.Add(parameter)
             Return parameter
-        End Function
-
-        Public Function Add(parameterName As String, dbType As SqlDbType) As SqlCeParameter
-            Return Add(New SqlCeParameter(parameterName, dbType))
-        End Function
-
-        Public Function Add(parameterName As String, dbType As SqlDbType, size As Integer) As SqlCeParameter
-            Return Add(New SqlCeParameter(parameterName, dbType, size))
         End Function
 
         Public Function AddWithValue(parameterName As String, value As Object) As SqlCeParameter
@@ -106,14 +91,6 @@ Namespace System.Data.SqlServerCe
             Return _items.FindIndex(Function(p) p.HasName(parameterName))
         End Function
 
-        Public Function Contains(parameterName As String) As Boolean
-            Return IndexOf(parameterName) >= 0
-        End Function
-
-        Public Sub RemoveAt(index As Integer)
-            _items.RemoveAt(index)
-        End Sub
-
         ''' <summary>Looks a parameter up by name, with or without "@", in any case.</summary>
         Default Public ReadOnly Property Item(parameterName As String) As SqlCeParameter
             Get
@@ -128,15 +105,6 @@ Namespace System.Data.SqlServerCe
                 Return _items(index)
             End Get
         End Property
-
-        Public Function GetEnumerator() As IEnumerator(Of SqlCeParameter) Implements IEnumerable(Of SqlCeParameter).GetEnumerator
-            Return _items.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorUntyped() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _items.GetEnumerator()
-        End Function
-
     End Class
 
 End Namespace
