@@ -7,17 +7,8 @@ dotnet build tests/HMDA.Tests/HMDA.Tests.vbproj -nologo -v q
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 results=$(mktemp)
 set +e
-# The tests drive real windows through Mono's message loop, and Mono's X11 and libgdiplus can
-# abort the whole runtime now and then (no result written), or a window's timing can make a test
-# fail once. A run that ends without a result or with a failure is repeated, at most twice; each
-# attempt is printed, and the last one decides.
-for attempt in 1 2 3; do
-    rm -f "$results"
-    xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
-        tests/HMDA.Tests/bin/Debug/HMDA.Tests.dll -noshadow -xml "$results"
-    grep -q '<assembly [^>]* failed="0"' "$results" 2>/dev/null && ! grep -q '<error ' "$results" && break
-    echo "The test run ended without a result or with a failure (attempt $attempt)."
-done
+xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
+    tests/HMDA.Tests/bin/Debug/HMDA.Tests.dll -noshadow -xml "$results"
 set -e
 total=$(grep -o '<assembly [^>]*' "$results" | grep -o ' total="[0-9]*"' | grep -o '[0-9]*' || echo 0)
 passed=$(grep -o '<assembly [^>]*' "$results" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*' || echo 0)

@@ -46,11 +46,9 @@ Partial Public Class frmLoan
     Public Sub New()
         InitializeComponent()
         ' Under Mono a window made before its MDI parent is set (as Load sets it) is never shown
-        ' right and its stale window ends the program on closing; so with frmMain on screen the
-        ' parent is set here, before the window is made (see frmFrontPage.New).
-        If frmMain.Visible Then
-            Me.MdiParent = frmMain
-        End If
+        ' right and its stale window ends the program on closing; so the parent is set here,
+        ' before the window is made (see frmFrontPage.New).
+        Me.MdiParent = frmMain
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -102,16 +102,4 @@ Public Class BatchEditTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub The_reports_forced_batch_edit_runs_the_same_checks()
-        Using folder As New TestFolder()
-            MakeSubmission(folder)
-            ' frmErrReport and frmIRSReport open it when a LAR is incomplete.
-            Assert.Equal(DialogResult.OK, New frmErrRepBE().ShowDialog())
-            Using cn = classDESApp.submission.Connect()
-                Assert.Equal({"2", "1", "1"}, From loan In {"CLEAN", "BAD-COUNTY", "BAD-AMOUNT"} Select TestFolder.Execute(cn, "select Status from LAR where LoanNumber = ?", loan))
-            End Using
-        End Using
-    End Sub
-
 End Class

@@ -4,67 +4,54 @@ Imports COMMON
 
 Public Class LoanTests
 
+    Private Const Bank As String = "1234567890-7-2016"
+
     ''' <summary>
-    ''' Opens a submission holding these loans (in this entry order), with a census of one county
-    ''' (06 001, Alameda) in MSA/MD 41860 with tract 4001.00.
+    ''' Makes the submission Bank holding these loans (in this entry order), with a census of one
+    ''' county (06 001, Alameda) in MSA/MD 41860 with tract 4001.00.
     ''' </summary>
-    Private Shared Sub OpenSubmission(ByVal folder As TestFolder, ByVal ParamArray loans() As String)
+    Private Shared Sub MakeData(ByVal folder As TestFolder, ByVal ParamArray loans() As String)
         Using census = folder.MakeDatabase("CENSUS", "census")
             TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values ('41860', 'San Francisco', '2016')")
             TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values ('06', 'California', '2016')")
             TestFolder.Execute(census, "insert into StateCountyMSANames values ('2016', '06', '001', '41860', 'Alameda', 'San Francisco')")
             TestFolder.Execute(census, "insert into Census values ('2016', '06', '001', '41860', '4001.00')")
         End Using
-        Using submission = folder.MakeDatabase("1234567890-7-2016", "template")
+        Using submission = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName) values ('1234567890', '7', '2016', 'First Test Bank')")
             For Each loan In loans
                 TestFolder.Execute(submission, "insert into LAR (LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, CoAppRace1, AppSex, CoAppSex, ApplicantIncome, PurchaserType, RateSpread, HOEPAStatus, lienStatus) values (?, '20160115', '1', '1', '1', '1', '00200', '3', '1', '20160301', '41860', '06', '001', '4001.00', '2', '5', '5', '8', '1', '5', '0100', '0', 'NA', '2', '1')", loan)
             Next
         End Using
-        classDESApp.submission = New classSubmission
-        classDESApp.submission.Load("1234567890-7-2016")
     End Sub
 
-    ''' <summary>Shows the loan screen (the default instance, as the front page does) in that mode, uses it and closes it.</summary>
-    Private Shared Sub OnScreen(ByVal mode As classDESApp.UserMode, ByVal use As Action(Of frmLoan))
-        classDESApp.mode = mode
-        Dim form = HMDA.My.MyProject.Forms.frmLoan
-        form.Show()
-        Try
-            use(form)
-        Finally
-            form.Close()
-            ' With its MDI parent, so that no closed screen is left in the next test's window list.
-            HMDA.My.MyProject.Forms.frmMain = Nothing
-        End Try
-    End Sub
+    ''' <summary>
+    ''' Starts the program on the submission Bank (with these loans), opens the loan screen with
+    ''' that front page button and takes the steps; returns the texts of the message boxes
+    ''' (answered by answer, else OK).
+    ''' </summary>
+    Private Shared Function OnScreen(ByVal button As Func(Of frmFrontPage, Button), ByVal steps As Func(Of Boolean)(), Optional ByVal answer As Func(Of String, DialogResult) = Nothing) As List(Of String)
+        Dim all As New List(Of Func(Of Boolean)) From {Driver.Open(Bank), Driver.Choose(Function() button(Driver.Forms.frmFrontPage))}
+        all.AddRange(steps)
+        Return Driver.Start(all.ToArray(), answer)
+    End Function
 
-    ''' <summary>Raises an event of a control as a user would (the screen's MDI parent stays hidden here).</summary>
-    Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
-    End Sub
+    ''' <summary>A step on the loan screen.</summary>
+    Private Shared Function Use(ByVal action As Action(Of frmLoan)) As Func(Of Boolean)
+        Return Driver.UseWindow(action)
+    End Function
 
-    ''' <summary>Runs action; each dialog it opens is handed to answer, message boxes by their title.</summary>
-    Private Shared Sub WithDialogs(ByVal action As Action, ByVal answer As Action(Of Form))
-        Dim busy As New List(Of Form)
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick,
-            Sub()
-                For Each open In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not busy.Contains(f)).ToArray()
-                    busy.Add(open)
-                    ' Posted, so that the timer is free again for a dialog the answer opens.
-                    open.BeginInvoke(Sub() answer(open))
-                Next
-            End Sub
-        watch.Start()
-        action()
-        watch.Stop()
-    End Sub
+    ''' <summary>A step: clicks an item of the loan screen (a dialog it opens is met by the next step).</summary>
+    Private Shared Function Press(ByVal item As Func(Of frmLoan, Object)) As Func(Of Boolean)
+        Return Function() Driver.Shown(Of frmLoan)() IsNot Nothing AndAlso Driver.Click(item(Driver.Shown(Of frmLoan)()))
+    End Function
 
-    ''' <summary>Clicks the button of a message box.</summary>
-    Private Shared Sub Press(ByVal box As Form, ByVal button As String)
-        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-    End Sub
+    Private Shared Function Stored(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlCeConnection("Data Source=" & Path.Combine("data", Bank & ".sdf"))
+            cn.Open()
+            Return TestFolder.Execute(cn, sql, values)
+        End Using
+    End Function
 
     ''' <summary>Types a loan that passes every edit check.</summary>
     Private Shared Sub Enter(ByVal form As frmLoan, ByVal number As String)
@@ -90,27 +77,23 @@ Public Class LoanTests
         End With
     End Sub
 
-    Private Shared Function Stored(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Using cn = classDESApp.submission.Connect()
-            Return TestFolder.Execute(cn, sql, values)
-        End Using
-    End Function
-
     <Fact>
     Public Sub Add_stores_each_new_loan_and_clears_the_screen_for_the_next()
         Using folder As New TestFolder()
-            OpenSubmission(folder)
-            OnScreen(classDESApp.UserMode.Add,
-                Sub(form)
-                    Enter(form, "NEW-1")
-                    form.tbsiSave.PerformClick()
-                    Assert.Equal("", form.txtLoanNumber.Text)
-                    Assert.Equal(-1, form.cboActionType.SelectedIndex)
-                    Enter(form, "NEW-2")
-                    form.cboActionType.SelectedValue = "3"
-                    form.tbsiSave.PerformClick()
-                    Assert.Equal("2", HMDA.My.MyProject.Forms.frmMain.lblLARCountTxt.Text)
-                End Sub)
+            MakeData(folder)
+            Dim count As String = Nothing
+            OnScreen(Function(page) page.btnAddLAR,
+                     {Use(Sub(form)
+                              Enter(form, "NEW-1")
+                              form.tbsiSave.PerformClick()
+                              Assert.Equal("", form.txtLoanNumber.Text)
+                              Assert.Equal(-1, form.cboActionType.SelectedIndex)
+                              Enter(form, "NEW-2")
+                              form.cboActionType.SelectedValue = "3"
+                              form.tbsiSave.PerformClick()
+                              count = Driver.Forms.frmMain.lblLARCountTxt.Text
+                          End Sub)})
+            Assert.Equal("2", count)
             Assert.Equal("NEW-1|20160115|00250|1|20160301|0085|NA|3;NEW-2|20160115|00250|3|20160301|0085|NA|3",
                          Stored("select group_concat(LoanNumber || '|' || AppReceivedDate || '|' || LoanAmount || '|' || ActionType || '|' || ActionDate || '|' || ApplicantIncome || '|' || RateSpread || '|' || Status, ';') from LAR"))
         End Using
@@ -119,18 +102,21 @@ Public Class LoanTests
     <Fact>
     Public Sub Update_stores_the_changed_field_and_refuses_a_number_already_on_file()
         Using folder As New TestFolder()
-            OpenSubmission(folder, "A", "B")
-            OnScreen(classDESApp.UserMode.Update,
-                Sub(form)
-                    Assert.Equal("A", form.txtLoanNumber.Text)
-                    form.txtLoanAmount.Text = "300"
-                    Assert.True(form.FormChanged)
-                    form.tbsiSave.PerformClick()
-                    Assert.False(form.FormChanged)
-                    form.txtLoanNumber.Text = "B"
-                    WithDialogs(AddressOf form.tbsiSave.PerformClick, Sub(box) Press(box, "OK"))
-                    Assert.True(form.FormChanged)
-                End Sub)
+            MakeData(folder, "A", "B")
+            Dim changed As Boolean
+            Dim texts = OnScreen(Function(page) page.btnUpdateLAR,
+                                 {Use(Sub(form)
+                                          Assert.Equal("A", form.txtLoanNumber.Text)
+                                          form.txtLoanAmount.Text = "300"
+                                          Assert.True(form.FormChanged)
+                                          form.tbsiSave.PerformClick()
+                                          Assert.False(form.FormChanged)
+                                          form.txtLoanNumber.Text = "B"
+                                      End Sub),
+                                  Press(Function(form) form.tbsiSave),
+                                  Use(Sub(form) changed = form.FormChanged)})
+            Assert.Equal("Loan number B is already in this submission.", texts(0))
+            Assert.True(changed)
             Assert.Equal("00300", Stored("select LoanAmount from LAR where LoanNumber = 'A'"))
             Assert.Equal(2L, Stored("select count(*) from LAR"))
         End Using
@@ -139,14 +125,14 @@ Public Class LoanTests
     <Fact>
     Public Sub Delete_removes_the_loan_after_confirmation_and_shows_the_next()
         Using folder As New TestFolder()
-            OpenSubmission(folder, "A", "B", "C")
-            OnScreen(classDESApp.UserMode.Delete,
-                Sub(form)
-                    form.tbsiNext.PerformClick()
-                    WithDialogs(AddressOf form.tbsiDelete.PerformClick, Sub(box) Press(box, "Yes"))
-                    Assert.Equal("C", form.txtLoanNumber.Text)
-                    Assert.Equal("2 of 2", HMDA.My.MyProject.Forms.frmMain.lblRecNumber.Text)
-                End Sub)
+            MakeData(folder, "A", "B", "C")
+            Dim shown As String = Nothing
+            OnScreen(Function(page) page.btnDeleteLAR,
+                     {Use(Sub(form) form.tbsiNext.PerformClick()),
+                      Press(Function(form) form.tbsiDelete),
+                      Use(Sub(form) shown = form.txtLoanNumber.Text & " " & Driver.Forms.frmMain.lblRecNumber.Text)},
+                     Function(text) If(text = "Delete loan B?", DialogResult.Yes, DialogResult.No))
+            Assert.Equal("C 2 of 2", shown)
             Assert.Equal("A;C", Stored("select group_concat(LoanNumber, ';') from LAR"))
         End Using
     End Sub
@@ -154,143 +140,135 @@ Public Class LoanTests
     <Fact>
     Public Sub Next_and_previous_step_through_the_loans()
         Using folder As New TestFolder()
-            OpenSubmission(folder, "A", "B", "C")
-            OnScreen(classDESApp.UserMode.Update,
-                Sub(form)
-                    Assert.False(form.tbsiPrev.Enabled)
-                    form.tbsiNext.PerformClick()
-                    form.tbsiNext.PerformClick()
-                    Assert.Equal("C", form.txtLoanNumber.Text)
-                    Assert.False(form.tbsiNext.Enabled)
-                    form.tbsiPrev.PerformClick()
-                    Assert.Equal("B", form.txtLoanNumber.Text)
-                    Assert.Equal("2 of 3", HMDA.My.MyProject.Forms.frmMain.lblRecNumber.Text)
-                End Sub)
+            MakeData(folder, "A", "B", "C")
+            OnScreen(Function(page) page.btnUpdateLAR,
+                     {Use(Sub(form)
+                              Assert.False(form.tbsiPrev.Enabled)
+                              form.tbsiNext.PerformClick()
+                              form.tbsiNext.PerformClick()
+                              Assert.Equal("C", form.txtLoanNumber.Text)
+                              Assert.False(form.tbsiNext.Enabled)
+                              form.tbsiPrev.PerformClick()
+                              Assert.Equal("B", form.txtLoanNumber.Text)
+                              Assert.Equal("2 of 3", Driver.Forms.frmMain.lblRecNumber.Text)
+                          End Sub)})
         End Using
     End Sub
 
     <Fact>
     Public Sub Find_moves_to_the_loan_of_that_number_and_reports_a_number_not_on_file()
         Using folder As New TestFolder()
-            OpenSubmission(folder, "A-1", "B-2", "C-3")
-            OnScreen(classDESApp.UserMode.Update,
-                Sub(form)
-                    Dim found As String = Nothing, notFound As String = Nothing
-                    WithDialogs(AddressOf form.tbsiFind.PerformClick,
-                        Sub(dialog)
-                            If TypeOf dialog Is frmFindLoan Then
-                                Dim find = DirectCast(dialog, frmFindLoan)
-                                find.txtLoanNumber.Text = "b-2"
-                                find.btnFind.PerformClick()
-                                found = form.txtLoanNumber.Text
-                                find.txtLoanNumber.Text = "Z-9"
-                                find.btnFind.PerformClick()
-                                find.btnOk.PerformClick()
-                            Else
-                                notFound = dialog.Text
-                                Press(dialog, "OK")
-                            End If
-                        End Sub)
-                    Assert.Equal("B-2", found)
-                    Assert.Equal("M E S S A G E", notFound)
-                    Assert.Equal("B-2", form.txtLoanNumber.Text)
-                End Sub)
+            MakeData(folder, "A-1", "B-2", "C-3")
+            Dim found As String = Nothing, last As String = Nothing
+            Dim texts = OnScreen(Function(page) page.btnUpdateLAR,
+                                 {Press(Function(form) form.tbsiFind),
+                                  Driver.UseWindow(Of frmFindLoan)(Sub(find)
+                                                                       find.txtLoanNumber.Text = "b-2"
+                                                                       find.btnFind.PerformClick()
+                                                                       found = Driver.Forms.frmLoan.txtLoanNumber.Text
+                                                                       find.txtLoanNumber.Text = "Z-9"
+                                                                       Driver.Click(find.btnFind)
+                                                                   End Sub),
+                                  Driver.UseWindow(Of frmFindLoan)(Sub(find) Driver.Click(find.btnOk)),
+                                  Function() Driver.Shown(Of frmFindLoan)() Is Nothing,
+                                  Use(Sub(form) last = form.txtLoanNumber.Text)})
+            Assert.Equal("B-2", found)
+            Assert.Equal({"Loan not found."}, texts)
+            Assert.Equal("B-2", last)
         End Using
     End Sub
 
     <Fact>
     Public Sub Sort_by_loan_number_lists_the_loans_in_that_order()
         Using folder As New TestFolder()
-            OpenSubmission(folder, "C", "A", "B")
-            OnScreen(classDESApp.UserMode.Update,
-                Sub(form)
-                    WithDialogs(AddressOf form.tbsiSort.PerformClick,
-                        Sub(dialog)
-                            DirectCast(dialog, frmSort).rbtnlLoanNumber.Checked = True
-                            DirectCast(dialog, frmSort).btnOK.PerformClick()
-                        End Sub)
-                    Assert.Equal({"A", "B", "C"}, form.LoanNums)
-                    Assert.Equal("C", form.txtLoanNumber.Text)
-                    Assert.Equal("3 of 3", HMDA.My.MyProject.Forms.frmMain.lblRecNumber.Text)
-                    Assert.Equal("Loan Number Order", HMDA.My.MyProject.Forms.frmMain.lblSortBy.Text)
-                End Sub)
+            MakeData(folder, "C", "A", "B")
+            Dim shown As String() = Nothing
+            OnScreen(Function(page) page.btnUpdateLAR,
+                     {Press(Function(form) form.tbsiSort),
+                      Driver.UseWindow(Of frmSort)(Sub(sort)
+                                                       sort.rbtnlLoanNumber.Checked = True
+                                                       Driver.Click(sort.btnOK)
+                                                   End Sub),
+                      Function() Driver.Shown(Of frmSort)() Is Nothing,
+                      Use(Sub(form) shown = form.LoanNums.Concat({form.txtLoanNumber.Text, Driver.Forms.frmMain.lblRecNumber.Text, Driver.Forms.frmMain.lblSortBy.Text}).ToArray())})
+            Assert.Equal({"A", "B", "C", "C", "3 of 3", "Loan Number Order"}, shown)
         End Using
     End Sub
 
     <Fact>
     Public Sub Edit_check_lists_the_codes_of_the_loan_on_the_screen()
         Using folder As New TestFolder()
-            OpenSubmission(folder)
-            OnScreen(classDESApp.UserMode.Add,
-                Sub(form)
-                    Dim listed As New List(Of String)
-                    Dim check = Sub()
-                                    listed.Clear()
-                                    WithDialogs(AddressOf form.tbsiEdit.PerformClick,
-                                        Sub(dialog)
-                                            Dim errors = DirectCast(dialog, frmEditError)
-                                            listed.AddRange(From row In errors.dgvErrorMessage.Rows.Cast(Of DataGridViewRow)() Select CStr(row.Cells(0).Value))
-                                            errors.btnOK.PerformClick()
-                                        End Sub)
-                                End Sub
-                    Enter(form, "NEW-1")
-                    check()
-                    Assert.Empty(listed)
-                    form.txtCounty.Text = "999"
-                    form.txtLoanAmount.Text = "NA"
-                    form.txtTract.Text = "12"
-                    check()
-                    Assert.Equal({"S135", "V295"}, listed)
-                End Sub)
+            MakeData(folder)
+            Dim listed As New List(Of String)
+            Dim read = Driver.UseWindow(Of frmEditError)(Sub(errors)
+                                                             listed.Add(String.Join(" ", From row In errors.dgvErrorMessage.Rows.Cast(Of DataGridViewRow)() Select CStr(row.Cells(0).Value)))
+                                                             Driver.Click(errors.btnOK)
+                                                         End Sub)
+            OnScreen(Function(page) page.btnAddLAR,
+                     {Use(Sub(form) Enter(form, "NEW-1")),
+                      Press(Function(form) form.tbsiEdit),
+                      read,
+                      Function() Driver.Shown(Of frmEditError)() Is Nothing,
+                      Use(Sub(form)
+                              form.txtCounty.Text = "999"
+                              form.txtLoanAmount.Text = "NA"
+                              form.txtTract.Text = "12"
+                          End Sub),
+                      Press(Function(form) form.tbsiEdit),
+                      read})
+            Assert.Equal({"", "S135 V295"}, listed)
         End Using
     End Sub
 
     <Fact>
     Public Sub The_county_picker_fills_the_county_and_its_MSA_with_their_names()
         Using folder As New TestFolder()
-            OpenSubmission(folder)
-            OnScreen(classDESApp.UserMode.Add,
-                Sub(form)
-                    form.txtState.Text = "06"
-                    WithDialogs(Sub() Raise(form.btnCounty, "OnClick", EventArgs.Empty),
-                        Sub(dialog)
-                            Dim picker = DirectCast(dialog, frmProbLocation)
-                            picker.lstLocation.SelectedIndex = 0
-                            picker.btnOK.PerformClick()
-                        End Sub)
-                    Assert.Equal({"001", "41860", "Alameda", "San Francisco"}, {form.txtCounty.Text, form.txtMSA.Text, form.lblCountyName.Text, form.lblMsaName.Text})
-                End Sub)
+            MakeData(folder)
+            Dim shown As String() = Nothing
+            OnScreen(Function(page) page.btnAddLAR,
+                     {Use(Sub(form) form.txtState.Text = "06"),
+                      Press(Function(form) form.btnCounty),
+                      Driver.UseWindow(Of frmProbLocation)(Sub(picker)
+                                                               picker.lstLocation.SelectedIndex = 0
+                                                               Driver.Click(picker.btnOK)
+                                                           End Sub),
+                      Function() Driver.Shown(Of frmProbLocation)() Is Nothing,
+                      Use(Sub(form) shown = {form.txtCounty.Text, form.txtMSA.Text, form.lblCountyName.Text, form.lblMsaName.Text})})
+            Assert.Equal({"001", "41860", "Alameda", "San Francisco"}, shown)
         End Using
     End Sub
 
     <Fact>
     Public Sub Denial_reasons_are_open_only_for_action_taken_3_or_7()
         Using folder As New TestFolder()
-            OpenSubmission(folder)
-            OnScreen(classDESApp.UserMode.Add,
-                Sub(form)
-                    Dim open = Function(action As String)
-                                   form.cboActionType.SelectedValue = action
-                                   Return form.cboDenialReason1.Enabled AndAlso form.cboDenialReason2.Enabled AndAlso form.cboDenialReason3.Enabled
-                               End Function
-                    Assert.Equal({False, True, False, True}, {open("1"), open("3"), open("6"), open("7")})
-                End Sub)
+            MakeData(folder)
+            Dim open As New List(Of Boolean)
+            OnScreen(Function(page) page.btnAddLAR,
+                     {Use(Sub(form)
+                              For Each action In {"1", "3", "6", "7"}
+                                  form.cboActionType.SelectedValue = action
+                                  open.Add(form.cboDenialReason1.Enabled AndAlso form.cboDenialReason2.Enabled AndAlso form.cboDenialReason3.Enabled)
+                              Next
+                          End Sub)})
+            Assert.Equal({False, True, False, True}, open)
         End Using
     End Sub
 
     <Fact>
     Public Sub The_amount_refuses_letters_other_than_NA()
         Using folder As New TestFolder()
-            OpenSubmission(folder)
-            OnScreen(classDESApp.UserMode.Add,
-                Sub(form)
-                        Dim refused = Function(key As Char)
-                                      Dim e As New KeyPressEventArgs(key)
-                                      Raise(form.txtLoanAmount, "OnKeyPress", e)
-                                      Return e.Handled
-                                  End Function
-                    Assert.Equal({True, True, False, False, False}, {refused("x"c), refused("-"c), refused("7"c), refused("N"c), refused("a"c)})
-                End Sub)
+            MakeData(folder)
+            Dim refused As New List(Of Boolean)
+            OnScreen(Function(page) page.btnAddLAR,
+                     {Use(Sub(form)
+                              For Each key In "x-7Na"
+                                  ' A key typed into the box: its KeyPress event.
+                                  Dim e As New KeyPressEventArgs(key)
+                                  GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.txtLoanAmount, {e})
+                                  refused.Add(e.Handled)
+                              Next
+                          End Sub)})
+            Assert.Equal({True, True, False, False, False}, refused)
         End Using
     End Sub
 

@@ -232,6 +232,7 @@ Public Class RateSpreadTests
                 For Each url In urls
                     settings(url.Key) = url.Value.Replace("127.0.0.1:8765", "127.0.0.1:" & port)
                 Next
+                settings.UpdateRateSpread = True
                 Dim main = Forms.frmMain
                 Run(Sub() main.Show(),
                     Sub(open)
@@ -250,6 +251,7 @@ Public Class RateSpreadTests
                 For Each url In urls
                     settings(url.Key) = url.Value
                 Next
+                settings.UpdateRateSpread = False
                 server.Stop()
             End Try
 

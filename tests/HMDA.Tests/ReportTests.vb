@@ -235,24 +235,14 @@ Public Class ReportTests
     Public Sub Print_screen_shows_the_loan_on_the_screen()
         Using folder As New TestFolder()
             OpenSubmission(folder, Loans)
-            COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.Update
-            Dim form = HMDA.My.MyProject.Forms.frmLoan
-            form.Show()
             Dim shown As String = Nothing
-            Dim watch As New Timer With {.Interval = 200}
-            AddHandler watch.Tick,
-                Sub()
-                    For Each viewer In Application.OpenForms.OfType(Of COMMON.frmReportViewer)().ToArray()
-                        shown = String.Concat(viewer.Viewer1.Document.Pages.Select(Function(p) p.GetText()))
-                        viewer.Close()
-                    Next
-                End Sub
-            watch.Start()
-            form.tbsiPrint.PerformClick()
-            watch.Dispose()
-            Application.DoEvents()      ' the screen's pending paints, before it is gone
-            form.Close()
-            HMDA.My.MyProject.Forms.frmMain = Nothing
+            Driver.Start({Driver.Open("1234567890-7-2016"),
+                          Driver.Choose(Function() Driver.Forms.frmFrontPage.btnUpdateLAR),
+                          Driver.UseWindow(Of frmLoan)(Sub(form) Driver.Click(form.tbsiPrint)),
+                          Driver.UseWindow(Of COMMON.frmReportViewer)(Sub(viewer)
+                                                                          shown = String.Concat(viewer.Viewer1.Document.Pages.Select(Function(p) p.GetText()))
+                                                                          viewer.Close()
+                                                                      End Sub)})
 
             ' The first loan in entry order, and the submission's transmittal.
             Assert.Contains("L-300", shown)

@@ -10,29 +10,12 @@ Public Class StartTests
             Using submission = folder.MakeDatabase("1234567890-7-2016", "template")
                 TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName) values (?, ?, ?, ?)", "1234567890", "7", "2016", "First Test Bank")
             End Using
-            ' Windows has this key; frmMain_Load opens it.
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing").SetValue("State", 146432)
 
             Dim listed As String() = Nothing
-            Dim main As New frmMain
-            Dim watch As New Timer With {.Interval = 200}
-            AddHandler watch.Tick,
-                Sub()
-                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                        If TypeOf open Is frmSubmissionManager Then
-                            listed = DirectCast(open, frmSubmissionManager).lbSubmissions.Items.Cast(Of String)().ToArray()
-                            open.Close()
-                        ElseIf open IsNot main Then
-                            ' The start-up's message boxes (rate tables out of date, nothing answering).
-                            open.Close()
-                        ElseIf listed IsNot Nothing Then
-                            watch.Stop()
-                            main.Close()
-                        End If
-                    Next
-                End Sub
-            watch.Start()
-            Application.Run(main)
+            Driver.Start({Driver.UseWindow(Of frmSubmissionManager)(Sub(manager)
+                                                                        listed = manager.lbSubmissions.Items.Cast(Of String)().ToArray()
+                                                                        manager.Close()
+                                                                    End Sub)})
 
             Assert.Equal({"1234567890-7-2016"}, listed)
         End Using

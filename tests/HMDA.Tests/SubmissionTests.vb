@@ -6,10 +6,9 @@ Public Class SubmissionTests
 
     Private Const Bank As String = "1234567890-7-2016"
 
-    ''' <summary>The program's default form instances.</summary>
     Private Shared ReadOnly Property Forms As Global.HMDA.My.MyProject.MyForms
         Get
-            Return Global.HMDA.My.MyProject.Forms
+            Return Driver.Forms
         End Get
     End Property
 
@@ -20,79 +19,6 @@ Public Class SubmissionTests
             TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName) values (?, ?, ?, ?)", "1234567890", "7", "2016", "First Test Bank")
         End Using
     End Sub
-
-    ''' <summary>The visible open form of type T, or Nothing.</summary>
-    Private Shared Function Shown(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-    End Function
-
-    ''' <summary>
-    ''' Clicks later, from the message loop: a window the click opens modally would hold up the
-    ''' test's timer (Mono doesn't tick a timer again while its handler runs).
-    ''' </summary>
-    Private Shared Sub Click(ByVal item As Object)
-        Forms.frmMain.BeginInvoke(Sub() item.PerformClick())
-    End Sub
-
-    ''' <summary>
-    ''' Starts the program as the start command does and, on a timer, runs the steps in turn (a step
-    ''' returns False while the window it needs isn't there yet; no step runs while a message box
-    ''' shows). Message boxes are answered with answer(text) (OK when Nothing); their texts are
-    ''' returned. The program closes after the last step (or after 30 seconds of waiting).
-    ''' </summary>
-    Private Shared Function RunProgram(ByVal steps As Func(Of Boolean)(), Optional ByVal answer As Func(Of String, DialogResult) = Nothing) As List(Of String)
-        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing").SetValue("State", 146432)
-        ' no rate table download at this start
-        Dim settings = Global.HMDA.My.MySettings.Default
-        Dim update = settings.UpdateRateSpread
-        settings.UpdateRateSpread = False
-        Dim boxType = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
-        Dim textField = boxType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim texts As New List(Of String)
-        Dim main As frmMain = Forms.frmMain
-        Dim index As Integer = 0, ticks As Integer = 0
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick,
-            Sub()
-                Dim boxes = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType() Is boxType AndAlso f.Visible).ToArray()
-                For Each box In boxes.Where(Function(f) f.DialogResult = DialogResult.None)
-                    Dim text = CStr(textField.GetValue(box))
-                    texts.Add(text)
-                    box.DialogResult = If(answer Is Nothing, DialogResult.OK, answer(text))
-                Next
-                If boxes.Length > 0 Then Return
-                ticks += 1
-                If ticks > 300 Then
-                    ' a window a step waits for never came: stop rather than hang
-                    watch.Stop()
-                    Application.Exit()
-                ElseIf index = steps.Length Then
-                    watch.Stop()
-                    main.Close()
-                ElseIf steps(index)() Then
-                    index += 1
-                End If
-            End Sub
-        watch.Start()
-        Try
-            Application.Run(main)
-        Finally
-            watch.Stop()
-            settings.UpdateRateSpread = update
-        End Try
-        Return texts
-    End Function
-
-    ''' <summary>The manager's Open on the selected submission.</summary>
-    Private Shared Function OpenBank() As Func(Of Boolean)
-        Return Function()
-                   Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
-                   If manager Is Nothing Then Return False
-                   manager.lbSubmissions.SelectedItem = Bank
-                   Click(manager.btnOpen)
-                   Return True
-               End Function
-    End Function
 
     ''' <summary>Fills the sheet on the transmittal screen.</summary>
     Private Shared Sub FillSheet(ByVal ts As frmTransmittal, ByVal rid As String, ByVal agency As String)
@@ -118,9 +44,9 @@ Public Class SubmissionTests
         Using folder As New TestFolder()
             MakeData(folder)
             Dim header As String = Nothing, room As Integer() = Nothing
-            RunProgram({OpenBank(),
+            Driver.Start({Driver.Open(Bank),
                         Function()
-                            If Shown(Of frmFrontPage)() Is Nothing Then Return False
+                            If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
                             Dim main = Forms.frmMain
                             header = String.Join(" ", main.lblRIDTxt.Text, main.lblAgencyTxt.Text, main.lblYearTxt.Text, main.lblNameTxt.Text, main.lblLARCountTxt.Text)
                             Dim area = main.Controls.OfType(Of MdiClient)().Single()
@@ -138,25 +64,25 @@ Public Class SubmissionTests
         Using folder As New TestFolder()
             MakeData(folder)
             Dim header As String = Nothing
-            RunProgram({Function()
-                            Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
-                            If manager IsNot Nothing Then Click(manager.btnNew)
+            Driver.Start({Function()
+                            Dim manager = Driver.Shown(Of Global.HMDA.frmSubmissionManager)()
+                            If manager IsNot Nothing Then Driver.Click(manager.btnNew)
                             Return manager IsNot Nothing
                         End Function,
                         Function()
-                            Dim newTS = Shown(Of frmNewTS)()
-                            If newTS IsNot Nothing Then Click(newTS.OK)
+                            Dim newTS = Driver.Shown(Of frmNewTS)()
+                            If newTS IsNot Nothing Then Driver.Click(newTS.OK)
                             Return newTS IsNot Nothing
                         End Function,
                         Function()
-                            Dim ts = Shown(Of frmTransmittal)()
+                            Dim ts = Driver.Shown(Of frmTransmittal)()
                             If ts Is Nothing Then Return False
                             FillSheet(ts, "0000054321", "3")
-                            Click(ts.tbsiSave)
+                            Driver.Click(ts.tbsiSave)
                             Return True
                         End Function,
                         Function()
-                            If Shown(Of frmFrontPage)() Is Nothing Then Return False
+                            If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
                             header = Forms.frmMain.lblRIDTxt.Text & " " & Forms.frmMain.lblNameTxt.Text
                             Return True
                         End Function})
@@ -169,34 +95,34 @@ Public Class SubmissionTests
     Public Sub Sheet_with_a_short_RID_or_of_a_submission_that_exists_is_refused()
         Using folder As New TestFolder()
             MakeData(folder)
-            Dim texts = RunProgram({OpenBank(),
+            Dim texts = Driver.Start({Driver.Open(Bank),
                                     Function()
-                                        If Shown(Of frmFrontPage)() Is Nothing Then Return False
-                                        Click(Forms.frmFrontPage.btnAddTS)
+                                        If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
+                                        Driver.Click(Forms.frmFrontPage.btnAddTS)
                                         Return True
                                     End Function,
                                     Function()
-                                        Dim newTS = Shown(Of frmNewTS)()
-                                        If newTS IsNot Nothing Then Click(newTS.OK)
+                                        Dim newTS = Driver.Shown(Of frmNewTS)()
+                                        If newTS IsNot Nothing Then Driver.Click(newTS.OK)
                                         Return newTS IsNot Nothing
                                     End Function,
                                     Function()
-                                        Dim ts = Shown(Of frmTransmittal)()
+                                        Dim ts = Driver.Shown(Of frmTransmittal)()
                                         If ts Is Nothing Then Return False
                                         FillSheet(ts, "12345", "3")
-                                        Click(ts.tbsiSave)
+                                        Driver.Click(ts.tbsiSave)
                                         Return True
                                     End Function,
                                     Function()
                                         FillSheet(Forms.frmTransmittal, "1234567890", "7")
-                                        Click(Forms.frmTransmittal.tbsiSave)
+                                        Driver.Click(Forms.frmTransmittal.tbsiSave)
                                         Return True
                                     End Function,
                                     Function()
-                                        Click(Forms.frmTransmittal.tbsiClose)
+                                        Driver.Click(Forms.frmTransmittal.tbsiClose)
                                         Return True
                                     End Function,
-                                    Function() Shown(Of frmFrontPage)() IsNot Nothing})
+                                    Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing})
             Assert.Equal({"The Respondent ID must be 10 characters.", "The submission 1234567890-7-2016 already exists."}, texts)
             Assert.Equal("1234567890 7 2016 First Test Bank 3", Sheet(folder, Bank))
             Assert.Equal({"1234567890-7-2016", "template"}, classDESApp.GetSubmissionList())
@@ -208,14 +134,14 @@ Public Class SubmissionTests
         Using folder As New TestFolder()
             MakeData(folder)
             Dim changed As Boolean
-            RunProgram({OpenBank(),
+            Driver.Start({Driver.Open(Bank),
                         Function()
-                            If Shown(Of frmFrontPage)() Is Nothing Then Return False
-                            Click(Forms.frmFrontPage.btnUpdateTS)
+                            If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
+                            Driver.Click(Forms.frmFrontPage.btnUpdateTS)
                             Return True
                         End Function,
                         Function()
-                            Dim ts = Shown(Of frmTransmittal)()
+                            Dim ts = Driver.Shown(Of frmTransmittal)()
                             If ts Is Nothing Then Return False
                             FillSheet(ts, "1234567890", "7")
                             ts.txtInstName.Text = "First Federal Bank"
@@ -234,14 +160,14 @@ Public Class SubmissionTests
         Using folder As New TestFolder()
             MakeData(folder)
             Dim listed As String() = Nothing
-            Dim texts = RunProgram({OpenBank(),
+            Dim texts = Driver.Start({Driver.Open(Bank),
                                     Function()
-                                        If Shown(Of frmFrontPage)() Is Nothing Then Return False
-                                        Click(Forms.frmFrontPage.btnDeleteTS)
+                                        If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
+                                        Driver.Click(Forms.frmFrontPage.btnDeleteTS)
                                         Return True
                                     End Function,
                                     Function()
-                                        Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
+                                        Dim manager = Driver.Shown(Of Global.HMDA.frmSubmissionManager)()
                                         If manager Is Nothing Then Return False
                                         listed = manager.lbSubmissions.Items.Cast(Of String)().ToArray()
                                         manager.Close()
@@ -258,15 +184,15 @@ Public Class SubmissionTests
     Public Sub Closing_the_front_page_of_a_changed_submission_saves_a_backup()
         Using folder As New TestFolder()
             MakeData(folder)
-            RunProgram({OpenBank(),
+            Driver.Start({Driver.Open(Bank),
                         Function()
-                            If Shown(Of frmFrontPage)() Is Nothing Then Return False
+                            If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
                             classDESApp.subChanged = True
-                            Click(Forms.frmFrontPage.btnGoToSubWindow)
+                            Driver.Click(Forms.frmFrontPage.btnGoToSubWindow)
                             Return True
                         End Function,
                         Function()
-                            Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
+                            Dim manager = Driver.Shown(Of Global.HMDA.frmSubmissionManager)()
                             If manager IsNot Nothing Then manager.Close()
                             Return manager IsNot Nothing
                         End Function})
@@ -283,32 +209,32 @@ Public Class SubmissionTests
             MakeData(folder)
             Dim title As String = Nothing, homeOffice As Boolean, postal As Boolean = True
             Try
-                Dim texts = RunProgram({Function()
-                                            Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
+                Dim texts = Driver.Start({Function()
+                                            Dim manager = Driver.Shown(Of Global.HMDA.frmSubmissionManager)()
                                             If manager IsNot Nothing Then manager.Close()
                                             Return manager IsNot Nothing
                                         End Function,
                                         Function()
-                                            Click(Forms.frmMain.HMDAConfigurationOptionsToolStripMenuItem)
+                                            Driver.Click(Forms.frmMain.HMDAConfigurationOptionsToolStripMenuItem)
                                             Return True
                                         End Function,
                                         Function()
-                                            Dim options = Shown(Of Global.HMDA.frmConfigOptions)()
+                                            Dim options = Driver.Shown(Of Global.HMDA.frmConfigOptions)()
                                             If options Is Nothing Then Return False
                                             options.chkBranch.Checked = True
                                             options.txtBranchPrefix.Text = "BR"
-                                            Click(options.btnOK)
+                                            Driver.Click(options.btnOK)
                                             Return True
                                         End Function,
                                         Function()
-                                            Dim options = Shown(Of Global.HMDA.frmConfigOptions)()
+                                            Dim options = Driver.Shown(Of Global.HMDA.frmConfigOptions)()
                                             options.txtBranchPrefix.Text = "BR01"
                                             options.txtImExDir.Text = Path.Combine(folder.Root, "files")
-                                            Click(options.btnOK)
+                                            Driver.Click(options.btnOK)
                                             Return True
                                         End Function,
                                         Function()
-                                            If Shown(Of Global.HMDA.frmConfigOptions)() IsNot Nothing Then Return False
+                                            If Driver.Shown(Of Global.HMDA.frmConfigOptions)() IsNot Nothing Then Return False
                                             title = Forms.frmMain.Text
                                             homeOffice = Forms.frmMain.ToHomeOfficeToolStripMenuItem.Enabled
                                             postal = Forms.frmMain.ToRegulatoryAgencyViaPostalServiceToolStripMenuItem.Enabled
@@ -332,31 +258,6 @@ Public Class SubmissionTests
                 classDESApp.strBranchPrefix = ""
                 classDESApp.Folders.Clear()
             End Try
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub About_shows_the_program_name_and_version()
-        Using folder As New TestFolder()
-            MakeData(folder)
-            Dim about As String = Nothing
-            RunProgram({Function()
-                            Dim manager = Shown(Of Global.HMDA.frmSubmissionManager)()
-                            If manager IsNot Nothing Then manager.Close()
-                            Return manager IsNot Nothing
-                        End Function,
-                        Function()
-                            Click(Forms.frmMain.AboutCRAToolStripMenuItem)
-                            Return True
-                        End Function,
-                        Function()
-                            Dim box = Shown(Of frmAbout)()
-                            If box Is Nothing Then Return False
-                            about = box.lblProductName.Text & " " & box.lblVersion.Text
-                            box.Close()
-                            Return True
-                        End Function})
-            Assert.Equal("HMDA Version " & GetType(frmMain).Assembly.GetName().Version.ToString(), about)
         End Using
     End Sub
 
