@@ -16,18 +16,18 @@ Public Class classRateSpread
         End Get
     End Property
 
-    ''' <summary>Loads the fixed-rate and adjustable-rate CSV files into the rate tables; False = failure.</summary>
+    ''' <summary>Loads the fixed-rate and adjustable-rate CSV files into the rate tables; True when loaded.</summary>
     ''' <remarks>
     ''' Each file: a header line, then one line per week "week start date, rate for term 1, ...,
     ''' rate for term 50". Both files are read before anything is stored: a line of another shape,
-    ''' or a file with no week, leaves the tables as they were and gives False. The weeks loaded
+    ''' or a file with no week, leaves the tables as they were and throws. The weeks loaded
     ''' replace the tables on file.
     ''' </remarks>
     Public Shared Function Import(ByVal fixedCsv As String, ByVal adjCsv As String) As Boolean
         Dim fixedWeeks = ReadTable(fixedCsv)
         Dim adjWeeks = ReadTable(adjCsv)
         If fixedWeeks Is Nothing OrElse adjWeeks Is Nothing Then
-            Return False
+            Throw New InvalidDataException("A rate table file is not a header line and weeks of 51 comma-delimited fields.")
         End If
 
         Dim cn As New SqlCeConnection("Data Source=" & DatabaseFile & ";Max Database Size = 4000;")

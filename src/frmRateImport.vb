@@ -32,15 +32,13 @@ Public Class frmRateImport
         Try
             ' On failure the form stays open with both paths kept, so the user can change a file
             ' and retry; the exception detail is not shown.
-            If classRateSpread.Import(txtFixedFilename.Text, txtAdjustableFilename.Text) = False Then
-                Throw New Exception("Rate table import failed.")
-            End If
+            classRateSpread.Import(txtFixedFilename.Text, txtAdjustableFilename.Text)
         Catch ex As Exception
             MessageBox.Show("An error occured importing the rate table files.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End Try
 
-        ' Reached only when Import succeeded.
+        ' Reached only when Import returned without throwing.
         MessageBox.Show("Rate tables imported successfully. The latest maturity date on file is" & Environment.NewLine & classRateSpread.GetLatestDateOnFile().ToShortDateString() & ".")
         Me.Close()
 

@@ -2,14 +2,8 @@ Imports System.Globalization
 Imports System.Net
 Imports HMDA
 
+''' <summary>The rate spread jobs, from frmMain's Utilities menu, the loan screen and the start-up, as a user runs them.</summary>
 Public Class RateSpreadTests
-
-    ''' <summary>The program's default form instances (My.Forms of HMDA).</summary>
-    Private Shared ReadOnly Property Forms As Global.HMDA.My.MyProject.MyForms
-        Get
-            Return Global.HMDA.My.MyProject.Forms
-        End Get
-    End Property
 
     ''' <summary>The start of this week: the tables the tests write end with it, so they are current.</summary>
     Private Shared ReadOnly ThisWeek As Date = Date.Today.AddDays(-Date.Today.DayOfWeek)
@@ -26,61 +20,30 @@ Public Class RateSpreadTests
         IO.File.WriteAllLines(file, lines)
     End Sub
 
-    ''' <summary>
-    ''' Runs the message loop: start once, then answer for every open form on each tick until
-    ''' finished. Start runs on a timer of its own, so a modal window it opens is answered.
-    ''' </summary>
-    Private Shared Sub Run(ByVal start As Action, ByVal answer As Action(Of Form), ByVal finished As Func(Of Boolean))
-        Dim kick As New Timer With {.Interval = 100}
-        Dim watch As New Timer With {.Interval = 200}
-        Dim begun As Boolean = False
-        AddHandler kick.Tick,
-            Sub()
-                kick.Stop()
-                begun = True
-                start()
-            End Sub
-        AddHandler watch.Tick,
-            Sub()
-                If Not begun Then Return
-                If finished() Then
-                    watch.Stop()
-                    Application.ExitThread()
-                    Return
-                End If
-                For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                    answer(open)
-                Next
-            End Sub
-        kick.Start()
-        watch.Start()
-        ' A quit left over from an earlier loop ends Run at once: run again until finished.
-        Do
-            Application.Run()
-        Loop Until begun AndAlso finished()
-        watch.Dispose()
+    ''' <summary>The rate table database with the tables of fixed.csv (base 3) and adjustable.csv (base 2).</summary>
+    Private Shared Sub MakeTables(ByVal folder As TestFolder)
+        folder.MakeDatabase("SecuritiesTable", "rates").Close()
+        WriteTable("fixed.csv", 3.0)
+        WriteTable("adjustable.csv", 2.0)
+        Assert.True(classRateSpread.Import("fixed.csv", "adjustable.csv"))
     End Sub
 
-    ''' <summary>Utilities > import rate tables with two files; the captions of the message boxes shown.</summary>
+    ''' <summary>Steps: closes the start-up's Submission Manager, then clicks the menu item of frmMain.</summary>
+    Private Shared Function FromMenu(ByVal item As Func(Of ToolStripMenuItem), ByVal ParamArray steps() As Func(Of Boolean)) As Func(Of Boolean)()
+        Dim all As New List(Of Func(Of Boolean)) From {Driver.UseWindow(Of frmSubmissionManager)(Sub(manager) manager.Close()),
+                                                       Function() Driver.Shown(Of frmSubmissionManager)() Is Nothing AndAlso Driver.Click(item())}
+        all.AddRange(steps)
+        Return all.ToArray()
+    End Function
+
+    ''' <summary>Utilities > Import Rate Tables with two files; the texts of the message boxes shown.</summary>
     Private Shared Function ImportWithForm(ByVal fixedCsv As String, ByVal adjCsv As String) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim importForm = Forms.frmRateImport
-        Run(Sub()
-                importForm.Show()
-                importForm.txtFixedFilename.Text = fixedCsv
-                importForm.txtAdjustableFilename.Text = adjCsv
-                importForm.btnBegin.PerformClick()
-            End Sub,
-            Sub(open)
-                If open.Modal Then
-                    captions.Add(open.Text)
-                    open.Close()
-                ElseIf open Is importForm AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal) Then
-                    open.Close()
-                End If
-            End Sub,
-            Function() importForm.IsDisposed)
-        Return captions
+        Return Driver.Start(FromMenu(Function() Driver.Forms.frmMain.ImportRSMenuItem,
+                                     Driver.UseWindow(Of frmRateImport)(Sub(form)
+                                                                            form.txtFixedFilename.Text = fixedCsv
+                                                                            form.txtAdjustableFilename.Text = adjCsv
+                                                                            Driver.Click(form.btnBegin)
+                                                                        End Sub)))
     End Function
 
     <Fact>
@@ -90,7 +53,7 @@ Public Class RateSpreadTests
             WriteTable("fixed.csv", 3.0)
             WriteTable("adjustable.csv", 2.0)
 
-            Assert.Equal({""}, ImportWithForm("fixed.csv", "adjustable.csv"))
+            Assert.StartsWith("Rate tables imported successfully.", ImportWithForm("fixed.csv", "adjustable.csv").Single())
 
             Assert.Equal(ThisWeek, classRateSpread.GetLatestDateOnFile())
             Assert.True(classRateSpread.CheckDate(Date.Today))
@@ -106,13 +69,10 @@ Public Class RateSpreadTests
     <Fact>
     Public Sub A_malformed_table_is_refused_and_the_tables_stay()
         Using folder As New TestFolder()
-            folder.MakeDatabase("SecuritiesTable", "rates").Close()
-            WriteTable("fixed.csv", 3.0)
-            WriteTable("adjustable.csv", 2.0)
-            Assert.True(classRateSpread.Import("fixed.csv", "adjustable.csv"))
+            MakeTables(folder)
             IO.File.AppendAllText("adjustable.csv", ThisWeek.AddDays(7).ToString("yyyy-MM-dd") & ",2.5,2.6" & Environment.NewLine)
 
-            Assert.Equal({"E R R O R"}, ImportWithForm("fixed.csv", "adjustable.csv"))
+            Assert.Equal({"An error occured importing the rate table files."}, ImportWithForm("fixed.csv", "adjustable.csv"))
 
             Assert.Equal(ThisWeek, classRateSpread.GetLatestDateOnFile())
             Assert.Equal("01.70", classRateSpread.CalculateRateSpread(ThisWeek, 5.0, 30, "1", True))
@@ -122,29 +82,18 @@ Public Class RateSpreadTests
     <Fact>
     Public Sub Batch_writes_the_good_record_and_logs_the_bad_one()
         Using folder As New TestFolder()
-            folder.MakeDatabase("SecuritiesTable", "rates").Close()
-            WriteTable("fixed.csv", 3.0)
-            WriteTable("adjustable.csv", 2.0)
-            Assert.True(classRateSpread.Import("fixed.csv", "adjustable.csv"))
+            MakeTables(folder)
             Dim day = ThisWeek.ToString("yyyy-MM-dd")
             IO.File.WriteAllLines("input.csv", {"A1,1," & day & ",5.00,30,1", "A2,3," & day & ",5.00,30,1"})
             Dim errorLog = IO.Path.Combine(Application.StartupPath, "RSCErrorLog.txt")
 
-            Dim batch As New frmRateBatch
-            Run(Sub()
-                    batch.Show()
-                    batch.txtInputFile.Text = IO.Path.GetFullPath("input.csv")
-                    batch.txtOutputFile.Text = IO.Path.GetFullPath("output.csv")
-                    batch.btnCalculate.PerformClick()
-                End Sub,
-                Sub(open)
-                    If TypeOf open Is frmRateMessage Then
-                        Forms.frmRateMessage.btnYes.PerformClick()
-                    ElseIf open Is batch AndAlso batch.lblResults.Visible AndAlso batch.btnClose.Enabled Then
-                        batch.Close()
-                    End If
-                End Sub,
-                Function() batch.IsDisposed)
+            Driver.Start(FromMenu(Function() Driver.Forms.frmMain.BatchRSCalcMenuItem,
+                                  Driver.UseWindow(Of frmRateBatch)(Sub(batch)
+                                                                        batch.txtInputFile.Text = IO.Path.GetFullPath("input.csv")
+                                                                        batch.txtOutputFile.Text = IO.Path.GetFullPath("output.csv")
+                                                                        Driver.Click(batch.btnCalculate)
+                                                                    End Sub),
+                                  Driver.UseWindow(Of frmRateMessage)(Sub(message) Driver.Click(message.btnYes))))
 
             Assert.Equal({"A1,1," & day & ",5,30,1,01.70"}, IO.File.ReadAllLines("output.csv"))
             Assert.Contains("(Line 2: A2,3," & day & ",5.00,30,1) - Invalid amortization type.", IO.File.ReadAllText(errorLog))
@@ -157,48 +106,30 @@ Public Class RateSpreadTests
         Using folder As New TestFolder()
             folder.MakeDatabase("template", "template").Close()
             folder.MakeDatabase("CENSUS", "census").Close()
-            folder.MakeDatabase("SecuritiesTable", "rates").Close()
-            WriteTable("fixed.csv", 3.0)
-            WriteTable("adjustable.csv", 2.0)
-            Assert.True(classRateSpread.Import("fixed.csv", "adjustable.csv"))
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing").SetValue("State", 146432)
+            Using cn = folder.MakeDatabase("1234567890-7-2016", "template")
+                TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName) values (?, ?, ?, ?)", "1234567890", "7", "2016", "First Test Bank")
+            End Using
+            MakeTables(folder)
 
-            Dim managerClosed, loanOpened As Boolean
             Dim spread As String = Nothing
-            Dim main = Forms.frmMain
-            Run(Sub() main.Show(),
-                Sub(open)
-                    If TypeOf open Is frmRateQuick Then
-                        Dim quick = DirectCast(open, frmRateQuick)
-                        quick.txtAPR.Text = "5.00"
-                        quick.txtLoanTerm.Text = "30"
-                        quick.cboAmortType.SelectedIndex = 0
-                        quick.btnCalculate.PerformClick()
-                        quick.btnOK.PerformClick()
-                    ElseIf TypeOf open Is frmSubmissionManager Then
-                        open.Close()
-                        managerClosed = True
-                    ElseIf open IsNot main AndAlso TypeOf open IsNot frmLoan Then
-                        open.Close()
-                    ElseIf managerClosed AndAlso Not loanOpened Then
-                        loanOpened = True
-                        ' Posted, so the calculator's modal loop runs outside this tick.
-                        main.BeginInvoke(New MethodInvoker(
-                            Sub()
-                                COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.add
-                                Forms.frmLoan.Show()
-                                Forms.frmLoan.txtLoanDate.Text = ThisWeek.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
-                                Forms.frmLoan.txtActionDate.Text = ThisWeek.AddDays(1).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
-                                Forms.frmLoan.cboActionType.SelectedIndex = 0
-                                Forms.frmLoan.cboLien.SelectedIndex = 0
-                                Forms.frmLoan.btnRateSpread.PerformClick()
-                                spread = Forms.frmLoan.txtRateSpread.Text
-                                Forms.frmLoan.Close()
-                                main.Close()
-                            End Sub))
-                    End If
-                End Sub,
-                Function() main.IsDisposed)
+            Driver.Start({Driver.Open("1234567890-7-2016"),
+                          Driver.Choose(Function() Driver.Forms.frmFrontPage.btnAddLAR),
+                          Driver.UseWindow(Of frmLoan)(Sub(loan)
+                                                           loan.txtLoanDate.Text = ThisWeek.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
+                                                           loan.txtActionDate.Text = ThisWeek.AddDays(1).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
+                                                           loan.cboActionType.SelectedIndex = 0
+                                                           loan.cboLien.SelectedIndex = 0
+                                                           Driver.Click(loan.btnRateSpread)
+                                                       End Sub),
+                          Driver.UseWindow(Of frmRateQuick)(Sub(quick)
+                                                                quick.txtAPR.Text = "5.00"
+                                                                quick.txtLoanTerm.Text = "30"
+                                                                quick.cboAmortType.SelectedIndex = 0
+                                                                quick.btnCalculate.PerformClick()
+                                                                Driver.Click(quick.btnOK)
+                                                            End Sub),
+                          Function() Driver.Shown(Of frmRateQuick)() Is Nothing,
+                          Driver.UseWindow(Of frmLoan)(Sub(loan) spread = loan.txtRateSpread.Text)})
 
             Assert.Equal("01.70", spread)
         End Using
@@ -215,10 +146,8 @@ Public Class RateSpreadTests
             WriteTable(IO.Path.Combine(served, "YieldTableFixed.csv"), 3.0)
             WriteTable(IO.Path.Combine(served, "YieldTableAdjustable.csv"), 2.0)
             IO.File.WriteAllText(IO.Path.Combine(served, "version.txt"), "HMDA 2016 0")
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing").SetValue("State", 146432)
 
-            Dim captions As New List(Of String)
-            Dim managerClosed As Boolean
+            Dim texts As List(Of String)
             Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
             free.Start()
             Dim port = CType(free.LocalEndpoint, IPEndPoint).Port
@@ -233,20 +162,7 @@ Public Class RateSpreadTests
                     settings(url.Key) = url.Value.Replace("127.0.0.1:8765", "127.0.0.1:" & port)
                 Next
                 settings.UpdateRateSpread = True
-                Dim main = Forms.frmMain
-                Run(Sub() main.Show(),
-                    Sub(open)
-                        If TypeOf open Is frmSubmissionManager Then
-                            open.Close()
-                            managerClosed = True
-                        ElseIf open Is main Then
-                            If managerClosed Then main.Close()
-                        Else
-                            captions.Add(open.Text)
-                            open.Close()
-                        End If
-                    End Sub,
-                    Function() main.IsDisposed)
+                texts = Driver.Start({Driver.UseWindow(Of frmSubmissionManager)(Sub(manager) manager.Close())})
             Finally
                 For Each url In urls
                     settings(url.Key) = url.Value
@@ -255,7 +171,7 @@ Public Class RateSpreadTests
                 server.Stop()
             End Try
 
-            Assert.Empty(captions)
+            Assert.Empty(texts)
             Assert.Equal(ThisWeek, classRateSpread.GetLatestDateOnFile())
             Assert.Equal("03.95", classRateSpread.CalculateRateSpread(ThisWeek, 6.0, 5, "2", False))
         End Using
