@@ -74,9 +74,9 @@ Friend Module HmdaFileLayout
         Return ts
     End Function
 
-    ''' <summary>Reads a LAR record; Nothing when the line is not one. rid and agency get the record's respondent.</summary>
+    ''' <summary>Reads a LAR record (110 characters at least); Nothing when the line is not one. rid and agency get the record's respondent.</summary>
     Friend Function ReadLar(ByVal line As String, ByRef rid As String, ByRef agency As String) As classLoan
-        If line Is Nothing OrElse Not line.StartsWith("2") Then
+        If line Is Nothing OrElse Not line.StartsWith("2") OrElse line.Length < 110 Then
             Return Nothing
         End If
         rid = Field(line, 1, 10)

@@ -83,6 +83,9 @@ Public Class frmImportStatus
             ' after the worker has finished.
             If classImportHMDA.manageOutcome Then
                 COMMON.classDESApp.subChanged = True
+                If classImportHMDA.manageSLeftOut <> "" Then
+                    MessageBox.Show("These lines of the file are not LAR records and were not imported: " & classImportHMDA.manageSLeftOut & ".", "W A R N I N G", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End If
                 Dim NumReplaced As Integer
                 NumReplaced = classImportHMDA.manageNumReplaced
                 Dim NumIgnored As Integer
