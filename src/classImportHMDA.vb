@@ -36,7 +36,7 @@ Public Class classImportHMDA
     Public Shared manageNumReplaced As Integer
     Public Shared manageNumIgnored As Integer
     ''' <summary>The numbers of the lines of the file that are not LAR records and were left out.</summary>
-    Public Shared manageSLeftOut As String = ""
+    Public Shared manageLinesLeftOut As String = ""
 
     ' Between ImportTS and the end of ImportLARs: the submission open before the import ("" for
     ' none), the target database, whether the import created it, and the copy of it taken before
@@ -108,7 +108,7 @@ Public Class classImportHMDA
         manageNumAdded = 0
         manageNumReplaced = 0
         manageNumIgnored = 0
-        manageSLeftOut = ""
+        manageLinesLeftOut = ""
         auditLines = New DataTable("Audit")
         auditLines.Columns.Add("Audit")
         If branchImport Then
@@ -185,10 +185,10 @@ Public Class classImportHMDA
                         End Select
                         auditLines.Rows.Add("LAR " & loan.loanNumber & " " & action)
                     ElseIf lines(i).Trim <> "" Then
-                        If manageSLeftOut <> "" Then
-                            manageSLeftOut &= ", "
+                        If manageLinesLeftOut <> "" Then
+                            manageLinesLeftOut &= ", "
                         End If
-                        manageSLeftOut &= (i + 1).ToString
+                        manageLinesLeftOut &= (i + 1).ToString
                         auditLines.Rows.Add("Line " & (i + 1) & " left out: not a LAR record")
                     End If
                     If i * 100 \ (lines.Length - 1) > percent Then

@@ -83,8 +83,8 @@ Public Class frmImportStatus
             ' after the worker has finished.
             If classImportHMDA.manageOutcome Then
                 COMMON.classDESApp.subChanged = True
-                If classImportHMDA.manageSLeftOut <> "" Then
-                    MessageBox.Show("These lines of the file are not LAR records and were not imported: " & classImportHMDA.manageSLeftOut & ".", "W A R N I N G", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                If classImportHMDA.manageLinesLeftOut <> "" Then
+                    MessageBox.Show("These lines of the file are not LAR records and were not imported: " & classImportHMDA.manageLinesLeftOut & ".", "W A R N I N G", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
                 Dim NumReplaced As Integer
                 NumReplaced = classImportHMDA.manageNumReplaced
