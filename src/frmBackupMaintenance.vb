@@ -10,8 +10,10 @@ Public Class frmBackupMaintenance
         ' call.
         backupTable.Clear()
 
-        Dim files As String()
-        files = Directory.GetFiles(classDESApp.strAutobackDir)
+        Dim files As String() = New String() {}
+        If Directory.Exists(classDESApp.strAutobackDir) Then
+            files = Directory.GetFiles(classDESApp.strAutobackDir)
+        End If
 
         Dim respIDAgencyYear As String = ""
         Dim dateTime As String = ""
@@ -54,6 +56,10 @@ Public Class frmBackupMaintenance
         ' Hidden rather than removed, because Delete and Restore read the full path from this
         ' column. It exists only after DataSource is set.
         dgBackup.Columns("File Name").Visible = False
+        ' The first row is current once the list is filled, as Windows makes it.
+        If dgBackup.Rows.Count > 0 Then
+            dgBackup.CurrentCell = dgBackup.Rows(0).Cells(0)
+        End If
 
     End Sub
 

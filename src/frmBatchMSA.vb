@@ -130,16 +130,15 @@ Public Class frmBatchMSA
     End Sub
 
     ''' <summary>
-    ''' Returns True when at least one printer is installed, or when the report engine prints
-    ''' without one. The audit trail needs this before it prints.
+    ''' Returns True when at least one printer is installed. The audit trail needs this before it
+    ''' prints.
     ''' </summary>
     Function PrinterDefined() As Boolean
         ' Add reference to System.Drawing
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Return True
         End If
-        ' Mono lists no printer here; the report engine then prints into its spool folder.
-        Return True
+        Return False
     End Function
 
     Private Sub frmBatchMSA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -162,15 +162,13 @@ Public Class frmGlobalModify
         End If
     End Sub
     ''' <summary>
-    ''' True when at least one printer is installed, or when the report engine prints without one.
-    ''' The default printer is not checked.
+    ''' True when at least one printer is installed. The default printer is not checked.
     ''' </summary>
     Public Function PrinterDefined() As Boolean
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Return True
         Else
-            ' Mono lists no printer here; the report engine then prints into its spool folder.
-            Return True
+            Return False
         End If
     End Function
     ''' <summary>

@@ -69,7 +69,11 @@ Namespace Global.COMMON
             Dim dir As String = Path.Combine(Environment.CurrentDirectory, name)
             ' one chosen in the configuration options (classDESApp.Options) comes first
             If Folders.ContainsKey(name) AndAlso Folders(name) <> "" Then dir = Folders(name).TrimEnd(Path.DirectorySeparatorChar)
-            Directory.CreateDirectory(dir)
+            ' One that can't be made (such as a path under a file) is left for its user to refuse.
+            Try
+                Directory.CreateDirectory(dir)
+            Catch ex As Exception
+            End Try
             Return dir & Path.DirectorySeparatorChar
         End Function
 

@@ -15,13 +15,7 @@ Namespace Global.COMMON
 
         ''' <summary>Copies the database of the submission subName into the backup folder.</summary>
         Public Shared Function CreateBackupFile(ByVal subName As String, ByVal auto As Boolean) As BackupReturn
-            Dim dir As String
-            Try
-                dir = classDESApp.strAutobackDir
-            Catch ex As Exception
-                LogError("Backup of " & subName & " failed - " & ex.Message)
-                Return BackupReturn.DirectoryNotFound
-            End Try
+            Dim dir As String = classDESApp.strAutobackDir
             If Not Directory.Exists(dir) Then
                 Return BackupReturn.DirectoryNotFound
             End If

@@ -2,13 +2,19 @@ Imports HMDA
 Imports COMMON
 
 ''' <summary>
-''' The utilities of the Edit and Utilities menus, each run through its form as the menu opens it,
-''' on submissions made in a test folder.
+''' The utilities of the Edit and Utilities menus, each reached from the program's start through
+''' frmMain's menus on a submission made in a test folder.
 ''' </summary>
 Public Class UtilityTests
 
     Private Const Sub2016 As String = "1234567890-7-2016"
     Private Const Sub2017 As String = "1234567890-7-2017"
+
+    Private Shared ReadOnly Property Main As frmMain
+        Get
+            Return Driver.Forms.frmMain
+        End Get
+    End Property
 
     <Fact>
     Public Sub Batch_MSA_fills_the_MSA_of_a_loan_from_the_census_and_prints_the_audit_trail()
@@ -17,10 +23,14 @@ Public Class UtilityTests
                 TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", "001", "41860", "4001.00")
             End Using
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20160302|1|NA|06|001|9999.99")
-            Dim form As New frmBatchMSA
-            form.chkAuditTrail.Checked = True
-            Drive(form, Function() Clicked(form.btnBegin))
+            Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.BatchMSAMDToolStripMenuItem),
+                                     Driver.UseWindow(Of frmBatchMSA)(Sub(form)
+                                                                          form.chkAuditTrail.Checked = True
+                                                                          Driver.Click(form.btnBegin)
+                                                                      End Sub),
+                                     Closed(Of frmBatchMSA)())
 
+            Assert.Equal({"Batch MSA/MD completed successfully"}, texts)
             Assert.Equal("A1 41860 3,A2 NA 2", Query(Sub2016, "select group_concat(LoanNumber || ' ' || MSA_Code || ' ' || Status) from LAR"))
             Assert.Contains("CHANGED LAR RECORD: A1  PREVIOUS MSA/MD VALUE = NA   NEW MSA/MD VALUE = 41860", Spooled("HMDA Batch MSA_MD Audit Trail Report"))
         End Using
@@ -31,11 +41,12 @@ Public Class UtilityTests
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2017)
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20161201|1|NA|06|001|4001.00", "A3|20170105|1|NA|06|001|4001.00")
-            Dim form As New frmMoveLar
-            Drive(form, Function()
-                            form.cboSubmissionTo.Text = Sub2017
-                            Return Clicked(form.btnBegin)
-                        End Function)
+            OnSubmission(Sub2016, Driver.Choose(Function() Main.MoveLARsToolStripMenuItem),
+                         Driver.UseWindow(Of frmMoveLar)(Sub(form)
+                                                             form.cboSubmissionTo.Text = Sub2017
+                                                             Driver.Click(form.btnBegin)
+                                                         End Sub),
+                         Closed(Of frmMoveLar)())
 
             Assert.Equal("A1 3,A2 3", Query(Sub2017, "select group_concat(LoanNumber || ' ' || Status) from LAR"))
             Assert.Equal("A3", Query(Sub2016, "select group_concat(LoanNumber) from LAR"))
@@ -47,12 +58,13 @@ Public Class UtilityTests
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2017, "A1|20160101|4|NA|06|001|4001.00")
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20161201|1|NA|06|001|4001.00")
-            Dim form As New frmMoveLar
-            Drive(form, Function()
-                            form.cboSubmissionTo.Text = Sub2017
-                            Return Clicked(form.btnBegin)
-                        End Function,
-                        Function() Application.OpenForms.OfType(Of frmMoveLarMsg)().Any() AndAlso Clicked(Global.HMDA.My.MyProject.Forms.frmMoveLarMsg.btnYes))
+            OnSubmission(Sub2016, Driver.Choose(Function() Main.MoveLARsToolStripMenuItem),
+                         Driver.UseWindow(Of frmMoveLar)(Sub(form)
+                                                             form.cboSubmissionTo.Text = Sub2017
+                                                             Driver.Click(form.btnBegin)
+                                                         End Sub),
+                         Driver.UseWindow(Of frmMoveLarMsg)(Sub(message) Driver.Click(message.btnYes)),
+                         Closed(Of frmMoveLar)())
 
             Assert.Equal("A1 4,A2 1", Query(Sub2017, "select group_concat(LoanNumber || ' ' || LoanType) from LAR"))
             Assert.Equal("A1", Query(Sub2016, "select group_concat(LoanNumber) from LAR"))
@@ -65,13 +77,14 @@ Public Class UtilityTests
     Public Sub Global_Modify_changes_the_field_on_the_chosen_loans_only()
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20160302|2|NA|06|001|4001.00", "A3|20160303|1|NA|06|001|4001.00")
-            Dim form As New frmGlobalModify
-            Drive(form, Function()
-                            form.chkAuditTrail.Checked = True
-                            form.cboToValue.SelectedValue = "3"
-                            form.cboFromValue.SelectedValue = "1"
-                            Return Clicked(form.btnBegin)
-                        End Function)
+            OnSubmission(Sub2016, Driver.Choose(Function() Main.GlobalModifyToolStripMenuItem),
+                         Driver.UseWindow(Of frmGlobalModify)(Sub(form)
+                                                                  form.chkAuditTrail.Checked = True
+                                                                  form.cboToValue.SelectedValue = "3"
+                                                                  form.cboFromValue.SelectedValue = "1"
+                                                                  Driver.Click(form.btnBegin)
+                                                              End Sub),
+                         Closed(Of frmGlobalModify)())
 
             Assert.Equal("A1 3 3 NA,A2 2 2 NA,A3 3 3 NA", Query(Sub2016, "select group_concat(LoanNumber || ' ' || LoanType || ' ' || Status || ' ' || MSA_Code) from LAR"))
             Dim trail = Spooled("HMDA Global Modify Audit Trail Report")
@@ -84,25 +97,45 @@ Public Class UtilityTests
     Public Sub A_restored_backup_brings_back_a_deleted_loan()
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20160302|1|NA|06|001|4001.00")
-            Dim form As New frmBackupMaintenance
-            Drive(form,
-                  Function() Clicked(form.btnBackup),
-                  Function()
-                      Dim backup = Global.HMDA.My.MyProject.Forms.frmBackup
-                      If Not backup.Visible OrElse backup.lbSubmissions.Items.Count = 0 Then Return False
-                      backup.lbSubmissions.SelectedItem = Sub2016
-                      Return Clicked(backup.btnBackup)
-                  End Function,
-                  Function()
-                      If form.dgBackup.Rows.Count = 0 Then Return False
-                      Query(Sub2016, "delete from LAR where LoanNumber = 'A2'")
-                      form.dgBackup.CurrentCell = form.dgBackup.Rows(0).Cells(0)
-                      Return Clicked(form.btnRestore)
-                  End Function,
-                  Function() Clicked(form.btnCancel))
+            Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.BackupMaintenanceToolStripMenuItem),
+                                     NewBackup(), BackUpOf(Sub2016),
+                                     Function()
+                                         Dim manager = Driver.Shown(Of frmBackupMaintenance)()
+                                         If manager Is Nothing OrElse manager.dgBackup.Rows.Count = 0 Then Return False
+                                         Query(Sub2016, "delete from LAR where LoanNumber = 'A2'")
+                                         Return Driver.Click(manager.btnRestore)
+                                     End Function,
+                                     Driver.UseWindow(Of frmBackupMaintenance)(Sub(manager) Driver.Click(manager.btnCancel)),
+                                     Closed(Of frmBackupMaintenance)())
 
             Assert.Equal("A1,A2", Query(Sub2016, "select group_concat(LoanNumber) from LAR"))
-            Assert.Matches("^" & Sub2016 & "-\d{14}\.mbk$", Path.GetFileName(Directory.GetFiles(classDESApp.strAutobackDir).Single()))
+            Assert.Equal("Backup was successfully restored.", texts.Last())
+            Assert.Matches("^" & Sub2016 & "-\d{14}\.mbk$", Path.GetFileName(Directory.GetFiles(Path.Combine(folder.Root, "Autobackup")).Single()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_backup_folder_that_cannot_be_made_is_refused_by_New_Backup()
+        Dim optionsFile = Path.Combine(Application.StartupPath, "options.cfg")
+        Using folder As New TestFolder()
+            MakeSubmission(folder, Sub2016)
+            File.WriteAllText(Path.Combine(folder.Root, "afile"), "")
+            Dim unusable = Path.Combine(folder.Root, "afile", "backups")
+            Try
+                Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.HMDAConfigurationOptionsToolStripMenuItem),
+                                         Driver.UseWindow(Of Global.HMDA.frmConfigOptions)(Sub(options)
+                                                                                               options.txtAutobackDir.Text = unusable
+                                                                                               Driver.Click(options.btnOK)
+                                                                                           End Sub),
+                                         Driver.Choose(Function() Main.BackupMaintenanceToolStripMenuItem),
+                                         NewBackup(), BackUpOf(Sub2016),
+                                         Closed(Of frmBackup)())
+
+                Assert.Equal({"The export location" & unusable & Path.DirectorySeparatorChar & Environment.NewLine & " is not valid."}, texts)
+            Finally
+                File.Delete(optionsFile)
+                classDESApp.Folders.Clear()
+            End Try
         End Using
     End Sub
 
@@ -111,8 +144,12 @@ Public Class UtilityTests
         Using folder As New TestFolder()
             folder.MakeDatabase("template", "template").Close()
             MakeSubmission(folder, Sub2016, "A1|20161105|1|NA|06|001|4001.00", "A2|20170110|2|NA|06|001|4001.00")
+            ' The menu item Edit > Year-End is disabled in frmMain's designer and nothing enables it:
+            ' the form is shown as its menu handler shows it, on the submission opened as Open does.
+            classDESApp.submission = New classSubmission()
+            classDESApp.submission.Load(Sub2016)
             Dim form As New frmYearEnd
-            Drive(form, Function() Clicked(form.btnBegin))
+            Driver.Show(form, {Function() Driver.Click(form.btnBegin), Closed(Of frmYearEnd)()})
 
             Assert.Equal("1234567890 7 2017 First Test Bank 3", Query(Sub2017, "select RespID || ' ' || AgcyCode || ' ' || actvYear || ' ' || InstName || ' ' || Status from Transmittal"))
             Assert.Equal("A2 2 3", Query(Sub2017, "select group_concat(LoanNumber || ' ' || LoanType || ' ' || Status) from LAR"))
@@ -125,7 +162,7 @@ Public Class UtilityTests
 
     ''' <summary>
     ''' Makes data/name.sdf with its transmittal sheet and loans given as "number|action date|loan
-    ''' type|MSA|state|county|tract" (status 2), and opens it as the submission manager does.
+    ''' type|MSA|state|county|tract" (status 2).
     ''' </summary>
     Private Shared Sub MakeSubmission(ByVal folder As TestFolder, ByVal name As String, ByVal ParamArray loans As String())
         Dim parts = name.Split("-"c)
@@ -135,14 +172,35 @@ Public Class UtilityTests
                 TestFolder.Execute(cn, "insert into LAR (LoanNumber, ActionDate, LoanType, MSA_Code, State_Code, County_Code, Tract_Code, Status) values (?, ?, ?, ?, ?, ?, ?, '2')", loan.Split("|"c).Cast(Of Object)().ToArray())
             Next
         End Using
-        classDESApp.submission = New classSubmission()
-        classDESApp.submission.Load(name)
     End Sub
 
-    ''' <summary>Clicks the button from the message loop, not inside the tick: Mono's timer doesn't tick again while its handler runs.</summary>
-    Private Shared Function Clicked(ByVal button As Button) As Boolean
-        button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
-        Return True
+    ''' <summary>
+    ''' Starts the program, opens the submission name and takes the steps; returns the texts of the
+    ''' message boxes (a question about restoring is answered Yes, another about moving more loans
+    ''' Cancel, the rest OK).
+    ''' </summary>
+    Private Shared Function OnSubmission(ByVal name As String, ByVal ParamArray steps As Func(Of Boolean)()) As List(Of String)
+        Return Driver.Start({Driver.Open(name)}.Concat(steps).ToArray(),
+                            Function(text) If(text.StartsWith("Are you sure you want to restore"), DialogResult.Yes,
+                                              If(text.Contains("Do you want to move more loans?"), DialogResult.Cancel, DialogResult.OK)))
+    End Function
+
+    ''' <summary>A step: waits until no window of type T is on screen.</summary>
+    Private Shared Function Closed(Of T As Form)() As Func(Of Boolean)
+        Return Function() Driver.Shown(Of T)() Is Nothing
+    End Function
+
+    ''' <summary>A step: New Backup in Backup and Restore.</summary>
+    Private Shared Function NewBackup() As Func(Of Boolean)
+        Return Driver.UseWindow(Of frmBackupMaintenance)(Sub(manager) Driver.Click(manager.btnBackup))
+    End Function
+
+    ''' <summary>A step: Backup of the submission name in New Backup.</summary>
+    Private Shared Function BackUpOf(ByVal name As String) As Func(Of Boolean)
+        Return Driver.UseWindow(Of frmBackup)(Sub(backup)
+                                                  backup.lbSubmissions.SelectedItem = name
+                                                  Driver.Click(backup.btnBackup)
+                                              End Sub)
     End Function
 
     Private Shared Function Query(ByVal name As String, ByVal sql As String) As Object
@@ -157,39 +215,5 @@ Public Class UtilityTests
         Dim spool = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "spool")
         Return File.ReadAllText(Directory.GetFiles(spool, name & "-*.pdf").OrderBy(Function(f) File.GetLastWriteTimeUtc(f)).Last())
     End Function
-
-    ''' <summary>
-    ''' Runs form as the menu shows it. Each tick of a timer answers the message box that is up
-    ''' (Yes when it asks, else it closes it) or else tries the next step, which returns False
-    ''' while its window is not ready yet. The forms close themselves when their run ends; after
-    ''' 30 seconds whatever is still open is closed, so nothing is left waiting.
-    ''' </summary>
-    Private Shared Sub Drive(ByVal form As Form, ByVal ParamArray steps As Func(Of Boolean)())
-        Dim nextStep = 0, ticks = 0
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick,
-            Sub()
-                ticks += 1
-                Dim open = Application.OpenForms.Cast(Of Form)().ToArray()
-                Dim box = open.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                If ticks > 300 Then
-                    watch.Stop()
-                    For Each f In open.Reverse()
-                        f.Close()
-                    Next
-                ElseIf box IsNot Nothing Then
-                    Dim yes = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                    If yes IsNot Nothing Then yes.PerformClick() Else box.Close()
-                ElseIf nextStep < steps.Length Then
-                    Dim current = nextStep
-                    nextStep += 1
-                    If Not steps(current)() Then nextStep = current
-                End If
-            End Sub
-        watch.Start()
-        Application.Run(form)
-        watch.Stop()
-        Assert.True(ticks <= 300, "the form was still open after 30 seconds")
-    End Sub
 
 End Class
