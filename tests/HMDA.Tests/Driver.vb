@@ -172,7 +172,15 @@ Public Class Driver
     ''' its loop outside the step); True, so that a step can end with it.
     ''' </summary>
     Public Shared Function Click(ByVal item As Object) As Boolean
-        Application.OpenForms(0).BeginInvoke(New MethodInvoker(Sub() item.PerformClick()))
+        Application.OpenForms(0).BeginInvoke(New MethodInvoker(
+            Sub()
+                Try
+                    item.PerformClick()
+                Catch ex As Exception
+                    ' Mono keeps what a posted call throws; the click's fault is the loop's, as on Windows.
+                    Application.OnThreadException(ex)
+                End Try
+            End Sub))
         Return True
     End Function
 
