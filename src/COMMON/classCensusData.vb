@@ -58,7 +58,7 @@ Namespace Global.COMMON
                 Dim reader As SqlCeDataReader = cmd.ExecuteReader()
                 Dim result As String = ""
                 If reader.Read() Then
-                    result = AsText(reader("County_Name")) & ";" & AsText(reader("MSA_Code")) & ";" & AsText(reader("MSA_Name"))
+                    result = AsText(reader("County_Name")) & ";" & AsText(reader("MSA_Code")).PadLeft(5, "0"c) & ";" & AsText(reader("MSA_Name"))
                 End If
                 reader.Close()
                 Return result

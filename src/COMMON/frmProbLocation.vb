@@ -79,7 +79,7 @@ Namespace Global.COMMON
             While reader.Read()
                 Dim msaCode As String = classCensusData.AsText(reader("MSA_Code"))
                 Dim item As String = classCensusData.AsText(reader("County_Code")).PadRight(3) & "  "
-                If msaCode = "00000" Then
+                If msaCode = "0" Then
                     item &= "NA     " & classCensusData.AsText(reader("County_Name"))
                 Else
                     item &= msaCode.PadRight(5) & "  " & classCensusData.AsText(reader("County_Name")) &

@@ -21,20 +21,22 @@ CREATE TABLE County (
     Year NVARCHAR(4) NOT NULL
 );
 
--- Which county lies in which MSA/MD ("00000" when in none), with the names.
+-- Which county lies in which MSA/MD ("00000" when in none), with the names. MSA_Code is a
+-- number, so a county in no MSA/MD is found under "00000" and under "0" (batch edit's code).
 CREATE TABLE StateCountyMSANames (
     Year NVARCHAR(4) NOT NULL,
     State_Code NVARCHAR(2) NOT NULL,
     County_Code NVARCHAR(3) NOT NULL,
-    MSA_Code NVARCHAR(5) NOT NULL,
+    MSA_Code NUMERIC(5) NOT NULL,
     County_Name NVARCHAR(100),
     MSA_Name NVARCHAR(100)
 );
 
+-- The tracts of each county by its MSA/MD (a number as above); tract "0" where a loan may give NA.
 CREATE TABLE Census (
     Year NVARCHAR(4) NOT NULL,
     State_Code NVARCHAR(2) NOT NULL,
     County_Code NVARCHAR(3) NOT NULL,
-    MSA_Code NVARCHAR(5) NOT NULL,
+    MSA_Code NUMERIC(5) NOT NULL,
     Tract_Code NVARCHAR(7) NOT NULL
 );

@@ -3,43 +3,54 @@ Imports COMMON
 
 Public Class BatchEditTests
 
+    Private Const Bank As String = "1234567890-7-2016"
+
+    ''' <summary>
+    ''' The census: county 06 001 (Alameda) in MSA/MD 41860 with tract 4001.00, and county 06 003
+    ''' (Amador) in no MSA/MD with tract 0501.00.
+    ''' </summary>
+    Private Shared Sub MakeCensus(ByVal folder As TestFolder)
+        Using census = folder.MakeDatabase("CENSUS", "census")
+            TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
+            TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
+            For Each county In {({"001", "Alameda", "41860", "4001.00"}), ({"003", "Amador", "00000", "0501.00"})}
+                TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", county(0), county(1), "2016")
+                TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code, County_Name) values (?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(1))
+                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(3))
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CheckCensusData_writes_the_codes_of_locations_not_on_file()
         Using folder As New TestFolder()
-            Using census = folder.MakeDatabase("CENSUS", "census")
-                TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
-                TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
-                TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", "001", "Alameda", "2016")
-                TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code) values (?, ?, ?, ?)", "2016", "06", "001", "41860")
-                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", "001", "41860", "4001.00")
-            End Using
+            MakeCensus(folder)
             Using edits = folder.MakeDatabase("edits", "template")
-                For Each loan In {"ON-FILE", "BAD-COUNTY", "NO-MSA"}
+                For Each loan In {"ON-FILE", "BAD-COUNTY", "NO-MSA", "NA-COUNTY"}
                     TestFolder.Execute(edits, "insert into TempLar (LoanNumber, ValidityEditCodes) values (?, '')", loan)
                 Next
 
                 classBatchEdit.CheckCensusData("41860", "06", "001", "4001.00", "2016", edits, "ON-FILE")
                 classBatchEdit.CheckCensusData("41860", "06", "999", "4001.00", "2016", edits, "BAD-COUNTY")
                 classBatchEdit.CheckCensusData("", "06", "001", "4001.00", "2016", edits, "NO-MSA")
+                ' A county in no MSA/MD: batch edit looks it up under MSA "0", the loan screen under "00000".
+                classBatchEdit.CheckCensusData("NA", "06", "003", "0501.00", "2016", edits, "NA-COUNTY")
 
                 Dim codes = Function(loan As String) TestFolder.Execute(edits, "select ValidityEditCodes from TempLar where LoanNumber = ?", loan)
                 Assert.Equal("", codes("ON-FILE"))
                 Assert.Equal("V295, V290, ", codes("BAD-COUNTY"))
                 Assert.Equal("V280, ", codes("NO-MSA"))
+                Assert.Equal("", codes("NA-COUNTY"))
             End Using
+            classDESApp.submission = New classSubmission
+            Assert.Equal("Amador;00000;", classCensusData.GetCountyandMSA("06", "003"))
         End Using
     End Sub
 
-    ''' <summary>A submission with a clean loan, a loan in a county not on file and a loan with a syntax error.</summary>
+    ''' <summary>The submission Bank with a clean loan, a loan in a county not on file and a loan with a syntax error.</summary>
     Private Shared Function MakeSubmission(ByVal folder As TestFolder) As String
-        Using census = folder.MakeDatabase("CENSUS", "census")
-            TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
-            TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
-            TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", "001", "Alameda", "2016")
-            TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code) values (?, ?, ?, ?)", "2016", "06", "001", "41860")
-            TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", "001", "41860", "4001.00")
-        End Using
-        Using submission = folder.MakeDatabase("1234567890-7-2016", "template")
+        MakeCensus(folder)
+        Using submission = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, InstAddress, InstCity, InstState, InstZip, ContactName, ContactPhone, ContactFax, ContactEmail) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
                 "1234567890", "7", "2016", "12-3456789", "First Test Bank", "1 Main St", "Oakland", "CA", "94612", "Pat Lee", "510-555-0100", "510-555-0101", "pat@example.com")
             For Each loan In {({"CLEAN", "00200", "001"}), ({"BAD-COUNTY", "00200", "999"}), ({"BAD-AMOUNT", "2OO", "001"})}
@@ -47,35 +58,24 @@ Public Class BatchEditTests
                     loan(0), loan(1), loan(2))
             Next
         End Using
-        classDESApp.submission = New classSubmission
-        classDESApp.submission.Load("1234567890-7-2016")
-        Return classDESApp.submission.Filename
+        Return Path.Combine(folder.Root, "data", Bank & ".sdf")
     End Function
 
     <Fact>
     Public Sub Batch_edit_stores_each_loans_codes_and_status_and_shows_the_status_report()
         Using folder As New TestFolder()
-            MakeSubmission(folder)
+            Dim file = MakeSubmission(folder)
             Dim report As rptBatchEdit = Nothing
-            Dim watch As New Timer With {.Interval = 100}
-            AddHandler watch.Tick,
-                Sub()
-                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                        If TypeOf open Is frmReportViewer Then
-                            report = DirectCast(DirectCast(open, frmReportViewer).rpt, rptBatchEdit)
-                            open.Close()
-                        End If
-                    Next
-                End Sub
-            watch.Start()
-            ' The export checklist's "Run Batch Edit".
-            Dim checklist = HMDA.My.MyProject.Forms.frmExportSubChklst
-            AddHandler checklist.Shown, Sub() checklist.BeginInvoke(Sub() checklist.btnBatch.PerformClick())
-            checklist.ShowDialog()
-            HMDA.My.MyProject.Forms.frmExportSubChklst = Nothing
-            watch.Stop()
+            Driver.Start({Driver.Open(Bank),
+                          Driver.Choose(Function() Driver.Forms.frmFrontPage.btnBatchEdit),
+                          Driver.UseWindow(Of frmReportViewer)(Sub(viewer)
+                                                                   report = DirectCast(viewer.rpt, rptBatchEdit)
+                                                                   viewer.Close()
+                                                               End Sub),
+                          Function() Driver.Shown(Of frmBatchEdit)() Is Nothing})
 
-            Using cn = classDESApp.submission.Connect()
+            Using cn As New SqlCeConnection("Data Source=" & file)
+                cn.Open()
                 Dim row = Function(loan As String) TestFolder.Execute(cn, "select Status || '|' || SyntaxEditCodes || '|' || ValidityEditCodes from LAR where LoanNumber = ?", loan)
                 Assert.Equal("2||", row("CLEAN"))
                 Assert.Equal("1||V295 V290", row("BAD-COUNTY"))
@@ -93,10 +93,23 @@ Public Class BatchEditTests
         Using folder As New TestFolder()
             Dim file = MakeSubmission(folder)
             Dim before = IO.File.ReadAllBytes(file)
-            Dim form As New frmBatchEdit
-            ' After the form's own Shown handler has started the run.
-            AddHandler form.Shown, Sub() form.btnCancel.PerformClick()
-            Assert.Equal(DialogResult.Cancel, form.ShowDialog())
+            Dim texts As List(Of String)
+            ' Held while Cancel is pressed, this lock keeps the run at its first step.
+            Using hold As New SqlCeConnection("Data Source=" & file)
+                texts = Driver.Start({Driver.Open(Bank),
+                                      Function()
+                                          If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
+                                          hold.Open()
+                                          TestFolder.Execute(hold, "begin exclusive")
+                                          Return Driver.Click(Driver.Forms.frmMain.BatchEditToolStripMenuItem)
+                                      End Function,
+                                      Driver.UseWindow(Of frmBatchEdit)(Sub(form)
+                                                                            form.btnCancel.PerformClick()
+                                                                            hold.Close()
+                                                                        End Sub),
+                                      Function() Driver.Shown(Of frmBatchEdit)() Is Nothing})
+            End Using
+            Assert.Empty(texts)
             Assert.Equal(before, IO.File.ReadAllBytes(file))
             Assert.False(IO.File.Exists("betemp"))
         End Using
