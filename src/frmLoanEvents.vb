@@ -18,6 +18,10 @@ Partial Public Class frmLoan
         MyBase.tbsiSave_Click(sender, e)
         Dim submission As COMMON.classSubmission = COMMON.classDESApp.submission
         submission.CurrentLAR = GatherLoanFormFields()
+        ' Unchanged since its edit check: stored with the codes and status the check found.
+        If loanAfterEdit IsNot Nothing Then
+            submission.CurrentLAR = loanAfterEdit
+        End If
         If COMMON.classDESApp.mode = COMMON.classDESApp.UserMode.Add Then
             submission.CurrentLARNumber = ""
         Else
@@ -197,6 +201,8 @@ Partial Public Class frmLoan
         If sender Is txtLoanDate Then
             stopLoanDateInput = (txtLoanDate.Mask = "")
         End If
+        ' A change, or another loan shown, outdates the edit check.
+        loanAfterEdit = Nothing
         If formSetting OrElse blnMaskChange Then
             Exit Sub
         End If

@@ -11,14 +11,13 @@ Namespace Global.COMMON
         Public CurrentLARNumber As String = ""
 
         ''' <summary>
-        ''' Stores CurrentLAR as incomplete (status 3, until its next edit check): a new row when
-        ''' CurrentLARNumber is "", otherwise the row of that number. False, and nothing stored,
-        ''' when another loan has CurrentLAR's number. strYear is not used.
+        ''' Stores CurrentLAR with its edit codes and status (a new classLoan has none: status 3,
+        ''' incomplete): a new row when CurrentLARNumber is "", otherwise the row of that number.
+        ''' False, and nothing stored, when another loan has CurrentLAR's number. strYear is not used.
         ''' </summary>
         Public Function SaveCurrentLAR(Optional ByVal strYear As String = "") As Boolean
-            CurrentLAR.status = CStr(CInt(Utilities.rowStatus.Incomplete))
             Using cn As SqlCeConnection = Connect()
-                If CurrentLAR.loanNumber <> CurrentLARNumber Then
+                If CurrentLARNumber = "" Or CurrentLAR.loanNumber <> CurrentLARNumber Then
                     Dim taken As New SqlCeCommand("Select Count(*) from LAR where LoanNumber = ?", cn)
                     taken.Parameters.AddWithValue("LoanNumber", CurrentLAR.loanNumber)
                     If Convert.ToInt32(taken.ExecuteScalar()) > 0 Then

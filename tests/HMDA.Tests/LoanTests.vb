@@ -100,6 +100,17 @@ Public Class LoanTests
     End Sub
 
     <Fact>
+    Public Sub A_new_loan_with_a_number_on_file_is_refused_even_the_blank_number()
+        Using folder As New TestFolder()
+            MakeData(folder)
+            ' Save on the empty screen, twice.
+            Dim texts = OnScreen(Function(page) page.btnAddLAR, {Press(Function(form) form.tbsiSave), Press(Function(form) form.tbsiSave)})
+            Assert.Equal({"Loan number  is already in this submission."}, texts)
+            Assert.Equal(1L, Stored("select count(*) from LAR"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Update_stores_the_changed_field_and_refuses_a_number_already_on_file()
         Using folder As New TestFolder()
             MakeData(folder, "A", "B")
@@ -217,6 +228,28 @@ Public Class LoanTests
                       Press(Function(form) form.tbsiEdit),
                       read})
             Assert.Equal({"", "S135 V295"}, listed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_loan_saved_unchanged_after_its_edit_check_keeps_the_codes_and_status_found()
+        Using folder As New TestFolder()
+            MakeData(folder, "A")
+            Dim shown As New List(Of String)
+            OnScreen(Function(page) page.btnUpdateLAR,
+                     {Use(Sub(form) form.txtCounty.Text = "999"),
+                      Press(Function(form) form.tbsiEdit),
+                      Driver.UseWindow(Of frmEditError)(Sub(errors) Driver.Click(errors.btnOK)),
+                      Function() Driver.Shown(Of frmEditError)() Is Nothing,
+                      Use(Sub(form)
+                              form.tbsiSave.PerformClick()
+                              shown.Add(form.lblStatus.Text & "|" & CStr(Stored("select Status || '|' || ValidityEditCodes from LAR")))
+                              ' A change after the check: incomplete again.
+                              form.txtLoanAmount.Text = "300"
+                              form.tbsiSave.PerformClick()
+                              shown.Add(form.lblStatus.Text & "|" & CStr(Stored("select Status || '|' || ValidityEditCodes from LAR")))
+                          End Sub)})
+            Assert.Equal({"1|1|V295", "3|3|"}, shown)
         End Using
     End Sub
 
