@@ -272,7 +272,7 @@ Public Class frmBatchMSA
                     tmpMsa = Format(CDbl(r("Tract_Code")), "0000.00")
                     MsaCmd.Parameters.AddWithValue("tract_code", tmpMsa)
 
-                    CurrentPct = Convert.ToString(MsaCmd.ExecuteScalar()).PadLeft(5, "0"c)
+                    CurrentPct = Convert.ToString(MsaCmd.ExecuteScalar())
 
                     ' An empty string means no census match, because Convert.ToString turns
                     ' Nothing or DBNull into "". A census value of "00000" is also treated as no

@@ -51,14 +51,14 @@ Namespace Global.COMMON
         Public Shared Function GetCountyandMSA(ByVal state As String, ByVal county As String) As String
             Using cn As SqlCeConnection = Connect()
                 Dim cmd As New SqlCeCommand("Select County_Name, MSA_Code, MSA_Name from StateCountyMSANames " &
-                                            "where Year = ? and State_Code = ? and County_Code = ?", cn)
+                                            "where Year = ? and State_Code = ? and County_Code = ? and MSA_Code <> '0'", cn)
                 cmd.Parameters.AddWithValue("Year", classDESApp.validYears)
                 cmd.Parameters.AddWithValue("State_Code", state)
                 cmd.Parameters.AddWithValue("County_Code", county)
                 Dim reader As SqlCeDataReader = cmd.ExecuteReader()
                 Dim result As String = ""
                 If reader.Read() Then
-                    result = AsText(reader("County_Name")) & ";" & AsText(reader("MSA_Code")).PadLeft(5, "0"c) & ";" & AsText(reader("MSA_Name"))
+                    result = AsText(reader("County_Name")) & ";" & AsText(reader("MSA_Code")) & ";" & AsText(reader("MSA_Name"))
                 End If
                 reader.Close()
                 Return result

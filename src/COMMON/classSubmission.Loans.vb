@@ -17,7 +17,7 @@ Namespace Global.COMMON
         ''' </summary>
         Public Function SaveCurrentLAR(Optional ByVal strYear As String = "") As Boolean
             Using cn As SqlCeConnection = Connect()
-                If CurrentLARNumber = "" Or CurrentLAR.loanNumber <> CurrentLARNumber Then
+                If CurrentLARNumber = "" OrElse CurrentLAR.loanNumber <> CurrentLARNumber Then
                     Dim taken As New SqlCeCommand("Select Count(*) from LAR where LoanNumber = ?", cn)
                     taken.Parameters.AddWithValue("LoanNumber", CurrentLAR.loanNumber)
                     If Convert.ToInt32(taken.ExecuteScalar()) > 0 Then

@@ -50,7 +50,7 @@ Namespace Global.COMMON
                 cmd.Parameters.AddWithValue("Year", classDESApp.validYears)
             Else
                 cmd = New SqlCeCommand("Select distinct MSA_Code, MSA_Name from StateCountyMSANames " &
-                                       "where Year = ? and State_Code = ? and MSA_Code <> '00000' order by MSA_Code", cn)
+                                       "where Year = ? and State_Code = ? and MSA_Code <> '00000' and MSA_Code <> '0' order by MSA_Code", cn)
                 cmd.Parameters.AddWithValue("Year", classDESApp.validYears)
                 cmd.Parameters.AddWithValue("State_Code", State)
             End If
@@ -65,7 +65,7 @@ Namespace Global.COMMON
 
         Private Sub ListCounties(ByVal cn As SqlCeConnection)
             Dim sql As String = "Select County_Code, MSA_Code, County_Name, MSA_Name from StateCountyMSANames " &
-                                "where Year = ? and State_Code = ?"
+                                "where Year = ? and State_Code = ? and MSA_Code <> '0'"
             If MSA <> "" Then sql &= " and MSA_Code = ?"
             Dim cmd As New SqlCeCommand(sql & " order by County_Code", cn)
             cmd.Parameters.AddWithValue("Year", classDESApp.validYears)
@@ -79,7 +79,7 @@ Namespace Global.COMMON
             While reader.Read()
                 Dim msaCode As String = classCensusData.AsText(reader("MSA_Code"))
                 Dim item As String = classCensusData.AsText(reader("County_Code")).PadRight(3) & "  "
-                If msaCode = "0" Then
+                If msaCode = "00000" Then
                     item &= "NA     " & classCensusData.AsText(reader("County_Name"))
                 Else
                     item &= msaCode.PadRight(5) & "  " & classCensusData.AsText(reader("County_Name")) &

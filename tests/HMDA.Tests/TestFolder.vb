@@ -18,19 +18,15 @@ Public Class TestFolder
         Environment.CurrentDirectory = Root
     End Sub
 
-    ''' <summary>Creates data/name.sdf from a schema ("template" or "census") and opens it.</summary>
+    ''' <summary>Creates data/name.sdf from a schema ("template" or "census") as the build does (sqlite3), and opens it.</summary>
     Public Function MakeDatabase(ByVal name As String, ByVal schema As String) As SqlCeConnection
-        Dim connection As String = "Data Source=" & Path.Combine(Root, "data", name & ".sdf")
-        Using engine As New SqlCeEngine(connection)
-            engine.CreateDatabase()
-        End Using
-        Dim cn As New SqlCeConnection(connection)
+        Dim file = Path.Combine(Root, "data", name & ".sdf")
+        Dim sqlite = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        sqlite.StandardInput.Write(IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema", schema & ".sql")))
+        sqlite.StandardInput.Close()
+        sqlite.WaitForExit()
+        Dim cn As New SqlCeConnection("Data Source=" & file)
         cn.Open()
-        Dim sql = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema", schema & ".sql"))
-        Dim lines = sql.Split(ControlChars.Lf).Where(Function(l) Not l.TrimStart().StartsWith("--"))
-        For Each statement In String.Join(vbLf, lines).Split(";"c)
-            If statement.Trim() <> "" Then Execute(cn, statement)
-        Next
         Return cn
     End Function
 
