@@ -84,14 +84,21 @@ Public Class Driver
                 If turn.Enabled = False Then Return
                 busy = True
                 Try
-                    Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not f.IsDisposed).ToArray()
+                    Dim forms = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not f.IsDisposed).ToArray()
+                    Dim open = forms.Where(Function(f) f.Visible).ToArray()
+                    If Not ending AndAlso (Date.UtcNow - began).TotalSeconds > 60 Then
+                        timedOut = True
+                        ending = True
+                    End If
                     ' A window that came or went since the last turn: wait a turn.
                     Dim changed = Not onScreen.SetEquals(open)
                     onScreen = New HashSet(Of Form)(open)
                     If changed Then Return
-                    ' One loop each modal window, and the program's own: none still to start or end.
+                    ' One loop each modal window (shown, or hidden by itself while it waits on another),
+                    ' and the program's own: none still to start or end.
                     Dim loops = New StackTrace().GetFrames().Count(Function(f) f.GetMethod().Name = "RunLoop" AndAlso f.GetMethod().DeclaringType Is GetType(Application))
-                    If loops <> open.Count(Function(f) f.Modal) + If(context Is Nothing, 0, 1) Then Return
+                    Dim modal = forms.Count(Function(f) f.Modal AndAlso (f.Visible OrElse f.DialogResult = DialogResult.None))
+                    If loops <> modal + If(context Is Nothing, 0, 1) AndAlso Not timedOut Then Return
                     Dim boxes = open.Where(Function(f) f.GetType() Is BoxType).ToArray()
                     For Each box In boxes.Where(Function(f) f.DialogResult = DialogResult.None)
                         Dim text = CStr(BoxText.GetValue(box))
@@ -105,10 +112,6 @@ Public Class Driver
                         End If
                     Next
                     If boxes.Length > 0 Then Return
-                    If Not ending AndAlso (Date.UtcNow - began).TotalSeconds > 60 Then
-                        timedOut = True
-                        ending = True
-                    End If
                     If ending OrElse index = steps.Length Then
                         ending = True
                         ' The newest window first; the modal ones end their loops.
