@@ -139,7 +139,7 @@ Public Class rptErrorlegend
     "t: 0"
         Me.txtErrType.Text = "TextBox2"
         Me.txtErrType.Top = 0.0!
-        Me.txtErrType.Width = 0.5!
+        Me.txtErrType.Width = 0.25!
         '
         'txtErrMessage
         '

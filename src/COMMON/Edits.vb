@@ -6,6 +6,7 @@ Namespace Global.COMMON
     ''' census codes (V280-V300) are looked up elsewhere: classBatchEdit.CheckCensusData in the
     ''' batch edit, classCensusData in the loan screen's check; they are in the legend too.
     ''' A record with any syntax or validity code has status 1 (error), otherwise 2 (complete).
+    ''' Quality codes mark values that are valid but unusual and must be verified; they are no error.
     ''' </summary>
     Public Class Edits
 
@@ -46,7 +47,9 @@ Namespace Global.COMMON
             {"V285", "Validity", "State code must be a state on file for the year."},
             {"V290", "Validity", "The state, county and MSA/MD must be a combination on file for the year."},
             {"V295", "Validity", "County code must be a county of the state on file for the year."},
-            {"V300", "Validity", "Census tract must be a tract on file for the state, county and MSA/MD."}}
+            {"V300", "Validity", "Census tract must be a tract on file for the state, county and MSA/MD."},
+            {"Q020", "Quality", "Loan amount is more than ten times the applicant's income; verify the loan amount and the income."},
+            {"Q025", "Quality", "Loan amount is more than $1,000,000 for a one-to-four family dwelling; verify the loan amount."}}
 
         ''' <summary>Checks a loan; ts (may be Nothing) is the transmittal sheet of its submission.</summary>
         Public Shared Sub CheckLoan(ByVal loan As classLoan, ByVal ts As classTransmittal)
@@ -80,10 +83,20 @@ Namespace Global.COMMON
                 If .actionTakenType <> "3" AndAlso .actionTakenType <> "7" AndAlso (.denialReason1 & .denialReason2 & .denialReason3).Trim <> "" Then found.Add("V260")
                 Code(found, "V265", .hoepa, "12")
                 Code(found, "V270", .lienStatus, "1234")
+                If .loanAmount Like "#####" AndAlso .annualIncome Like "####" Then
+                    If CInt(.loanAmount) > 10 * CInt(.annualIncome) Then
+                        found.Add("Q020")
+                    End If
+                End If
+                If .loanPropertyType = "1" AndAlso .loanAmount Like "#####" Then
+                    If CInt(.loanAmount) > 1000 Then
+                        found.Add("Q025")
+                    End If
+                End If
             End With
             loan.syntaxEdits = Join(found, "S")
             loan.validityEdits = Join(found, "V")
-            loan.qualityEdits = ""
+            loan.qualityEdits = Join(found, "Q")
             loan.localEdits = ""
             loan.status = Status(found)
         End Sub
@@ -106,14 +119,14 @@ Namespace Global.COMMON
             ts.status = Status(found)
         End Sub
 
-        ''' <summary>Every edit code: columns ErrorNumber, ErrorType and ErrorMessage.</summary>
+        ''' <summary>Every edit code: columns ErrorNumber, ErrorType (S, V or Q) and ErrorMessage.</summary>
         Public Shared Function Legend() As DataTable
             Dim table As New DataTable("ErrorLegend")
             table.Columns.Add("ErrorNumber", GetType(String))
             table.Columns.Add("ErrorType", GetType(String))
             table.Columns.Add("ErrorMessage", GetType(String))
             For i As Integer = 0 To Codes.GetUpperBound(0)
-                table.Rows.Add(Codes(i, 0), Codes(i, 1), Codes(i, 2))
+                table.Rows.Add(Codes(i, 0), Codes(i, 1).Substring(0, 1), Codes(i, 2))
             Next
             Return table
         End Function
@@ -144,7 +157,7 @@ Namespace Global.COMMON
             Return False
         End Function
 
-        ' The codes found of one type (S or V), separated by single spaces.
+        ' The codes found of one type (S, V or Q), separated by single spaces.
         Private Shared Function Join(ByVal found As List(Of String), ByVal type As String) As String
             Dim lstCodes As New List(Of String)
             For Each strCode As String In found
@@ -156,7 +169,7 @@ Namespace Global.COMMON
         End Function
 
         Private Shared Function Status(ByVal found As List(Of String)) As String
-            If found.Count > 0 Then
+            If Join(found, "S") <> "" OrElse Join(found, "V") <> "" Then
                 Return CStr(CInt(Utilities.rowStatus.Error))
             End If
             Return CStr(CInt(Utilities.rowStatus.Complete))
