@@ -47,9 +47,17 @@ Namespace Global.COMMON
 
         Public sortOrder As enumLoanSortOrder = enumLoanSortOrder.EntryOrder
 
-        ''' <summary>The transmittal sheet of the open submission; Nothing when none is open.</summary>
+        ''' <summary>
+        ''' The transmittal sheet of the open submission, its numLARs the loans on file now; Nothing
+        ''' when none is open.
+        ''' </summary>
         Public ReadOnly Property Transmittal As classTransmittal
             Get
+                If mTransmittal IsNot Nothing Then
+                    Using cn As SqlCeConnection = Connect()
+                        mTransmittal.numLARs = Convert.ToInt32(New SqlCeCommand("Select Count(*) from LAR", cn).ExecuteScalar())
+                    End Using
+                End If
                 Return mTransmittal
             End Get
         End Property
@@ -110,7 +118,6 @@ Namespace Global.COMMON
                     Dim ts As New classTransmittal
                     Fill(ts, TransmittalColumns, reader)
                     reader.Close()
-                    ts.numLARs = Convert.ToInt32(New SqlCeCommand("Select Count(*) from LAR", cn).ExecuteScalar())
                     mTransmittal = ts
                 End Using
             Catch ex As Exception
