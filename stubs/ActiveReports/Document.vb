@@ -20,7 +20,7 @@ Namespace GrapeCity.ActiveReports.Document
         End Property
 
         ''' <summary>True once the owning report has run at least once.</summary>
-        Public Property HasRun As Boolean
+        Friend Property HasRun As Boolean
 
         Friend Sub SetPages(pages As List(Of Page))
             _pages = pages
@@ -99,15 +99,6 @@ Namespace GrapeCity.ActiveReports.Document.Section
         Public ReadOnly Property Width As Single
         Public ReadOnly Property Height As Single
         Public ReadOnly Property Items As New List(Of PageItem)
-
-        ''' <summary>The text of the page, top to bottom, each item on its own line.</summary>
-        Public Function GetText() As String
-            Dim sb As New StringBuilder()
-            For Each item In Items
-                If item.Kind = PageItemKind.Text AndAlso item.Text <> "" Then sb.AppendLine(item.Text)
-            Next
-            Return sb.ToString()
-        End Function
     End Class
 
 End Namespace

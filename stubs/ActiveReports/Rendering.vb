@@ -86,11 +86,14 @@ End Namespace
 
 Namespace GrapeCity.ActiveReports.Viewer.Win
 
-    ''' <summary>Shows a run document: its pages one under the other on a grey, scrollable surface.</summary>
+    ''' <summary>Shows a run document: a toolbar with Print (into the spool folder, as PrintExtension.Print does)
+    ''' over its pages, one under the other on a grey, scrollable surface.</summary>
     Public Class Viewer
         Inherits System.Windows.Forms.UserControl
 
         Private Const Gap As Integer = 12
+        Private ReadOnly _toolbar As New System.Windows.Forms.ToolStrip()
+        Private ReadOnly _surface As New System.Windows.Forms.Panel()
         Private ReadOnly _canvas As New PageCanvas()
         Private _document As Global.GrapeCity.ActiveReports.Document.SectionDocument
         ''' <summary>Scale of the pages.</summary>
@@ -110,30 +113,24 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         End Class
 
         Public Sub New()
-            AutoScroll = True
-            BackColor = Color.Gray
+            _surface.Dock = System.Windows.Forms.DockStyle.Fill
+            _surface.AutoScroll = True
+            _surface.BackColor = Color.Gray
             _canvas.Owner = Me
             _canvas.BackColor = Color.Gray
             _canvas.Location = New Point(0, 0)
-            Controls.Add(_canvas)
-        End Sub
-
-        Public ReadOnly Property Document As Global.GrapeCity.ActiveReports.Document.SectionDocument
-            Get
-                Return _document
-            End Get
-        End Property
-
-        ''' <summary>Shows the report's pages, running the report first if it has not run.</summary>
-        Public Sub LoadDocument(report As SectionReport)
-            If Not report.Document.HasRun Then report.Run()
-            LoadDocument(report.Document)
+            _surface.Controls.Add(_canvas)
+            Dim print As New System.Windows.Forms.ToolStripButton("Print")
+            AddHandler print.Click, Sub() If _document IsNot Nothing Then PrintExtension.Print(_document, True, True)
+            _toolbar.Items.Add(print)
+            Controls.Add(_surface)
+            Controls.Add(_toolbar)
         End Sub
 
         Public Sub LoadDocument(document As Global.GrapeCity.ActiveReports.Document.SectionDocument)
             _document = document
             If document IsNot Nothing Then document.EnsureRun()
-            AutoScrollPosition = New Point(0, 0)
+            _surface.AutoScrollPosition = New Point(0, 0)
             Relayout()
         End Sub
 

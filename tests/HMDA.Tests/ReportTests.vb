@@ -2,55 +2,46 @@ Imports HMDA
 
 Public Class ReportTests
 
+    Private Const Bank As String = "1234567890-7-2016"
+
     ''' <summary>
-    ''' Opens the submission 1234567890-7-2016 of First Test Bank holding these loans: loan number,
-    ''' received date, action date, MSA/MD, loan type, property type, purpose, amount ($000s),
-    ''' status, validity codes, quality codes.
+    ''' Makes the submission Bank of First Test Bank holding these loans: loan number, received
+    ''' date, action date, MSA/MD, loan type, property type, purpose, amount ($000s), status,
+    ''' validity codes, quality codes.
     ''' </summary>
-    Private Shared Sub OpenSubmission(ByVal folder As TestFolder, ByVal ParamArray loans As String()())
+    Private Shared Sub MakeSubmission(ByVal folder As TestFolder, ByVal ParamArray loans As String()())
         folder.MakeDatabase("CENSUS", "census").Close()
-        Using cn = folder.MakeDatabase("1234567890-7-2016", "template")
+        Using cn = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName, ContactName) values (?, ?, ?, ?, ?)",
                                "1234567890", "7", "2016", "First Test Bank", "Pat Contact")
             For Each loan In loans
                 TestFolder.Execute(cn, "insert into LAR (LoanNumber, AppReceivedDate, ActionDate, MSA_Code, LoanType, PropertyType, LoanPurpose, LoanAmount, Status, ValidityEditCodes, QualityEditCodes) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", loan)
             Next
         End Using
-        COMMON.classDESApp.submission = New COMMON.classSubmission
-        COMMON.classDESApp.submission.Load("1234567890-7-2016")
     End Sub
 
-    ''' <summary>
-    ''' Shows form and runs start on the first tick; then every other window that opens (message
-    ''' boxes, report viewers) is handed to seen and closed, until done says the form may close.
-    ''' </summary>
-    Private Shared Sub Drive(ByVal form As Form, ByVal start As Action, ByVal done As Func(Of Boolean), Optional ByVal seen As Action(Of Form) = Nothing)
-        Dim started = False
-        Dim watch As New Timer With {.Interval = 200}
-        AddHandler watch.Tick,
-            Sub()
-                If Not started Then
-                    started = True
-                    form.BeginInvoke(start)     ' not inside Tick: the timer doesn't tick again until Tick returns
-                    Return
-                End If
-                Dim others = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToArray()
-                For Each open In others
-                    If seen IsNot Nothing Then seen(open)
-                    open.Close()
-                Next
-                If others.Length = 0 AndAlso done() Then
-                    watch.Stop()
-                    form.Close()
-                End If
-            End Sub
-        watch.Start()
-        Try
-            Application.Run(form)
-        Finally
-            watch.Dispose()
-        End Try
-    End Sub
+    ''' <summary>Starts the program, opens the submission Bank and takes the steps; returns the texts of the message boxes.</summary>
+    Private Shared Function OnBank(ByVal ParamArray steps As Func(Of Boolean)()) As List(Of String)
+        Return Driver.Start({Driver.Open(Bank)}.Concat(steps).ToArray())
+    End Function
+
+    ''' <summary>A step: prints the report shown in the report viewer (its toolbar's Print) and closes the viewer.</summary>
+    Private Shared Function PrintFromViewer() As Func(Of Boolean)
+        Return Driver.UseWindow(Of COMMON.frmReportViewer)(
+            Sub(viewer)
+                Dim toolbar = viewer.Viewer1.Controls.OfType(Of ToolStrip)().Single()
+                toolbar.Items.Cast(Of ToolStripItem)().Single(Function(item) item.Text = "Print").PerformClick()
+                viewer.Close()
+            End Sub)
+    End Function
+
+    ''' <summary>A step: waits until the report form T, its export button enabled again, has that many files in PDFReports.</summary>
+    Private Shared Function Exported(Of T As Form)(ByVal count As Integer, ByVal export As Func(Of T, Button)) As Func(Of Boolean)
+        Return Function()
+                   Dim form = Driver.Shown(Of T)()
+                   Return form IsNot Nothing AndAlso export(form).Enabled AndAlso Directory.Exists("PDFReports") AndAlso Directory.GetFiles("PDFReports").Length = count
+               End Function
+    End Function
 
     ''' <summary>The text of the PDF files written so far into that folder, oldest first (pdftotext -layout).</summary>
     Private Shared Function PdfTexts(ByVal dir As String) As List(Of String)
@@ -64,15 +55,19 @@ Public Class ReportTests
         Return texts
     End Function
 
-    ''' <summary>The report printed, by the spool PDF files written since the test began.</summary>
-    Private Shared Function SpooledSince(ByVal began As Date) As List(Of String)
+    ''' <summary>The spool PDF files; the test's own are those not in the list taken as it began.</summary>
+    Private Shared Function Spooled() As List(Of String)
         Dim spool = GrapeCity.ActiveReports.Extensibility.Printing.SpoolPrinter.SpoolFolder
-        Dim texts As New List(Of String)
-        If Not Directory.Exists(spool) Then Return texts
+        If Not Directory.Exists(spool) Then Return New List(Of String)
+        Return Directory.GetFiles(spool, "*.pdf").ToList()
+    End Function
+
+    ''' <summary>The reports printed since that list of spool files was taken, oldest first.</summary>
+    Private Shared Function PrintedSince(ByVal before As List(Of String)) As List(Of String)
         Dim copy = Path.Combine(Environment.CurrentDirectory, "printed")
         Directory.CreateDirectory(copy)
-        For Each file In New DirectoryInfo(spool).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= began)
-            file.CopyTo(Path.Combine(copy, file.Name))
+        For Each file In Spooled().Except(before)
+            IO.File.Copy(file, Path.Combine(copy, Path.GetFileName(file)))
         Next
         Return PdfTexts(copy)
     End Function
@@ -86,31 +81,26 @@ Public Class ReportTests
     <Fact>
     Public Sub Data_listing_exports_the_received_date_range_by_action_date_and_the_loan_range_by_loan_number()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim form As New frmDataListingReport
-            Dim exports = 0
-            Drive(form,
-                  Sub()
-                      form.optLegalListing.Checked = True
-                      form.optReceiveDateRange.Checked = True
-                      form.optActionDate.Checked = True
-                      form.txtBeginValue.Text = "01/01/2016"
-                      form.txtEndValue.Text = "03/31/2016"
-                      form.btnExport.PerformClick()
-                  End Sub,
-                  Function()
-                      If exports = 1 AndAlso form.btnExport.Enabled Then
-                          exports = 2
-                          System.Threading.Thread.Sleep(1100)   ' the file name changes by the second
-                          form.optLoanRange.Checked = True
-                          form.optLoanNumber.Checked = True
-                          form.txtBeginValue.Text = "L-200"
-                          form.txtEndValue.Text = "L-400"
-                          form.btnExport.PerformClick()
-                      End If
-                      Return exports = 2 AndAlso form.btnExport.Enabled
-                  End Function,
-                  Sub(box) If box.Text = "M E S S A G E" AndAlso exports = 0 Then exports = 1)
+            MakeSubmission(folder, Loans)
+            OnBank(Driver.Choose(Function() Driver.Forms.frmMain.DataListingReportToolStripMenuItem),
+                   Driver.UseWindow(Of frmDataListingReport)(Sub(form)
+                                                                 form.optLegalListing.Checked = True
+                                                                 form.optReceiveDateRange.Checked = True
+                                                                 form.optActionDate.Checked = True
+                                                                 form.txtBeginValue.Text = "01/01/2016"
+                                                                 form.txtEndValue.Text = "03/31/2016"
+                                                                 Driver.Click(form.btnExport)
+                                                             End Sub),
+                   Exported(Of frmDataListingReport)(1, Function(form) form.btnExport),
+                   Driver.UseWindow(Of frmDataListingReport)(Sub(form)
+                                                                 System.Threading.Thread.Sleep(1100)   ' the file name changes by the second
+                                                                 form.optLoanRange.Checked = True
+                                                                 form.optLoanNumber.Checked = True
+                                                                 form.txtBeginValue.Text = "L-200"
+                                                                 form.txtEndValue.Text = "L-400"
+                                                                 Driver.Click(form.btnExport)
+                                                             End Sub),
+                   Exported(Of frmDataListingReport)(2, Function(form) form.btnExport))
 
             Dim texts = PdfTexts(Path.Combine(folder.Root, "PDFReports"))
             Assert.Equal(2, texts.Count)
@@ -125,60 +115,62 @@ Public Class ReportTests
     <Fact>
     Public Sub Data_listing_refuses_a_date_typed_wrong()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim form As New frmDataListingReport
-            Dim boxes As New List(Of String)
-            Drive(form,
-                  Sub()
-                      form.optTakenDateRange.Checked = True
-                      form.txtBeginValue.Text = "2016-01-01"
-                      form.txtEndValue.Text = "12/31/2016"
-                      form.btnPreview.PerformClick()
-                  End Sub,
-                  Function() boxes.Count > 0,
-                  Sub(box) boxes.Add(box.Text))
+            MakeSubmission(folder, Loans)
+            Dim enabled = False
+            Dim boxes = OnBank(Driver.Choose(Function() Driver.Forms.frmFrontPage.btnDataListingReport),
+                               Driver.UseWindow(Of frmDataListingReport)(Sub(form)
+                                                                             form.optTakenDateRange.Checked = True
+                                                                             form.txtBeginValue.Text = "2016-01-01"
+                                                                             form.txtEndValue.Text = "12/31/2016"
+                                                                             Driver.Click(form.btnPreview)
+                                                                         End Sub),
+                               Driver.UseWindow(Of frmDataListingReport)(Sub(form) enabled = form.btnPreview.Enabled))
 
-            Assert.Equal({"W A R N I N G"}, boxes)
-            Assert.True(form.btnPreview.Enabled)
+            Assert.Equal({"Invalid begin date. Please enter a begin date in mm/dd/yyyy format."}, boxes)
+            Assert.True(enabled)
         End Using
     End Sub
 
     <Fact>
-    Public Sub Data_listing_preview_shows_the_transmittal_sheet_then_the_listing()
+    Public Sub Data_listing_preview_shows_the_transmittal_sheet_then_the_listing_with_the_loans_on_file()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim form As New frmDataListingReport
-            Dim shown As New List(Of String)
-            Drive(form,
-                  Sub()
-                      form.chkPrintTS.Checked = True
-                      form.btnPreview.PerformClick()
-                  End Sub,
-                  Function() shown.Count = 2,
-                  Sub(box)
-                      Dim viewer = TryCast(box, COMMON.frmReportViewer)
-                      If viewer IsNot Nothing Then shown.Add(String.Concat(viewer.Viewer1.Document.Pages.Select(Function(p) p.GetText())))
-                  End Sub)
+            MakeSubmission(folder, Loans)
+            Dim before = Spooled()
+            ' A fifth loan saved on the loan screen after the submission was opened.
+            OnBank(Driver.Choose(Function() Driver.Forms.frmFrontPage.btnAddLAR),
+                   Driver.UseWindow(Of frmLoan)(Sub(form)
+                                                    form.txtLoanNumber.Text = "L-500"
+                                                    form.tbsiSave.PerformClick()
+                                                    form.Close()
+                                                End Sub),
+                   Driver.Choose(Function() Driver.Forms.frmFrontPage.btnDataListingReport),
+                   Driver.UseWindow(Of frmDataListingReport)(Sub(form)
+                                                                 form.chkPrintTS.Checked = True
+                                                                 Driver.Click(form.btnPreview)
+                                                             End Sub),
+                   PrintFromViewer(),
+                   PrintFromViewer())
 
-            Assert.Contains("Pat Contact", shown(0))
-            Assert.Contains("1234567890", shown(0))
-            Assert.Contains("L-400", shown(1))
+            Dim printed = PrintedSince(before)
+            Assert.Equal(2, printed.Count)
+            Assert.Contains("Pat Contact", printed(0))
+            Assert.Contains("1234567890", printed(0))
+            Assert.Matches("1234567890\s+7\s+5\s", printed(0))
+            Assert.Contains("L-500", printed(1))
+            Assert.Matches("Number of LARs:\s+5\s", printed(1))
         End Using
     End Sub
 
     <Fact>
     Public Sub Error_report_export_lists_the_codes_with_their_messages_and_counts_the_erroneous_records()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim form As New frmErrReport
-            Dim exported = False
-            Drive(form,
-                  Sub()
-                      form.optLoanNum.Checked = True
-                      form.btnExport.PerformClick()
-                  End Sub,
-                  Function() exported,
-                  Sub(box) exported = exported OrElse box.Text = "M E S S A G E")
+            MakeSubmission(folder, Loans)
+            OnBank(Driver.Choose(Function() Driver.Forms.frmFrontPage.btnErrorReport),
+                   Driver.UseWindow(Of frmErrReport)(Sub(form)
+                                                         form.optLoanNum.Checked = True
+                                                         Driver.Click(form.btnExport)
+                                                     End Sub),
+                   Exported(Of frmErrReport)(1, Function(form) form.btnExport))
 
             Dim text = PdfTexts(Path.Combine(folder.Root, "PDFReports")).Single()
             Assert.Matches("2 ERRONEOUS AND/OR\s+INCOMPLETE RECORD\(S\)", text)
@@ -190,38 +182,74 @@ Public Class ReportTests
     <Fact>
     Public Sub Error_report_preview_of_numbers_only_shows_the_legend_then_the_validity_codes()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim form As New frmErrReport
-            Dim shown As New List(Of String)
-            Drive(form,
-                  Sub()
-                      form.optErrNumAndLeg.Checked = True
-                      form.optValidity.Checked = True
-                      form.btnPreview.PerformClick()
-                  End Sub,
-                  Function() shown.Count = 2,
-                  Sub(box)
-                      Dim viewer = TryCast(box, COMMON.frmReportViewer)
-                      If viewer IsNot Nothing Then shown.Add(String.Join(" ", viewer.Viewer1.Document.Pages.Select(Function(p) p.GetText().Replace(vbCrLf, " ").Replace(vbLf, " "))))
-                  End Sub)
+            MakeSubmission(folder, Loans)
+            Dim before = Spooled()
+            OnBank(Driver.Choose(Function() Driver.Forms.frmMain.ErrorReportToolStripMenuItem),
+                   Driver.UseWindow(Of frmErrReport)(Sub(form)
+                                                         form.optErrNumAndLeg.Checked = True
+                                                         form.optValidity.Checked = True
+                                                         Driver.Click(form.btnPreview)
+                                                     End Sub),
+                   PrintFromViewer(),
+                   PrintFromViewer())
 
-            Assert.Contains("V300 Validity Census tract must be a tract on file", shown(0))
-            Assert.Contains("L-100 V220 L-400 V255 V280 2 RECORD(S) FOUND WITH VALIDITY MESSAGES.", shown(1))
+            Dim printed = PrintedSince(before)
+            Assert.Equal(2, printed.Count)
+            Assert.Matches("V300\s+V\s+Census tract must be a tract on file", printed(0))
+            Assert.Matches("Q020\s+Q\s+Loan amount is more than ten times", printed(0))
+            Assert.Matches("L-100\s+V220\s+L-400\s+V255\s+V280\s+2 RECORD\(S\) FOUND WITH VALIDITY MESSAGES\.", printed(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Error_report_of_quality_messages_lists_the_unusual_values_the_batch_edit_found_and_they_are_no_error()
+        Using folder As New TestFolder()
+            Using census = folder.MakeDatabase("CENSUS", "census")
+                TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values ('41860', 'San Francisco', '2016')")
+                TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values ('06', 'California', '2016')")
+                TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values ('06', '001', 'Alameda', '2016')")
+                TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code) values ('2016', '06', '001', '41860')")
+                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values ('2016', '06', '001', '41860', '4001.00')")
+            End Using
+            Using cn = folder.MakeDatabase(Bank, "template")
+                TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, InstAddress, InstCity, InstState, InstZip, ContactName, ContactPhone, ContactEmail) values ('1234567890', '7', '2016', '12-3456789', 'First Test Bank', '1 Main St', 'Oakland', 'CA', '94612', 'Pat Lee', '510-555-0100', 'pat@example.com')")
+                ' Saved on the loan screen (incomplete): amount and income in $000s.
+                For Each loan In {({"PLAIN", "00200", "0100"}), ({"LARGE", "02500", "0200"})}
+                    TestFolder.Execute(cn, "insert into LAR (LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, CoAppRace1, AppSex, CoAppSex, ApplicantIncome, PurchaserType, RateSpread, HOEPAStatus, lienStatus, Status) values (?, '20160115', '1', '1', '1', '1', ?, '3', '1', '20160301', '41860', '06', '001', '4001.00', '2', '5', '5', '8', '1', '5', ?, '0', 'NA', '2', '1', '3')",
+                                       loan(0), loan(1), loan(2))
+                Next
+            End Using
+            ' Asked to run the batch edit first, OK.
+            Dim boxes = OnBank(Driver.Choose(Function() Driver.Forms.frmMain.ErrorReportToolStripMenuItem),
+                               Driver.UseWindow(Of frmErrReport)(Sub(form)
+                                                                     form.optQuality.Checked = True
+                                                                     Driver.Click(form.btnExport)
+                                                                 End Sub),
+                               Exported(Of frmErrReport)(1, Function(form) form.btnExport))
+
+            Assert.StartsWith("The submission contains one or more LARs with an incomplete status.", boxes(0))
+            Dim text = PdfTexts(Path.Combine(folder.Root, "PDFReports")).Single()
+            Assert.Matches("LARGE\s+Q020\s+Loan amount is more than ten times the applicant's income; verify the loan amount and the\s+income\.\s+Q025\s+Loan amount is more than \$1,000,000 for a one-to-four family dwelling; verify the loan amount\.", text)
+            Assert.Matches("1 RECORD\(S\) FOUND WITH QUALITY MESSAGES\.", text)
+            Assert.DoesNotContain("PLAIN", text)
+            Using cn As New SqlCeConnection("Data Source=" & Path.Combine(folder.Root, "data", Bank & ".sdf"))
+                cn.Open()
+                Assert.Equal("PLAIN|2||;LARGE|2|Q020 Q025|", TestFolder.Execute(cn, "select group_concat(LoanNumber || '|' || Status || '|' || QualityEditCodes || '|' || ValidityEditCodes || SyntaxEditCodes, ';') from LAR"))
+            End Using
         End Using
     End Sub
 
     <Fact>
     Public Sub IRS_export_counts_and_sums_the_loans_of_each_MSA()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
+            MakeSubmission(folder, Loans)
             Using census As New SqlCeConnection("Data Source=" & Path.Combine(folder.Root, "data", "CENSUS.sdf"))
                 census.Open()
                 TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
             End Using
-            Dim form As New frmIRSReport
-            Dim exported = False
-            Drive(form, Sub() form.btnExport.PerformClick(), Function() exported,
-                  Sub(box) exported = exported OrElse box.Text = "M E S S A G E")
+            OnBank(Driver.Choose(Function() Driver.Forms.frmMain.InstitutionRegisterSummaryToolStripMenuItem),
+                   Driver.UseWindow(Of frmIRSReport)(Sub(form) Driver.Click(form.btnExport)),
+                   Exported(Of frmIRSReport)(1, Function(form) form.btnExport))
 
             Dim lines = PdfTexts(Path.Combine(folder.Root, "PDFReports")).Single().Split(ControlChars.Lf).Select(Function(l) String.Join(" ", l.Split({" "c}, StringSplitOptions.RemoveEmptyEntries))).ToList()
             ' Loans, amount, conventional/FHA/VA/FSA, 1-4 family/manufactured/multifamily, purchase/improvement/refinance.
@@ -232,40 +260,36 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub Print_screen_shows_the_loan_on_the_screen()
+    Public Sub Print_screen_prints_the_loan_on_the_screen()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Dim shown As String = Nothing
-            Driver.Start({Driver.Open("1234567890-7-2016"),
-                          Driver.Choose(Function() Driver.Forms.frmFrontPage.btnUpdateLAR),
-                          Driver.UseWindow(Of frmLoan)(Sub(form) Driver.Click(form.tbsiPrint)),
-                          Driver.UseWindow(Of COMMON.frmReportViewer)(Sub(viewer)
-                                                                          shown = String.Concat(viewer.Viewer1.Document.Pages.Select(Function(p) p.GetText()))
-                                                                          viewer.Close()
-                                                                      End Sub)})
+            MakeSubmission(folder, Loans)
+            Dim before = Spooled()
+            OnBank(Driver.Choose(Function() Driver.Forms.frmFrontPage.btnUpdateLAR),
+                   Driver.UseWindow(Of frmLoan)(Sub(form) Driver.Click(form.tbsiPrint)),
+                   PrintFromViewer())
 
             ' The first loan in entry order, and the submission's transmittal.
-            Assert.Contains("L-300", shown)
-            Assert.Contains("03/01/2016", shown)
-            Assert.Contains("First Test Bank", shown)
+            Dim text = PrintedSince(before).Single()
+            Assert.Contains("L-300", text)
+            Assert.Contains("03/01/2016", text)
+            Assert.Contains("First Test Bank", text)
         End Using
     End Sub
 
     <Fact>
     Public Sub Submission_status_print_counts_the_loans_by_status()
         Using folder As New TestFolder()
-            OpenSubmission(folder, Loans)
-            Using cn As New SqlCeConnection("Data Source=" & COMMON.classDESApp.submission.Filename)
+            MakeSubmission(folder, Loans)
+            Using cn As New SqlCeConnection("Data Source=" & Path.Combine(folder.Root, "data", Bank & ".sdf"))
                 cn.Open()
                 TestFolder.Execute(cn, "update LAR set Status = '4' where LoanNumber = 'L-300'")
             End Using
-            Dim began = Date.UtcNow.AddSeconds(-1)
-            Dim form As New frmSubStatusRpt
-            Dim printed = False
-            Drive(form, Sub() form.btnPrint.PerformClick(), Function() printed,
-                  Sub(box) printed = printed OrElse box.Text = "M E S S A G E")
+            Dim before = Spooled()
+            OnBank(Driver.Choose(Function() Driver.Forms.frmFrontPage.btnSubStatus),
+                   Driver.UseWindow(Of frmSubStatusRpt)(Sub(form) Driver.Click(form.btnPrint)),
+                   Function() Spooled().Count > before.Count)
 
-            Dim text = SpooledSince(began).Single()
+            Dim text = PrintedSince(before).Single()
             Assert.Matches("Incomplete:\s+0\s", text)
             Assert.Matches("Error\(s\):\s+2\s", text)
             Assert.Matches("Complete:\s+1\s", text)
