@@ -364,6 +364,15 @@ Public Class frmMain
         Call frmFrontPage.btnDeleteTS_Click(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' These commands forward to front page buttons that act on the open submission's sheet, so they
+    ''' are offered only while a submission is open.
+    ''' </summary>
+    Private Sub FileToolStripMenuItem_DropDownOpening(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.DropDownOpening, TransmittalToolStripMenuItem.DropDownOpening
+        UpdateTSToolStripMenuItem.Enabled = classDESApp.submission.Transmittal IsNot Nothing
+        DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled = classDESApp.submission.Transmittal IsNot Nothing
+    End Sub
+
     Private Sub EncryptionUtilityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EncryptionUtilityToolStripMenuItem.Click
         ' The relative path is resolved against the current directory.
         System.Diagnostics.Process.Start("Encryption Utility.exe")

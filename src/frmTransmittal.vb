@@ -60,7 +60,18 @@ Public Class frmTransmittal
         Else
             lblMode.Text = "Add"
         End If
+        ' filling the fields counts as no change
+        FormChanged = False
 
+    End Sub
+
+    ''' <summary>A field the user changes marks the sheet changed, so that Close asks about saving it.</summary>
+    Private Sub Field_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles txtRID.TextChanged, cboAgency.SelectedIndexChanged, _
+            txtYear.TextChanged, txtTaxID.TextChanged, txtInstName.TextChanged, txtInstAddress.TextChanged, txtInstCity.TextChanged, _
+            txtInstState.TextChanged, txtInstZip.TextChanged, txtParentName.TextChanged, txtParentAddress.TextChanged, _
+            txtParentCity.TextChanged, txtParentState.TextChanged, txtParentZip.TextChanged, txtContactName.TextChanged, _
+            txtContactPhone.TextChanged, txtContactFax.TextChanged, txtContactEmail.TextChanged
+        FormChanged = True
     End Sub
 
     ''' <summary>
@@ -158,6 +169,7 @@ Public Class frmTransmittal
         frmMain.lblYearTxt.Text = classDESApp.submission.Transmittal.year
         frmMain.lblLARCountTxt.Text = CStr(classDESApp.submission.GetLoanNumberList("").Count)
 
+        FormChanged = False
         ' in update mode the front page stayed open under this screen
         Me.Close()
         If tsMode <> classDESApp.UserMode.Update Then
@@ -166,12 +178,14 @@ Public Class frmTransmittal
     End Sub
 
     ''' <summary>
-    ''' The base closes the screen; the add modes then go back to the window their caller closed:
-    ''' the front page of the submission still open, or else the submission manager.
+    ''' The base closes the screen (after asking about unsaved changes); the add modes then go back
+    ''' to the window their caller closed: the front page of the submission still open, or else the
+    ''' submission manager. The screen stays when the user cancels or the sheet is refused; a new
+    ''' sheet saved on closing has opened its own front page.
     ''' </summary>
     Protected Overrides Sub tbsiClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         MyBase.tbsiClose_Click(sender, e)
-        If tsMode = classDESApp.UserMode.Update Then
+        If tsMode = classDESApp.UserMode.Update OrElse Me.Visible OrElse frmFrontPage.Visible Then
             Exit Sub
         End If
         If tsMode = classDESApp.UserMode.Add AndAlso classDESApp.submission.Transmittal IsNot Nothing Then

@@ -123,7 +123,8 @@ Public Class SubmissionTests
                                         Return True
                                     End Function,
                                     Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing})
-            Assert.Equal({"The Respondent ID must be 10 characters.", "The submission 1234567890-7-2016 already exists."}, texts)
+            Assert.Equal({"The Respondent ID must be 10 characters.", "The submission 1234567890-7-2016 already exists.",
+                          "Do you want to save the changes to this record?"}, texts)
             Assert.Equal("1234567890 7 2016 First Test Bank 3", Sheet(folder, Bank))
             Assert.Equal({"1234567890-7-2016", "template"}, classDESApp.GetSubmissionList())
         End Using
@@ -152,6 +153,53 @@ Public Class SubmissionTests
                         End Function})
             Assert.True(changed)
             Assert.Equal("1234567890 7 2016 First Federal Bank 3", Sheet(folder, Bank))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Closing_a_changed_sheet_asks_to_save_it_and_Yes_saves_it()
+        Using folder As New TestFolder()
+            MakeData(folder)
+            Dim texts = Driver.Start({Driver.Open(Bank),
+                                      Driver.Choose(Function() Forms.frmMain.UpdateTSToolStripMenuItem),
+                                      Driver.UseWindow(Of frmTransmittal)(Sub(ts)
+                                                                              FillSheet(ts, "1234567890", "7")
+                                                                              Driver.Click(ts.tbsiClose)
+                                                                          End Sub),
+                                      Function() Driver.Shown(Of frmTransmittal)() Is Nothing},
+                                     Function(text) DialogResult.Yes)
+            Assert.Equal({"Do you want to save the changes to this record?"}, texts)
+            Assert.Equal("1234567890 7 2016 Second Test Bank 3", Sheet(folder, Bank))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Sheet_commands_are_offered_only_while_a_submission_is_open()
+        Using folder As New TestFolder()
+            MakeData(folder)
+            Dim offered As New List(Of Boolean)
+            ' opens File and Edit > Transmittal as a user does, and notes whether Delete and Update are offered
+            Dim look As Func(Of Boolean) =
+                Function()
+                    Dim main = Forms.frmMain
+                    main.FileToolStripMenuItem.ShowDropDown()
+                    offered.Add(main.DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled)
+                    main.FileToolStripMenuItem.HideDropDown()
+                    main.EditToolStripMenuItem.ShowDropDown()
+                    main.TransmittalToolStripMenuItem.ShowDropDown()
+                    offered.Add(main.UpdateTSToolStripMenuItem.Enabled)
+                    main.EditToolStripMenuItem.HideDropDown()
+                    Return True
+                End Function
+            Driver.Start({Driver.Open(Bank),
+                          Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing AndAlso look(),
+                          Driver.Choose(Function() Forms.frmMain.DeleteSubmissionTransmittalSheetToolStripMenuItem),
+                          Driver.UseWindow(Of Global.HMDA.frmSubmissionManager)(Sub(manager) manager.Close()),
+                          look,
+                          Function() Driver.Click(Forms.frmMain.UpdateTSToolStripMenuItem)},
+                         Function(text) If(text.StartsWith("Are you sure"), DialogResult.Yes, DialogResult.OK))
+            Assert.Equal({True, True, False, False}, offered)
+            Assert.False(File.Exists(Path.Combine(folder.Root, "data", Bank & ".sdf")))
         End Using
     End Sub
 
