@@ -6,9 +6,17 @@ Imports HMDA
 
 Public Class ExportTests
 
-    ''' <summary>Opens submission 1234567890-7-2016 with count loans, the later ones acted on earlier.</summary>
-    Private Shared Sub OpenSubmission(ByVal folder As TestFolder, ByVal count As Integer)
-        Using cn = folder.MakeDatabase("1234567890-7-2016", "template")
+    Private Const Bank As String = "1234567890-7-2016"
+
+    Private Shared ReadOnly Property Forms As Global.HMDA.My.MyProject.MyForms
+        Get
+            Return Driver.Forms
+        End Get
+    End Property
+
+    ''' <summary>Makes submission Bank with count loans, the later ones acted on earlier.</summary>
+    Private Shared Sub MakeData(ByVal folder As TestFolder, ByVal count As Integer)
+        Using cn = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, Status) values (?, ?, ?, ?, ?, '2')", "1234567890", "7", "2016", "12-3456789", "First Test Bank")
             TestFolder.Execute(cn, "begin")
             For i = 1 To count
@@ -16,45 +24,81 @@ Public Class ExportTests
             Next
             TestFolder.Execute(cn, "commit")
         End Using
-        classDESApp.submission = New classSubmission
-        classDESApp.submission.Load("1234567890-7-2016")
     End Sub
 
     ''' <summary>
-    ''' Runs show (which opens a modal form) while a timer hands every open form to act and answers
-    ''' the message boxes: Yes to a question, else No or OK. Returns the captions of the message boxes.
+    ''' Starts the program, opens Bank, takes the steps and waits for the front page to be back;
+    ''' returns the texts of the message boxes the harness answered.
     ''' </summary>
-    Private Shared Function Drive(ByVal show As Action, ByVal act As Action(Of Form)) As List(Of String)
-        Dim captions As New List(Of String), answered As New HashSet(Of Form), ticks = 0
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick,
-            Sub()
-                ticks += 1
-                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                    If ticks > 600 Then
-                        f.Close()
-                    ElseIf f.GetType().Name <> "MessageBoxForm" Then
-                        act(f)
-                    ElseIf answered.Add(f) Then
-                        captions.Add(f.Text)
-                        Dim buttons = f.Controls.OfType(Of Button)().ToDictionary(Function(b) b.Text.Replace("&", ""))
-                        Click(buttons(If(f.Text = "Q U E S T I O N", "Yes", If(buttons.ContainsKey("No"), "No", "OK"))))
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Try
-            show()
-        Finally
-            timer.Dispose()
-        End Try
-        Assert.True(ticks <= 600, "The forms did not close.")
-        Return captions
+    Private Shared Function Run(ByVal steps As IEnumerable(Of Func(Of Boolean))) As List(Of String)
+        Dim all As New List(Of Func(Of Boolean)) From {Driver.Open(Bank)}
+        all.AddRange(steps)
+        all.Add(Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing)
+        Return Driver.Start(all.ToArray())
     End Function
 
-    Private Shared Sub Click(ByVal button As Button)
-        button.BeginInvoke(New Action(AddressOf button.PerformClick))
-    End Sub
+    ''' <summary>A step: waits for the window T, sets it up and clicks the button (e.g. Begin).</summary>
+    Private Shared Function Press(Of T As Form)(ByVal button As Func(Of T, Button), Optional ByVal setUp As Action(Of T) = Nothing) As Func(Of Boolean)
+        Return Driver.UseWindow(Of T)(Sub(w)
+                                          If setUp IsNot Nothing Then setUp(w)
+                                          Driver.Click(button(w))
+                                      End Sub)
+    End Function
+
+    ''' <summary>
+    ''' A step for the windows an export shows while a dialog that hid or closed itself still runs
+    ''' its loop (the checklist, the export options and the Submission via Web notice hide
+    ''' themselves so; the export status closes, then asks), where the harness waits for that loop
+    ''' to end: takes the actions in turn at the ticks of a timer of its own, each once the windows
+    ''' on screen are those of the previous tick (an action returns False while what it needs isn't
+    ''' there yet); done when the last has been taken. After a minute it closes the dialogs and fails.
+    ''' </summary>
+    Private Shared Function Meanwhile(ParamArray actions() As Func(Of Boolean)) As Func(Of Boolean)
+        Dim index = -1
+        Return Function()
+                   If index = -1 Then
+                       index = 0
+                       Dim timer As New Timer With {.Interval = 100}
+                       Dim seen As Form() = {}, ticks = 0
+                       AddHandler timer.Tick,
+                           Sub()
+                               ticks += 1
+                               Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
+                               Dim settled = open.SequenceEqual(seen)
+                               seen = open
+                               If ticks > 600 Then
+                                   timer.Dispose()
+                                   For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).Reverse()
+                                       dialog.DialogResult = DialogResult.Cancel
+                                   Next
+                                   Throw New TimeoutException("action " & (index + 1) & " of " & actions.Length & " waited over a minute")
+                               End If
+                               If settled AndAlso actions(index)() Then index += 1
+                               If index = actions.Length Then timer.Dispose()
+                           End Sub
+                       timer.Start()
+                   End If
+                   Return index = actions.Length
+               End Function
+    End Function
+
+    ''' <summary>An action: answers the message box on screen.</summary>
+    Private Shared Function Answer(ByVal result As DialogResult) As Func(Of Boolean)
+        Return Function()
+                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                   If box Is Nothing Then Return False
+                   box.DialogResult = result
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' A step: begins the export in window T and answers No to "Navigate to export directory?", which
+    ''' the export status shows as it closes (its loop still running).
+    ''' </summary>
+    Private Shared Function Export(Of T As Form)(ByVal begin As Func(Of T, Button), Optional ByVal setUp As Action(Of T) = Nothing) As Func(Of Boolean)
+        Return Meanwhile(Press(begin, setUp), Answer(DialogResult.No))
+    End Function
 
     ''' <summary>The standard export of the open submission written by exportProc, without its time stamp.</summary>
     Private Shared Function StandardExport(ByVal file As String) As String
@@ -69,22 +113,20 @@ Public Class ExportTests
     <Fact>
     Public Sub Other_purposes_writes_the_four_layouts()
         Using folder As New TestFolder()
-            OpenSubmission(folder, 3)
-            Dim other = Global.HMDA.My.MyProject.Forms.FrmExportOther
-            Dim options = {other.optStdRec, other.optAscRec, other.optPublic, other.optActionTakenDate}
+            MakeData(folder, 3)
+            Dim steps As New List(Of Func(Of Boolean))
             For i = 0 To 3
-                Dim target = Path.Combine(folder.Root, "other" & i), begun = False
-                Drive(Sub() other.ShowDialog(),
-                      Sub(f)
-                          If f Is other AndAlso Not begun Then
-                              begun = True
-                              options(i).Checked = True
-                              other.chkIncTransmittal.Checked = True
-                              other.txtFile.Text = target
-                              Click(other.btnBegin)
-                          End If
-                      End Sub)
+                Dim layout = i
+                steps.Add(Driver.Choose(Function() Forms.frmMain.ForOtherPurposesToolStripMenuItem))
+                steps.Add(Export(Of FrmExportOther)(Function(w) w.btnBegin,
+                                                   Sub(w)
+                                                       Dim options = {w.optStdRec, w.optAscRec, w.optPublic, w.optActionTakenDate}
+                                                       options(layout).Checked = True
+                                                       w.chkIncTransmittal.Checked = True
+                                                       w.txtFile.Text = Path.Combine(folder.Root, "other" & layout)
+                                                   End Sub))
             Next
+            Run(steps)
 
             Dim lines = Function(i As Integer) File.ReadAllLines(Path.Combine(folder.Root, "other" & i & ".DAT"))
             Assert.StartsWith("112345678907", lines(0)(0))
@@ -101,24 +143,17 @@ Public Class ExportTests
     <Fact>
     Public Sub An_export_without_a_file_name_is_refused()
         Using folder As New TestFolder()
-            OpenSubmission(folder, 1)
-            Dim other = Global.HMDA.My.MyProject.Forms.FrmExportOther, begun = False, refused = False
-            Dim captions = Drive(Sub() other.ShowDialog(),
-                                 Sub(f)
-                                     If f IsNot other Then Return
-                                     Dim boxOpen = Application.OpenForms.Cast(Of Form)().Any(Function(o) o.GetType().Name = "MessageBoxForm")
-                                     If Not begun Then
-                                         begun = True
-                                         other.txtFile.Text = ""
-                                         Click(other.btnBegin)
-                                     ElseIf boxOpen Then
-                                         refused = True
-                                     ElseIf refused Then
-                                         ' The form stayed open after the message.
-                                         f.Close()
-                                     End If
-                                 End Sub)
-            Assert.Equal({"E R R O R"}, captions)
+            MakeData(folder, 1)
+            Dim stayed = False
+            Dim texts = Run({Driver.Choose(Function() Forms.frmMain.ForOtherPurposesToolStripMenuItem),
+                             Press(Of FrmExportOther)(Function(w) w.btnBegin, Sub(w) w.txtFile.Text = ""),
+                             Driver.UseWindow(Of FrmExportOther)(Sub(w)
+                                                                     ' still open after the message
+                                                                     stayed = True
+                                                                     w.Close()
+                                                                 End Sub)})
+            Assert.Equal({"Please enter the name of the file to export to."}, texts)
+            Assert.True(stayed)
             Assert.Empty(Directory.GetFiles(folder.Root))
         End Using
     End Sub
@@ -126,36 +161,24 @@ Public Class ExportTests
     <Fact>
     Public Sub Postal_and_email_exports_decrypt_to_the_standard_export()
         Using folder As New TestFolder()
-            OpenSubmission(folder, 3)
-            classDESApp.blnBranch = False
-            Dim forms = Global.HMDA.My.MyProject.Forms, continued = False, chosen = False, begun = False, mailed = False
-            ' The checklist's Continue opens the options, which offer the regulator's exports.
-            Drive(Sub() forms.frmExportSubChklst.ShowDialog(),
-                  Sub(f)
-                      If f Is forms.frmExportSubChklst AndAlso Not continued Then
-                          continued = True
-                          Click(forms.frmExportSubChklst.btnContinue)
-                      ElseIf f Is forms.frmExportOptions AndAlso Not chosen Then
-                          chosen = True
-                          Assert.True(forms.frmExportOptions.optWebService.Checked)
-                          Assert.False(forms.frmExportOptions.optHome.Enabled)
-                          forms.frmExportOptions.optHMDA.Checked = True
-                          Click(forms.frmExportOptions.btnOk)
-                      ElseIf f Is forms.frmExportHMDA AndAlso Not begun Then
-                          begun = True
-                          Click(forms.frmExportHMDA.btnBegin)
-                      End If
-                  End Sub)
-            Drive(Sub() forms.frmExportInternet.ShowDialog(),
-                  Sub(f)
-                      If f Is forms.frmExportInternet AndAlso Not mailed Then
-                          mailed = True
-                          Click(forms.frmExportInternet.btnBegin)
-                      End If
-                  End Sub)
-            classDESApp.subChanged = False
-            forms.frmFrontPage.Close()
-            forms.frmMain = Nothing
+            MakeData(folder, 3)
+            Dim web = False, home = True
+            ' Submit or Export on the front page opens the checklist, whose Continue opens the
+            ' options offering the regulator's exports; the e-mail export is on the File menu.
+            Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
+                 Meanwhile(Press(Of frmExportSubChklst)(Function(w) w.btnContinue),
+                           Press(Of frmExportOptions)(Function(w) w.btnOk,
+                                                      Sub(w)
+                                                          web = w.optWebService.Checked
+                                                          home = w.optHome.Enabled
+                                                          w.optHMDA.Checked = True
+                                                      End Sub),
+                           Press(Of frmExportHMDA)(Function(w) w.btnBegin),
+                           Answer(DialogResult.No)),
+                 Driver.Choose(Function() Forms.frmMain.ToRegulatoryAgencyViaInternetEmailToolStripMenuItem),
+                 Export(Of frmExportInternet)(Function(w) w.btnBegin)})
+            Assert.True(web)
+            Assert.False(home)
 
             Dim expected = StandardExport(Path.Combine(folder.Root, "plain.DAT"))
             For Each encrypted In {"H1234567890.ENC", "H1234567890.enc"}
@@ -176,36 +199,36 @@ Public Class ExportTests
     <Fact>
     Public Sub Home_office_export_in_branch_mode_is_the_plain_standard_export()
         Using folder As New TestFolder()
-            OpenSubmission(folder, 2)
+            MakeData(folder, 2)
+            ' branch mode, as the options file sets it at start
             classDESApp.blnBranch = True
-            Dim forms = Global.HMDA.My.MyProject.Forms, chosen = False, begun = False
+            Dim other = False, postal = True
             Try
-                Drive(Sub() forms.frmExportOptions.ShowDialog(),
-                      Sub(f)
-                          If f Is forms.frmExportOptions AndAlso Not chosen Then
-                              chosen = True
-                              Assert.True(forms.frmExportOptions.optOther.Checked)
-                              Assert.False(forms.frmExportOptions.optHMDA.Enabled)
-                              forms.frmExportOptions.optHome.Checked = True
-                              Click(forms.frmExportOptions.btnOk)
-                          ElseIf f Is forms.frmExportHome AndAlso Not begun Then
-                              begun = True
-                              Click(forms.frmExportHome.btnBegin)
-                          End If
-                      End Sub)
+                ' In branch mode Submit or Export opens the options directly.
+                Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
+                     Meanwhile(Press(Of frmExportOptions)(Function(w) w.btnOk,
+                                                          Sub(w)
+                                                              other = w.optOther.Checked
+                                                              postal = w.optHMDA.Enabled
+                                                              w.optHome.Checked = True
+                                                          End Sub),
+                               Press(Of frmExportHome)(Function(w) w.btnBegin),
+                               Answer(DialogResult.No))})
             Finally
                 classDESApp.blnBranch = False
-                classDESApp.subChanged = False
-                forms.frmFrontPage.Close()
-                forms.frmMain = Nothing
             End Try
+            Assert.True(other)
+            Assert.False(postal)
             Dim home = Path.Combine(classDESApp.strImExDir, "H1234567890.DAT")
             Assert.Equal(StandardExport(Path.Combine(folder.Root, "plain.DAT")), WithoutStamp(File.ReadAllText(home)))
         End Using
     End Sub
 
-    ''' <summary>Runs the web submission against the filing service stand-in whose panel has that line.</summary>
-    Private Shared Function SubmitViaWeb(ByVal folder As TestFolder, ByVal panel As String, ByVal act As Action(Of Form)) As String
+    ''' <summary>
+    ''' Runs Submission via Web from the File menu against the filing service stand-in whose panel
+    ''' has that line (Yes to its question); the action result meets the window the outcome opens.
+    ''' </summary>
+    Private Shared Function SubmitViaWeb(ByVal folder As TestFolder, ByVal panel As String, ByVal result As Func(Of Boolean)) As String
         Dim served = Path.Combine(folder.Root, "served")
         Directory.CreateDirectory(served)
         File.WriteAllText(Path.Combine(served, "panel.txt"), panel)
@@ -218,16 +241,11 @@ Public Class ExportTests
         server.Start()
         Try
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = "http://127.0.0.1:" & port & "/HmdaSubmit.asmx"
-            Dim web = Global.HMDA.My.MyProject.Forms.HMDA_frmExportWebService, begun = False
-            Drive(Sub() web.ShowDialog(),
-                  Sub(f)
-                      If f Is web AndAlso Not begun Then
-                          begun = True
-                          Click(web.btnBegin)
-                      ElseIf f IsNot web Then
-                          act(f)
-                      End If
-                  End Sub)
+            Run({Driver.Choose(Function() Forms.frmMain.SubmissionViaWebToolStripMenuItem),
+                 Meanwhile(Press(Of frmExportWebServiceInfo)(Function(w) w.btnContinue),
+                           Press(Of Global.HMDA.frmExportWebService)(Function(w) w.btnBegin),
+                           Answer(DialogResult.Yes),
+                           result)})
         Finally
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = url
             server.Stop()
@@ -246,15 +264,13 @@ Public Class ExportTests
     Public Sub Web_submission_leaves_the_export_with_the_service_and_marks_the_rows_exported()
         Using folder As New TestFolder()
             ' More than one block of 32768 bytes.
-            OpenSubmission(folder, 250)
+            MakeData(folder, 250)
             Dim message = ""
             Dim served = SubmitViaWeb(folder, "1234567890,7,12-3456789",
-                                      Sub(f)
-                                          If TypeOf f Is frmWebServiceComplete Then
-                                              message = CType(f, frmWebServiceComplete).lblResult.Text
-                                              f.Close()
-                                          End If
-                                      End Sub)
+                                      Driver.UseWindow(Of frmWebServiceComplete)(Sub(w)
+                                                                                     message = w.lblResult.Text
+                                                                                     w.Close()
+                                                                                 End Sub))
             Assert.Contains("was received", message)
             Assert.Equal(StandardExport(Path.Combine(folder.Root, "plain.DAT")), WithoutStamp(File.ReadAllText(Path.Combine(served, "H1234567890.dat"))))
             Assert.Equal({"4", "4"}, Statuses())
@@ -265,15 +281,13 @@ Public Class ExportTests
     <Fact>
     Public Sub Web_submission_of_an_institution_not_on_the_panel_shows_the_panel_notice()
         Using folder As New TestFolder()
-            OpenSubmission(folder, 1)
+            MakeData(folder, 1)
             Dim notice = False
             SubmitViaWeb(folder, "9999999999,7,12-3456789",
-                         Sub(f)
-                             If TypeOf f Is frmHMDANotOnPanel Then
-                                 notice = True
-                                 f.Close()
-                             End If
-                         End Sub)
+                         Driver.UseWindow(Of frmHMDANotOnPanel)(Sub(w)
+                                                                    notice = True
+                                                                    w.Close()
+                                                                End Sub))
             Assert.True(notice)
             Assert.Equal({"2", "2"}, Statuses())
         End Using
