@@ -3,10 +3,11 @@ Imports System.Reflection
 ''' <summary>
 ''' Uses the program as a user does: starts it (frmMain, as the start command does) or shows one of
 ''' its windows, then takes the steps in turn from the message loop. A step runs only when the loop
-''' is idle and the windows on screen are the ones of the loop's previous idle turn, so it never
-''' meets a window that is still being made, or a dialog's loop still ending; a step returns False while what it needs isn't
-''' there yet, and is tried again at the next turn. Message boxes are answered the same way, one
-''' turn after they show: with answer(text), or else OK (No to a question). After the last step the windows still open are
+''' is idle, the windows on screen are the ones of the loop's previous idle turn and no dialog's
+''' loop is still ending, so it never meets a window that is still being made; a step returns False
+''' while what it needs isn't there yet, and is tried again at the next turn. Message boxes are
+''' answered the same way, one turn after they show: with answer(text), or (where that is None or
+''' there is no answer) OK, or No to a question. After the last step the windows still open are
 ''' closed, the newest first, one a turn, and so is the program. A run that takes over a minute is
 ''' ended the same way and fails.
 ''' </summary>
@@ -58,6 +59,7 @@ Public Class Driver
         Dim onScreen As New HashSet(Of Form)
         Dim index = 0, busy = False, ending = False, timedOut = False, closed = False
         Dim failure As Exception = Nothing
+        Dim stuck As String = ""
         Dim ender As Form = Nothing
         Dim began = Date.UtcNow
         ' Its ticks keep the loop turning, so that it goes idle again: each posts a message, as
@@ -84,28 +86,29 @@ Public Class Driver
                 If turn.Enabled = False Then Return
                 busy = True
                 Try
-                    Dim forms = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not f.IsDisposed).ToArray()
-                    Dim open = forms.Where(Function(f) f.Visible).ToArray()
+                    Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not f.IsDisposed).ToArray()
                     If Not ending AndAlso (Date.UtcNow - began).TotalSeconds > 60 Then
                         timedOut = True
                         ending = True
+                        Dim inner0 = InnermostDialog()
+                        stuck = String.Join(", ", open.Select(Function(f) f.Name)) & "; innermost loop: " & If(inner0 Is Nothing, "the program's", inner0.Name)
                     End If
                     ' A window that came or went since the last turn: wait a turn.
                     Dim changed = Not onScreen.SetEquals(open)
                     onScreen = New HashSet(Of Form)(open)
                     If changed Then Return
-                    ' One loop each modal window (shown, or hidden by itself while it waits on another),
-                    ' and the program's own: none still to start or end.
-                    Dim loops = New StackTrace().GetFrames().Count(Function(f) f.GetMethod().Name = "RunLoop" AndAlso f.GetMethod().DeclaringType Is GetType(Application))
-                    Dim modal = forms.Count(Function(f) f.Modal AndAlso (f.Visible OrElse f.DialogResult = DialogResult.None))
-                    If loops <> modal + If(context Is Nothing, 0, 1) AndAlso Not timedOut Then Return
+                    ' The innermost loop is the program's own or that of a dialog still open, not one
+                    ' that ends at the next message.
+                    Dim inner = InnermostDialog()
+                    If inner IsNot Nothing AndAlso Not (inner.Visible AndAlso Not CBool(Closing.GetValue(inner))) AndAlso Not timedOut Then Return
                     Dim boxes = open.Where(Function(f) f.GetType() Is BoxType).ToArray()
                     For Each box In boxes.Where(Function(f) f.DialogResult = DialogResult.None)
                         Dim text = CStr(BoxText.GetValue(box))
                         texts.Add(text)
                         If answer IsNot Nothing Then
                             box.DialogResult = answer(text)
-                        Else
+                        End If
+                        If box.DialogResult = DialogResult.None Then
                             ' OK, or No to a question (such as saving a record as the program closes).
                             Dim buttons = box.Controls.OfType(Of Button)().Select(Function(b) b.Text.Replace("&", "")).ToArray()
                             box.DialogResult = If(buttons.Contains("OK"), DialogResult.OK, If(buttons.Contains("No"), DialogResult.No, DialogResult.Cancel))
@@ -150,8 +153,19 @@ Public Class Driver
             ForgetForms()
         End Try
         If failure IsNot Nothing Then Throw New Exception("step " & (index + 1) & ": " & failure.Message, failure)
-        Assert.False(timedOut, "step " & (index + 1) & " of " & steps.Length & " waited over a minute; message boxes: " & String.Join(" | ", texts))
+        Assert.False(timedOut, "step " & (index + 1) & " of " & steps.Length & " waited over a minute (windows: " & stuck & "); message boxes: " & String.Join(" | ", texts))
         Return texts
+    End Function
+
+    Private Shared ReadOnly LoopThread As Type = GetType(Application).GetNestedType("MWFThread", BindingFlags.NonPublic)
+    ''' <summary>Set while a window closes (a dialog's loop ends at the next message then).</summary>
+    Private Shared ReadOnly Closing As FieldInfo = GetType(Form).GetField("closing", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+    ''' <summary>The window whose modal loop runs innermost now; Nothing in the program's own loop.</summary>
+    Private Shared Function InnermostDialog() As Form
+        Dim thread = LoopThread.GetProperty("Current", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim context = CType(LoopThread.GetProperty("Context", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(thread), ApplicationContext)
+        Return If(context Is Nothing, Nothing, context.MainForm)
     End Function
 
     ''' <summary>The program's default form instances go with the run, as they go when it ends.</summary>

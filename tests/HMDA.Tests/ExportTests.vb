@@ -28,13 +28,14 @@ Public Class ExportTests
 
     ''' <summary>
     ''' Starts the program, opens Bank, takes the steps and waits for the front page to be back;
-    ''' returns the texts of the message boxes the harness answered.
+    ''' returns the texts of the message boxes (answered by answer, else as the harness does: No to
+    ''' "Navigate to export directory?").
     ''' </summary>
-    Private Shared Function Run(ByVal steps As IEnumerable(Of Func(Of Boolean))) As List(Of String)
+    Private Shared Function Run(ByVal steps As IEnumerable(Of Func(Of Boolean)), Optional ByVal answer As Func(Of String, DialogResult) = Nothing) As List(Of String)
         Dim all As New List(Of Func(Of Boolean)) From {Driver.Open(Bank)}
         all.AddRange(steps)
         all.Add(Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing)
-        Return Driver.Start(all.ToArray())
+        Return Driver.Start(all.ToArray(), answer)
     End Function
 
     ''' <summary>A step: waits for the window T, sets it up and clicks the button (e.g. Begin).</summary>
@@ -43,61 +44,6 @@ Public Class ExportTests
                                           If setUp IsNot Nothing Then setUp(w)
                                           Driver.Click(button(w))
                                       End Sub)
-    End Function
-
-    ''' <summary>
-    ''' A step for the windows an export shows while a dialog that hid or closed itself still runs
-    ''' its loop (the checklist, the export options and the Submission via Web notice hide
-    ''' themselves so; the export status closes, then asks), where the harness waits for that loop
-    ''' to end: takes the actions in turn at the ticks of a timer of its own, each once the windows
-    ''' on screen are those of the previous tick (an action returns False while what it needs isn't
-    ''' there yet); done when the last has been taken. After a minute it closes the dialogs and fails.
-    ''' </summary>
-    Private Shared Function Meanwhile(ParamArray actions() As Func(Of Boolean)) As Func(Of Boolean)
-        Dim index = -1
-        Return Function()
-                   If index = -1 Then
-                       index = 0
-                       Dim timer As New Timer With {.Interval = 100}
-                       Dim seen As Form() = {}, ticks = 0
-                       AddHandler timer.Tick,
-                           Sub()
-                               ticks += 1
-                               Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
-                               Dim settled = open.SequenceEqual(seen)
-                               seen = open
-                               If ticks > 600 Then
-                                   timer.Dispose()
-                                   For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).Reverse()
-                                       dialog.DialogResult = DialogResult.Cancel
-                                   Next
-                                   Throw New TimeoutException("action " & (index + 1) & " of " & actions.Length & " waited over a minute")
-                               End If
-                               If settled AndAlso actions(index)() Then index += 1
-                               If index = actions.Length Then timer.Dispose()
-                           End Sub
-                       timer.Start()
-                   End If
-                   Return index = actions.Length
-               End Function
-    End Function
-
-    ''' <summary>An action: answers the message box on screen.</summary>
-    Private Shared Function Answer(ByVal result As DialogResult) As Func(Of Boolean)
-        Return Function()
-                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
-                   If box Is Nothing Then Return False
-                   box.DialogResult = result
-                   Return True
-               End Function
-    End Function
-
-    ''' <summary>
-    ''' A step: begins the export in window T and answers No to "Navigate to export directory?", which
-    ''' the export status shows as it closes (its loop still running).
-    ''' </summary>
-    Private Shared Function Export(Of T As Form)(ByVal begin As Func(Of T, Button), Optional ByVal setUp As Action(Of T) = Nothing) As Func(Of Boolean)
-        Return Meanwhile(Press(begin, setUp), Answer(DialogResult.No))
     End Function
 
     ''' <summary>The standard export of the open submission written by exportProc, without its time stamp.</summary>
@@ -118,7 +64,7 @@ Public Class ExportTests
             For i = 0 To 3
                 Dim layout = i
                 steps.Add(Driver.Choose(Function() Forms.frmMain.ForOtherPurposesToolStripMenuItem))
-                steps.Add(Export(Of FrmExportOther)(Function(w) w.btnBegin,
+                steps.Add(Press(Of FrmExportOther)(Function(w) w.btnBegin,
                                                    Sub(w)
                                                        Dim options = {w.optStdRec, w.optAscRec, w.optPublic, w.optActionTakenDate}
                                                        options(layout).Checked = True
@@ -166,17 +112,17 @@ Public Class ExportTests
             ' Submit or Export on the front page opens the checklist, whose Continue opens the
             ' options offering the regulator's exports; the e-mail export is on the File menu.
             Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
-                 Meanwhile(Press(Of frmExportSubChklst)(Function(w) w.btnContinue),
-                           Press(Of frmExportOptions)(Function(w) w.btnOk,
-                                                      Sub(w)
-                                                          web = w.optWebService.Checked
-                                                          home = w.optHome.Enabled
-                                                          w.optHMDA.Checked = True
-                                                      End Sub),
-                           Press(Of frmExportHMDA)(Function(w) w.btnBegin),
-                           Answer(DialogResult.No)),
+                 Press(Of frmExportSubChklst)(Function(w) w.btnContinue),
+                 Press(Of frmExportOptions)(Function(w) w.btnOk,
+                                            Sub(w)
+                                                web = w.optWebService.Checked
+                                                home = w.optHome.Enabled
+                                                w.optHMDA.Checked = True
+                                            End Sub),
+                 Press(Of frmExportHMDA)(Function(w) w.btnBegin),
+                 Function() Driver.Shown(Of frmExportHMDA)() Is Nothing,
                  Driver.Choose(Function() Forms.frmMain.ToRegulatoryAgencyViaInternetEmailToolStripMenuItem),
-                 Export(Of frmExportInternet)(Function(w) w.btnBegin)})
+                 Press(Of frmExportInternet)(Function(w) w.btnBegin)})
             Assert.True(web)
             Assert.False(home)
 
@@ -206,14 +152,13 @@ Public Class ExportTests
             Try
                 ' In branch mode Submit or Export opens the options directly.
                 Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
-                     Meanwhile(Press(Of frmExportOptions)(Function(w) w.btnOk,
-                                                          Sub(w)
-                                                              other = w.optOther.Checked
-                                                              postal = w.optHMDA.Enabled
-                                                              w.optHome.Checked = True
-                                                          End Sub),
-                               Press(Of frmExportHome)(Function(w) w.btnBegin),
-                               Answer(DialogResult.No))})
+                     Press(Of frmExportOptions)(Function(w) w.btnOk,
+                                                Sub(w)
+                                                    other = w.optOther.Checked
+                                                    postal = w.optHMDA.Enabled
+                                                    w.optHome.Checked = True
+                                                End Sub),
+                     Press(Of frmExportHome)(Function(w) w.btnBegin)})
             Finally
                 classDESApp.blnBranch = False
             End Try
@@ -226,7 +171,7 @@ Public Class ExportTests
 
     ''' <summary>
     ''' Runs Submission via Web from the File menu against the filing service stand-in whose panel
-    ''' has that line (Yes to its question); the action result meets the window the outcome opens.
+    ''' has that line (Yes to its question); the step result meets the window the outcome opens.
     ''' </summary>
     Private Shared Function SubmitViaWeb(ByVal folder As TestFolder, ByVal panel As String, ByVal result As Func(Of Boolean)) As String
         Dim served = Path.Combine(folder.Root, "served")
@@ -242,10 +187,10 @@ Public Class ExportTests
         Try
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = "http://127.0.0.1:" & port & "/HmdaSubmit.asmx"
             Run({Driver.Choose(Function() Forms.frmMain.SubmissionViaWebToolStripMenuItem),
-                 Meanwhile(Press(Of frmExportWebServiceInfo)(Function(w) w.btnContinue),
-                           Press(Of Global.HMDA.frmExportWebService)(Function(w) w.btnBegin),
-                           Answer(DialogResult.Yes),
-                           result)})
+                 Press(Of frmExportWebServiceInfo)(Function(w) w.btnContinue),
+                 Press(Of Global.HMDA.frmExportWebService)(Function(w) w.btnBegin),
+                 result},
+                Function(text) If(text.StartsWith("Are you sure you are ready to transmit"), DialogResult.Yes, DialogResult.None))
         Finally
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = url
             server.Stop()
