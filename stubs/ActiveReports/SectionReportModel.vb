@@ -189,6 +189,12 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
                 End While
                 If rest <> "" Then lines.Add(rest)
             Next
+            ' A label shows only the lines its box has room for (at least one).
+            If TypeOf Me Is Label Then
+                While lines.Count > 1 AndAlso lines.Count * lineHeight > Height
+                    lines.RemoveAt(lines.Count - 1)
+                End While
+            End If
             ' Style "vertical-align: bottom" or "middle" moves the text down within the box.
             Dim spare = Math.Max(0, Height - lines.Count * lineHeight)
             Select Case If(StyleValue("vertical-align"), "").ToLowerInvariant()
