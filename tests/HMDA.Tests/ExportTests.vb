@@ -8,12 +8,6 @@ Public Class ExportTests
 
     Private Const Bank As String = "1234567890-7-2016"
 
-    Private Shared ReadOnly Property Forms As Global.HMDA.My.MyProject.MyForms
-        Get
-            Return Driver.Forms
-        End Get
-    End Property
-
     ''' <summary>Makes submission Bank with count loans, the later ones acted on earlier.</summary>
     Private Shared Sub MakeData(ByVal folder As TestFolder, ByVal count As Integer)
         Using cn = folder.MakeDatabase(Bank, "template")
@@ -63,7 +57,7 @@ Public Class ExportTests
             Dim steps As New List(Of Func(Of Boolean))
             For i = 0 To 3
                 Dim layout = i
-                steps.Add(Driver.Choose(Function() Forms.frmMain.ForOtherPurposesToolStripMenuItem))
+                steps.Add(Driver.Choose(Function() Driver.Forms.frmMain.ForOtherPurposesToolStripMenuItem))
                 steps.Add(Press(Of FrmExportOther)(Function(w) w.btnBegin,
                                                    Sub(w)
                                                        Dim options = {w.optStdRec, w.optAscRec, w.optPublic, w.optActionTakenDate}
@@ -91,7 +85,7 @@ Public Class ExportTests
         Using folder As New TestFolder()
             MakeData(folder, 1)
             Dim stayed = False
-            Dim texts = Run({Driver.Choose(Function() Forms.frmMain.ForOtherPurposesToolStripMenuItem),
+            Dim texts = Run({Driver.Choose(Function() Driver.Forms.frmMain.ForOtherPurposesToolStripMenuItem),
                              Press(Of FrmExportOther)(Function(w) w.btnBegin, Sub(w) w.txtFile.Text = ""),
                              Driver.UseWindow(Of FrmExportOther)(Sub(w)
                                                                      ' still open after the message
@@ -111,7 +105,7 @@ Public Class ExportTests
             Dim web = False, home = True
             ' Submit or Export on the front page opens the checklist, whose Continue opens the
             ' options offering the regulator's exports; the e-mail export is on the File menu.
-            Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
+            Run({Driver.Choose(Function() Driver.Forms.frmFrontPage.btnExport),
                  Press(Of frmExportSubChklst)(Function(w) w.btnContinue),
                  Press(Of frmExportOptions)(Function(w) w.btnOk,
                                             Sub(w)
@@ -121,7 +115,7 @@ Public Class ExportTests
                                             End Sub),
                  Press(Of frmExportHMDA)(Function(w) w.btnBegin),
                  Function() Driver.Shown(Of frmExportHMDA)() Is Nothing,
-                 Driver.Choose(Function() Forms.frmMain.ToRegulatoryAgencyViaInternetEmailToolStripMenuItem),
+                 Driver.Choose(Function() Driver.Forms.frmMain.ToRegulatoryAgencyViaInternetEmailToolStripMenuItem),
                  Press(Of frmExportInternet)(Function(w) w.btnBegin)})
             Assert.True(web)
             Assert.False(home)
@@ -151,7 +145,7 @@ Public Class ExportTests
             Dim other = False, postal = True
             Try
                 ' In branch mode Submit or Export opens the options directly.
-                Run({Driver.Choose(Function() Forms.frmFrontPage.btnExport),
+                Run({Driver.Choose(Function() Driver.Forms.frmFrontPage.btnExport),
                      Press(Of frmExportOptions)(Function(w) w.btnOk,
                                                 Sub(w)
                                                     other = w.optOther.Checked
@@ -186,7 +180,7 @@ Public Class ExportTests
         server.Start()
         Try
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = "http://127.0.0.1:" & port & "/HmdaSubmit.asmx"
-            Run({Driver.Choose(Function() Forms.frmMain.SubmissionViaWebToolStripMenuItem),
+            Run({Driver.Choose(Function() Driver.Forms.frmMain.SubmissionViaWebToolStripMenuItem),
                  Press(Of frmExportWebServiceInfo)(Function(w) w.btnContinue),
                  Press(Of Global.HMDA.frmExportWebService)(Function(w) w.btnBegin),
                  result},

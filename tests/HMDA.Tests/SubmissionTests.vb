@@ -6,12 +6,6 @@ Public Class SubmissionTests
 
     Private Const Bank As String = "1234567890-7-2016"
 
-    Private Shared ReadOnly Property Forms As Global.HMDA.My.MyProject.MyForms
-        Get
-            Return Driver.Forms
-        End Get
-    End Property
-
     ''' <summary>The template and the submission Bank with its sheet, in the test folder's data/.</summary>
     Private Shared Sub MakeData(ByVal folder As TestFolder)
         folder.MakeDatabase("template", "template").Close()
@@ -47,7 +41,7 @@ Public Class SubmissionTests
             Driver.Start({Driver.Open(Bank),
                         Function()
                             If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
-                            Dim main = Forms.frmMain
+                            Dim main = Driver.Forms.frmMain
                             header = String.Join(" ", main.lblRIDTxt.Text, main.lblAgencyTxt.Text, main.lblYearTxt.Text, main.lblNameTxt.Text, main.lblLARCountTxt.Text)
                             Dim area = main.Controls.OfType(Of MdiClient)().Single()
                             room = {area.Width, area.Height}
@@ -83,7 +77,7 @@ Public Class SubmissionTests
                         End Function,
                         Function()
                             If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
-                            header = Forms.frmMain.lblRIDTxt.Text & " " & Forms.frmMain.lblNameTxt.Text
+                            header = Driver.Forms.frmMain.lblRIDTxt.Text & " " & Driver.Forms.frmMain.lblNameTxt.Text
                             Return True
                         End Function})
             Assert.Equal("0000054321 3 2016 Second Test Bank 3", Sheet(folder, "0000054321-3-2016"))
@@ -98,7 +92,7 @@ Public Class SubmissionTests
             Dim texts = Driver.Start({Driver.Open(Bank),
                                     Function()
                                         If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
-                                        Driver.Click(Forms.frmFrontPage.btnAddTS)
+                                        Driver.Click(Driver.Forms.frmFrontPage.btnAddTS)
                                         Return True
                                     End Function,
                                     Function()
@@ -114,12 +108,12 @@ Public Class SubmissionTests
                                         Return True
                                     End Function,
                                     Function()
-                                        FillSheet(Forms.frmTransmittal, "1234567890", "7")
-                                        Driver.Click(Forms.frmTransmittal.tbsiSave)
+                                        FillSheet(Driver.Forms.frmTransmittal, "1234567890", "7")
+                                        Driver.Click(Driver.Forms.frmTransmittal.tbsiSave)
                                         Return True
                                     End Function,
                                     Function()
-                                        Driver.Click(Forms.frmTransmittal.tbsiClose)
+                                        Driver.Click(Driver.Forms.frmTransmittal.tbsiClose)
                                         Return True
                                     End Function,
                                     Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing})
@@ -138,7 +132,7 @@ Public Class SubmissionTests
             Driver.Start({Driver.Open(Bank),
                         Function()
                             If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
-                            Driver.Click(Forms.frmFrontPage.btnUpdateTS)
+                            Driver.Click(Driver.Forms.frmFrontPage.btnUpdateTS)
                             Return True
                         End Function,
                         Function()
@@ -161,7 +155,7 @@ Public Class SubmissionTests
         Using folder As New TestFolder()
             MakeData(folder)
             Dim texts = Driver.Start({Driver.Open(Bank),
-                                      Driver.Choose(Function() Forms.frmMain.UpdateTSToolStripMenuItem),
+                                      Driver.Choose(Function() Driver.Forms.frmMain.UpdateTSToolStripMenuItem),
                                       Driver.UseWindow(Of frmTransmittal)(Sub(ts)
                                                                               FillSheet(ts, "1234567890", "7")
                                                                               Driver.Click(ts.tbsiClose)
@@ -181,7 +175,7 @@ Public Class SubmissionTests
             ' opens File and Edit > Transmittal as a user does, and notes whether Delete and Update are offered
             Dim look As Func(Of Boolean) =
                 Function()
-                    Dim main = Forms.frmMain
+                    Dim main = Driver.Forms.frmMain
                     main.FileToolStripMenuItem.ShowDropDown()
                     offered.Add(main.DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled)
                     main.FileToolStripMenuItem.HideDropDown()
@@ -193,10 +187,10 @@ Public Class SubmissionTests
                 End Function
             Driver.Start({Driver.Open(Bank),
                           Function() Driver.Shown(Of frmFrontPage)() IsNot Nothing AndAlso look(),
-                          Driver.Choose(Function() Forms.frmMain.DeleteSubmissionTransmittalSheetToolStripMenuItem),
+                          Driver.Choose(Function() Driver.Forms.frmMain.DeleteSubmissionTransmittalSheetToolStripMenuItem),
                           Driver.UseWindow(Of Global.HMDA.frmSubmissionManager)(Sub(manager) manager.Close()),
                           look,
-                          Function() Driver.Click(Forms.frmMain.UpdateTSToolStripMenuItem)},
+                          Function() Driver.Click(Driver.Forms.frmMain.UpdateTSToolStripMenuItem)},
                          Function(text) If(text.StartsWith("Are you sure"), DialogResult.Yes, DialogResult.OK))
             Assert.Equal({True, True, False, False}, offered)
             Assert.False(File.Exists(Path.Combine(folder.Root, "data", Bank & ".sdf")))
@@ -211,7 +205,7 @@ Public Class SubmissionTests
             Dim texts = Driver.Start({Driver.Open(Bank),
                                     Function()
                                         If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
-                                        Driver.Click(Forms.frmFrontPage.btnDeleteTS)
+                                        Driver.Click(Driver.Forms.frmFrontPage.btnDeleteTS)
                                         Return True
                                     End Function,
                                     Function()
@@ -236,7 +230,7 @@ Public Class SubmissionTests
                         Function()
                             If Driver.Shown(Of frmFrontPage)() Is Nothing Then Return False
                             classDESApp.subChanged = True
-                            Driver.Click(Forms.frmFrontPage.btnGoToSubWindow)
+                            Driver.Click(Driver.Forms.frmFrontPage.btnGoToSubWindow)
                             Return True
                         End Function,
                         Function()
@@ -263,7 +257,7 @@ Public Class SubmissionTests
                                             Return manager IsNot Nothing
                                         End Function,
                                         Function()
-                                            Driver.Click(Forms.frmMain.HMDAConfigurationOptionsToolStripMenuItem)
+                                            Driver.Click(Driver.Forms.frmMain.HMDAConfigurationOptionsToolStripMenuItem)
                                             Return True
                                         End Function,
                                         Function()
@@ -283,9 +277,9 @@ Public Class SubmissionTests
                                         End Function,
                                         Function()
                                             If Driver.Shown(Of Global.HMDA.frmConfigOptions)() IsNot Nothing Then Return False
-                                            title = Forms.frmMain.Text
-                                            homeOffice = Forms.frmMain.ToHomeOfficeToolStripMenuItem.Enabled
-                                            postal = Forms.frmMain.ToRegulatoryAgencyViaPostalServiceToolStripMenuItem.Enabled
+                                            title = Driver.Forms.frmMain.Text
+                                            homeOffice = Driver.Forms.frmMain.ToHomeOfficeToolStripMenuItem.Enabled
+                                            postal = Driver.Forms.frmMain.ToRegulatoryAgencyViaPostalServiceToolStripMenuItem.Enabled
                                             Return True
                                         End Function})
                 Assert.Equal({"The branch prefix must be 4 characters."}, texts)
