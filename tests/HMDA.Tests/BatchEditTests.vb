@@ -5,26 +5,10 @@ Public Class BatchEditTests
 
     Private Const Bank As String = "1234567890-7-2016"
 
-    ''' <summary>
-    ''' The census: county 06 001 (Alameda) in MSA/MD 41860 with tract 4001.00, and county 06 003
-    ''' (Amador) in no MSA/MD with tract 0501.00.
-    ''' </summary>
-    Private Shared Sub MakeCensus(ByVal folder As TestFolder)
-        Using census = folder.MakeDatabase("CENSUS", "census")
-            TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
-            TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
-            For Each county In {({"001", "Alameda", "41860", "4001.00"}), ({"003", "Amador", "00000", "0501.00"})}
-                TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", county(0), county(1), "2016")
-                TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code, County_Name) values (?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(1))
-                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(3))
-            Next
-        End Using
-    End Sub
-
     <Fact>
     Public Sub CheckCensusData_writes_the_codes_of_locations_not_on_file()
         Using folder As New TestFolder()
-            MakeCensus(folder)
+            folder.MakeCensus()
             Using edits = folder.MakeDatabase("edits", "template")
                 For Each loan In {"ON-FILE", "BAD-COUNTY", "NO-MSA", "NA-COUNTY"}
                     TestFolder.Execute(edits, "insert into TempLar (LoanNumber, ValidityEditCodes) values (?, '')", loan)
@@ -49,7 +33,7 @@ Public Class BatchEditTests
 
     ''' <summary>The submission Bank with a clean loan, a loan in a county not on file and a loan with a syntax error.</summary>
     Private Shared Function MakeSubmission(ByVal folder As TestFolder) As String
-        MakeCensus(folder)
+        folder.MakeCensus()
         Using submission = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, InstAddress, InstCity, InstState, InstZip, ContactName, ContactPhone, ContactFax, ContactEmail) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
                 "1234567890", "7", "2016", "12-3456789", "First Test Bank", "1 Main St", "Oakland", "CA", "94612", "Pat Lee", "510-555-0100", "510-555-0101", "pat@example.com")

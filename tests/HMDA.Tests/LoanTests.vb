@@ -7,16 +7,11 @@ Public Class LoanTests
     Private Const Bank As String = "1234567890-7-2016"
 
     ''' <summary>
-    ''' Makes the submission Bank holding these loans (in this entry order), with a census of one
-    ''' county (06 001, Alameda) in MSA/MD 41860 with tract 4001.00.
+    ''' Makes the submission Bank holding these loans (in this entry order), with the tests' census
+    ''' (TestFolder.MakeCensus).
     ''' </summary>
     Private Shared Sub MakeData(ByVal folder As TestFolder, ByVal ParamArray loans() As String)
-        Using census = folder.MakeDatabase("CENSUS", "census")
-            TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values ('41860', 'San Francisco', '2016')")
-            TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values ('06', 'California', '2016')")
-            TestFolder.Execute(census, "insert into StateCountyMSANames values ('2016', '06', '001', '41860', 'Alameda', 'San Francisco')")
-            TestFolder.Execute(census, "insert into Census values ('2016', '06', '001', '41860', '4001.00')")
-        End Using
+        folder.MakeCensus()
         Using submission = folder.MakeDatabase(Bank, "template")
             TestFolder.Execute(submission, "insert into Transmittal (RespID, AgcyCode, actvYear, InstName) values ('1234567890', '7', '2016', 'First Test Bank')")
             For Each loan In loans

@@ -204,13 +204,7 @@ Public Class ReportTests
     <Fact>
     Public Sub Error_report_of_quality_messages_lists_the_unusual_values_the_batch_edit_found_and_they_are_no_error()
         Using folder As New TestFolder()
-            Using census = folder.MakeDatabase("CENSUS", "census")
-                TestFolder.Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values ('41860', 'San Francisco', '2016')")
-                TestFolder.Execute(census, "insert into State (State_Code, State_Name, Year) values ('06', 'California', '2016')")
-                TestFolder.Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values ('06', '001', 'Alameda', '2016')")
-                TestFolder.Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code) values ('2016', '06', '001', '41860')")
-                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values ('2016', '06', '001', '41860', '4001.00')")
-            End Using
+            folder.MakeCensus()
             Using cn = folder.MakeDatabase(Bank, "template")
                 TestFolder.Execute(cn, "insert into Transmittal (RespID, AgcyCode, actvYear, TaxID, InstName, InstAddress, InstCity, InstState, InstZip, ContactName, ContactPhone, ContactEmail) values ('1234567890', '7', '2016', '12-3456789', 'First Test Bank', '1 Main St', 'Oakland', 'CA', '94612', 'Pat Lee', '510-555-0100', 'pat@example.com')")
                 ' Saved on the loan screen (incomplete): amount and income in $000s.

@@ -30,6 +30,22 @@ Public Class TestFolder
         Return cn
     End Function
 
+    ''' <summary>
+    ''' data/CENSUS.sdf with county 06 001 (Alameda) in MSA/MD 41860 (San Francisco) with tract 4001.00,
+    ''' and county 06 003 (Amador) in no MSA/MD with tract 0501.00, for 2016.
+    ''' </summary>
+    Public Sub MakeCensus()
+        Using census = MakeDatabase("CENSUS", "census")
+            Execute(census, "insert into MSA (MSA_Code, MSA_Name, Year) values (?, ?, ?)", "41860", "San Francisco", "2016")
+            Execute(census, "insert into State (State_Code, State_Name, Year) values (?, ?, ?)", "06", "California", "2016")
+            For Each county In {({"001", "Alameda", "41860", "San Francisco", "4001.00"}), ({"003", "Amador", "00000", "", "0501.00"})}
+                Execute(census, "insert into County (State_Code, County_Code, County_Name, Year) values (?, ?, ?, ?)", "06", county(0), county(1), "2016")
+                Execute(census, "insert into StateCountyMSANames (Year, State_Code, County_Code, MSA_Code, County_Name, MSA_Name) values (?, ?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(1), county(3))
+                Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", county(0), county(2), county(4))
+            Next
+        End Using
+    End Sub
+
     ''' <summary>Runs one statement with its values bound to the ? markers in order.</summary>
     Public Shared Function Execute(ByVal cn As SqlCeConnection, ByVal sql As String, ParamArray values() As Object) As Object
         Dim cmd As New SqlCeCommand(sql, cn)

@@ -19,9 +19,7 @@ Public Class UtilityTests
     <Fact>
     Public Sub Batch_MSA_fills_the_MSA_of_a_loan_from_the_census_and_prints_the_audit_trail()
         Using folder As New TestFolder()
-            Using census = folder.MakeDatabase("CENSUS", "census")
-                TestFolder.Execute(census, "insert into Census (Year, State_Code, County_Code, MSA_Code, Tract_Code) values (?, ?, ?, ?, ?)", "2016", "06", "001", "41860", "4001.00")
-            End Using
+            folder.MakeCensus()
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20160302|1|NA|06|001|9999.99")
             Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.BatchMSAMDToolStripMenuItem),
                                      Driver.UseWindow(Of frmBatchMSA)(Sub(form)
