@@ -365,12 +365,18 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' These commands forward to front page buttons that act on the open submission's sheet, so they
-    ''' are offered only while a submission is open.
+    ''' The commands that act on the open submission (its sheet, loans, exports, batch edit, Move LARs and
+    ''' status report) are offered only while a submission is open.
     ''' </summary>
-    Private Sub FileToolStripMenuItem_DropDownOpening(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.DropDownOpening, TransmittalToolStripMenuItem.DropDownOpening
-        UpdateTSToolStripMenuItem.Enabled = classDESApp.submission.Transmittal IsNot Nothing
-        DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled = classDESApp.submission.Transmittal IsNot Nothing
+    Private Sub FileToolStripMenuItem_DropDownOpening(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.DropDownOpening, EditToolStripMenuItem.DropDownOpening, ReportToolStripMenuItem.DropDownOpening
+        Dim blnOpen As Boolean = classDESApp.submission.Transmittal IsNot Nothing
+        UpdateTSToolStripMenuItem.Enabled = blnOpen
+        DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled = blnOpen
+        ExToolStripMenuItem.Enabled = blnOpen
+        LARToolStripMenuItem.Enabled = blnOpen
+        BatchEditToolStripMenuItem.Enabled = blnOpen
+        MoveLARsToolStripMenuItem.Enabled = blnOpen
+        SubmissionStatusToolStripMenuItem.Enabled = blnOpen
     End Sub
 
     Private Sub EncryptionUtilityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EncryptionUtilityToolStripMenuItem.Click

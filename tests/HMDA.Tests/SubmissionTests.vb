@@ -168,21 +168,29 @@ Public Class SubmissionTests
     End Sub
 
     <Fact>
-    Public Sub Sheet_commands_are_offered_only_while_a_submission_is_open()
+    Public Sub Submission_commands_are_offered_only_while_a_submission_is_open()
         Using folder As New TestFolder()
             MakeData(folder)
             Dim offered As New List(Of Boolean)
-            ' opens File and Edit > Transmittal as a user does, and notes whether Delete and Update are offered
+            ' opens File, Edit > Transmittal and Reports as a user does, and notes whether each command on the
+            ' open submission is offered
             Dim look As Func(Of Boolean) =
                 Function()
                     Dim main = Driver.Forms.frmMain
                     main.FileToolStripMenuItem.ShowDropDown()
                     offered.Add(main.DeleteSubmissionTransmittalSheetToolStripMenuItem.Enabled)
+                    offered.Add(main.ExToolStripMenuItem.Enabled)
                     main.FileToolStripMenuItem.HideDropDown()
                     main.EditToolStripMenuItem.ShowDropDown()
                     main.TransmittalToolStripMenuItem.ShowDropDown()
                     offered.Add(main.UpdateTSToolStripMenuItem.Enabled)
+                    offered.Add(main.LARToolStripMenuItem.Enabled)
+                    offered.Add(main.BatchEditToolStripMenuItem.Enabled)
+                    offered.Add(main.MoveLARsToolStripMenuItem.Enabled)
                     main.EditToolStripMenuItem.HideDropDown()
+                    main.ReportToolStripMenuItem.ShowDropDown()
+                    offered.Add(main.SubmissionStatusToolStripMenuItem.Enabled)
+                    main.ReportToolStripMenuItem.HideDropDown()
                     Return True
                 End Function
             Driver.Start({Driver.Open(Bank),
@@ -192,7 +200,7 @@ Public Class SubmissionTests
                           look,
                           Function() Driver.Click(Driver.Forms.frmMain.UpdateTSToolStripMenuItem)},
                          Function(text) If(text.StartsWith("Are you sure"), DialogResult.Yes, DialogResult.OK))
-            Assert.Equal({True, True, False, False}, offered)
+            Assert.Equal(Enumerable.Repeat(True, 7).Concat(Enumerable.Repeat(False, 7)), offered)
             Assert.False(File.Exists(Path.Combine(folder.Root, "data", Bank & ".sdf")))
         End Using
     End Sub
