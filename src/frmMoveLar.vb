@@ -250,11 +250,9 @@ Public Class frmMoveLar
         cboSubmissionFrom.Text = strSubmission
         cboSubmissionFrom.SelectedValue = strSubmission
 
-        ' The template, census and rate databases are removed from both lists so they can be
-        ' neither source nor target.
+        ' The template submission is removed from both lists so it can be neither source nor
+        ' target.
         cboSubmissionFrom.Items.Remove("template")
-        cboSubmissionFrom.Items.Remove("CENSUS")
-        cboSubmissionFrom.Items.Remove("SecuritiesTable")
 
         'A combobox could be bound the List(Of String) directly, however the requirement to remove the template
         ' from the submission list would mean creating a new list leading to double the memory used and no
@@ -265,8 +263,6 @@ Public Class frmMoveLar
         Next
 
         cboSubmissionTo.Items.Remove("template")
-        cboSubmissionTo.Items.Remove("CENSUS")
-        cboSubmissionTo.Items.Remove("SecuritiesTable")
 
         'Beginning Action Taken Year
         lrstartyear = Val(BgnActvYear)

@@ -78,14 +78,15 @@ Namespace Global.COMMON
         End Function
 
         ''' <summary>
-        ''' Names of the databases in data/: the submissions (RID-Agency-Year) and the program's
-        ''' own (template, CENSUS, SecuritiesTable), which callers remove.
+        ''' Names of the submissions (RID-Agency-Year) in data/, without the program's own databases
+        ''' (template, CENSUS, SecuritiesTable).
         ''' </summary>
         Public Shared Function GetSubmissionList() As List(Of String)
             Dim names As New List(Of String)
             If Directory.Exists(DataDir) Then
                 For Each f As String In Directory.GetFiles(DataDir, "*.sdf")
-                    names.Add(Path.GetFileNameWithoutExtension(f))
+                    Dim name As String = Path.GetFileNameWithoutExtension(f)
+                    If Not {"template", "CENSUS", "SecuritiesTable"}.Contains(name) Then names.Add(name)
                 Next
             End If
             names.Sort(StringComparer.OrdinalIgnoreCase)

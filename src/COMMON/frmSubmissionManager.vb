@@ -23,9 +23,6 @@ Namespace Global.COMMON
             For Each name As String In classDESApp.GetSubmissionList()
                 lbSubmissions.Items.Add(name)
             Next
-            lbSubmissions.Items.Remove("template")
-            lbSubmissions.Items.Remove("CENSUS")
-            lbSubmissions.Items.Remove("SecuritiesTable")
 
             btnOpen.Enabled = False
             btnDelete.Enabled = False

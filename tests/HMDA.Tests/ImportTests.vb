@@ -138,7 +138,7 @@ Public Class ImportTests
             Dim texts = Driver.Start(steps.ToArray())
 
             Assert.Equal("Import canceled.", texts.Last())
-            Assert.Equal({"template"}, classDESApp.GetSubmissionList())
+            Assert.Empty(classDESApp.GetSubmissionList())
         End Using
     End Sub
 

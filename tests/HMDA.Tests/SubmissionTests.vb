@@ -120,7 +120,7 @@ Public Class SubmissionTests
             Assert.Equal({"The Respondent ID must be 10 characters.", "The submission 1234567890-7-2016 already exists.",
                           "Do you want to save the changes to this record?"}, texts)
             Assert.Equal("1234567890 7 2016 First Test Bank 3", Sheet(folder, Bank))
-            Assert.Equal({"1234567890-7-2016", "template"}, classDESApp.GetSubmissionList())
+            Assert.Equal({"1234567890-7-2016"}, classDESApp.GetSubmissionList())
         End Using
     End Sub
 

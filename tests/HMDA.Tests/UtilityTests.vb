@@ -72,6 +72,18 @@ Public Class UtilityTests
     End Sub
 
     <Fact>
+    Public Sub Move_LARs_with_one_submission_on_file_says_there_is_only_one_transmittal()
+        Using folder As New TestFolder()
+            folder.MakeDatabase("template", "template").Close()
+            MakeSubmission(folder, Sub2016)
+            Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.MoveLARsToolStripMenuItem),
+                                     Function() Driver.Shown(Of frmMoveLar)() Is Nothing)
+
+            Assert.Equal({"Cannot move LAR records.  There is only one transmittal."}, texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Global_Modify_changes_the_field_on_the_chosen_loans_only()
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20160302|2|NA|06|001|4001.00", "A3|20160303|1|NA|06|001|4001.00")
