@@ -47,10 +47,11 @@ Public Class classBackupMaintenance
 
     ''' <summary>
     ''' Returns True only after every table, and the optional .sdf copy, has been written. Any
-    ''' exception removes the whole backup directory and returns False.
+    ''' exception removes the backup directory when this call created it, and returns False.
     ''' </summary>
     Public Function Backup(ByVal backupDirectory As String, blnBackupProgram As Boolean) As Boolean
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
+        Dim blnCreatedDir As Boolean = False
         ' One 1024-byte buffer is reused for every table's export.
         Const blockSize As Integer = 1024
         Dim dynBytes(blockSize - 1) As Byte
@@ -67,6 +68,7 @@ Public Class classBackupMaintenance
             'Create defined path if necessary
             If Not Directory.Exists(backupDirectory) Then
                 Directory.CreateDirectory(backupDirectory)
+                blnCreatedDir = True
             End If
 
             'Copy all columns of each table to .csv
@@ -89,9 +91,10 @@ Public Class classBackupMaintenance
             Return True
         Catch ex As Exception
             classSubmission.LogError("Backup failed - " & ex.Message)
-            ' The delete is recursive and covers the whole folder, so files that were there
-            ' before this backup are removed too.
-            If Directory.Exists(backupDirectory) Then Directory.Delete(backupDirectory, True)
+            If fs IsNot Nothing Then fs.Close()
+            ' The delete is recursive and covers the whole folder, so it runs only when this
+            ' backup created the folder.
+            If blnCreatedDir AndAlso Directory.Exists(backupDirectory) Then Directory.Delete(backupDirectory, True)
             Return False
         End Try
     End Function
@@ -131,11 +134,11 @@ Public Class classBackupMaintenance
 
                 If Path.GetExtension(fl) = ".sdf" Then
                     FinalizeOpen()
+                    FinalizeRestore()
                     File.Copy(backupDirectory & "\" & Path.GetFileName(fl), Application.StartupPath & "\" & Path.GetFileName(fl), True)
                 End If
             Next
 
-            FinalizeRestore()
             FinalizeOpen()
 
             Return True
