@@ -107,9 +107,9 @@ Public Class frmBackupMaintenance
 
                 dgBackup.Rows.RemoveAt(dgBackup.CurrentRow.Index)
             Catch ex As Exception
-
+                MessageBox.Show("Unable to delete the backup file!" + vbCrLf + ex.Message, "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
-            ' If the deletion fails, no message is shown, and this reload rebuilds the list from
+            ' If the deletion fails, an error message is shown, and this reload rebuilds the list from
             ' disk, so the file still appears.
             PopulateList()
         End If
