@@ -21,6 +21,7 @@ Public Class frmBatchMSA
     Dim TotalChanged As Long
     Dim msg As String
     Dim CancelFlag As Boolean
+    Dim RolledBack As Boolean
     'Object to hold temporary values of the MSA_Code from the Lar file for Audit Trail purposes.
     Dim ch1Text As String
     Dim ch2Text As String
@@ -111,7 +112,7 @@ Public Class frmBatchMSA
 
         Me.lblRecordChanged.Text = "Total number of records read: " & Me.TotalRecords & vbLf & vbCr & "Total number of records changed: " & _
                                    CStr(Me.UpdateCount)
-        If CancelFlag = False Then
+        If RolledBack = False Then
             MessageBox.Show("Batch MSA/MD completed successfully", _
                             "M E S S A G E", _
                             MessageBoxButtons.OK, _
@@ -176,6 +177,7 @@ Public Class frmBatchMSA
         ' Both flags are reset here so that a later run does not inherit the outcome of an earlier
         ' one.
         ErrorFlag = False
+        RolledBack = False
         TempKey = "3"
         sqlCmd = New SqlCeCommand
         Cn = New SqlCeConnection("Data Source=" & COMMON.classDESApp.submission.Filename & " ;" & "Max Database Size = 4000;")
@@ -208,7 +210,7 @@ Public Class frmBatchMSA
             ts_info = cmd3.ExecuteScalar
 
             'This query obtains the key variables to find the MSA code using the census file.
-            strTractCodes = "select LoanNumber, MSA_Code, Tract_Code,State_Code, County_Code from Lar Where msa_Code = 'NA' And State_Code <> 'NA' And County_Code <> 'NA' and tract_Code <> 'NA'"
+            strTractCodes = "select LoanNumber, MSA_Code, Tract_Code,State_Code, County_Code, Status from Lar Where msa_Code = 'NA' And State_Code <> 'NA' And County_Code <> 'NA' and tract_Code <> 'NA'"
             strTractCodes2 = "select count(*)" & _
                               "from Lar " & _
                               "Where msa_Code = 'NA' " & _
@@ -232,13 +234,14 @@ Public Class frmBatchMSA
                         If MsgBox("Are you sure you want to cancel the batch process?", MsgBoxStyle.YesNo, "Batch MSA/MD") = MsgBoxResult.Yes Then
                             ' Rollback resets msa_Code to 'NA' only for loans stored in
                             ' TempDataObjArray, which holds just the rows updated so far. The
-                            ' Status value set by the update is not touched here.
+                            ' Status value read before the update is restored with it.
                             If CurrentCnt > 1 Then
                                 MsaCmd = Cn.CreateCommand
                                 If TempDataObjArray.Count > 0 Then
                                     For Each TempLoan As TempLoanObject In TempDataObjArray
-                                        MsaCmd.CommandText = "update Lar set msa_Code = 'NA' where LoanNumber = ?"
+                                        MsaCmd.CommandText = "update Lar set msa_Code = 'NA', Status = ? where LoanNumber = ?"
                                         MsaCmd.Parameters.Clear()
+                                        MsaCmd.Parameters.AddWithValue("status", TempLoan.Status)
                                         MsaCmd.Parameters.AddWithValue("loanNum", TempLoan.LoanNumber)
                                         MsaCmd.ExecuteNonQuery()
                                     Next
@@ -249,6 +252,7 @@ Public Class frmBatchMSA
                             End If
                             ' Leaving here skips the audit trail. Finally still closes the census
                             ' connection.
+                            RolledBack = True
                             Exit Sub
                         Else
                             ' If the user answers No, only CancelFlag is cleared. Clicking Cancel
@@ -292,6 +296,7 @@ Public Class frmBatchMSA
                         Dim tmpLoanObject As New TempLoanObject
                         tmpLoanObject.LoanNumber = r("LoanNumber")
                         tmpLoanObject.MSA = r("MSA_Code")
+                        tmpLoanObject.Status = r("Status")
                         tmpLoanObject.UpdateFlag = 1
                         tmpLoanObject.NewMSA = CurrentPct
                         UpdateCount += 1
@@ -377,7 +382,7 @@ Public Class frmBatchMSA
     End Sub
 
     ''' <summary>
-    ''' Holds one updated loan: its loan number, the old and new MSA, and a flag. It is used for
+    ''' Holds one updated loan: its loan number, the old and new MSA, the old status and a flag. It is used for
     ''' rollback and for the audit trail lines.
     ''' </summary>
     Public Class TempLoanObject
@@ -385,6 +390,16 @@ Public Class frmBatchMSA
         Protected _UpdateFlag As Integer
         Protected _LoanNumber As String
         Protected _NewMSA_Code As String
+        Protected _Status As Object
+
+        Public Property Status() As Object
+            Get
+                Return _Status
+            End Get
+            Set(ByVal value As Object)
+                _Status = value
+            End Set
+        End Property
 
         Public Property MSA() As String
             Get
