@@ -225,8 +225,7 @@ Public Class frmDataListingReport
             lblDescTitle.Visible = True
             lblWait.Visible = False
         End If
-        ' All three buttons are re-enabled on every outcome. Each click handler disabled only its
-        ' own button.
+        ' All three buttons are re-enabled on every outcome. Each click handler disabled all three.
         btnPreview.Enabled = True
         btnPrint.Enabled = True
         btnExport.Enabled = True
@@ -420,13 +419,16 @@ Public Class frmDataListingReport
         ' is refused, and exactly 50000 still runs.
         If strRecordBy = "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records.")
+            lblWait.Visible = False
             Exit Sub
 
         ElseIf strRecordBy <> "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
+            lblWait.Visible = False
             Exit Sub
         ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in previewing the report, enter a range that select less than 50000 loan records.")
+            lblWait.Visible = False
             Exit Sub
         Else
             Panel2.Visible = False
@@ -445,6 +447,8 @@ Public Class frmDataListingReport
 
         ' Reached only once the worker has started, since every validation failure exits earlier.
         btnPreview.Enabled = False
+        btnPrint.Enabled = False
+        btnExport.Enabled = False
     End Sub
 
 
@@ -623,9 +627,11 @@ Public Class frmDataListingReport
             txtBeginValue.Text = ""
             ' The designer width of 123 is for 96 DPI and is scaled to the screen. At 144 DPI, 123
             ' * 1.5 = 184.5, which the Integer Width rounds to 184.
-            txtBeginValue.Width = (123 * (CreateGraphics().DpiX / 96))
-            txtEndValue.Text = ""
-            txtEndValue.Width = (123 * (CreateGraphics().DpiX / 96))
+            Using g As System.Drawing.Graphics = CreateGraphics()
+                txtBeginValue.Width = (123 * (g.DpiX / 96))
+                txtEndValue.Text = ""
+                txtEndValue.Width = (123 * (g.DpiX / 96))
+            End Using
         Else
             RecordByAllFlag = False
         End If
@@ -643,9 +649,11 @@ Public Class frmDataListingReport
             ' Switching between range types always clears the inputs, so a date typed for one type
             ' is never reused for another.
             txtBeginValue.Text = ""
-            txtBeginValue.Width = (123 * (CreateGraphics().DpiX / 96))
-            txtEndValue.Text = ""
-            txtEndValue.Width = (123 * (CreateGraphics().DpiX / 96))
+            Using g As System.Drawing.Graphics = CreateGraphics()
+                txtBeginValue.Width = (123 * (g.DpiX / 96))
+                txtEndValue.Text = ""
+                txtEndValue.Width = (123 * (g.DpiX / 96))
+            End Using
             strRecordBy = "TakenDate"
             txtNewBranch.Visible = False
             txtOldBranch.Visible = False
@@ -664,9 +672,11 @@ Public Class frmDataListingReport
             lblEndDate.Visible = True
             grpValues.Visible = True
             txtBeginValue.Text = ""
-            txtBeginValue.Width = (123 * (CreateGraphics().DpiX / 96))
-            txtEndValue.Text = ""
-            txtEndValue.Width = (123 * (CreateGraphics().DpiX / 96))
+            Using g As System.Drawing.Graphics = CreateGraphics()
+                txtBeginValue.Width = (123 * (g.DpiX / 96))
+                txtEndValue.Text = ""
+                txtEndValue.Width = (123 * (g.DpiX / 96))
+            End Using
             strRecordBy = "ReceivedDate"
             txtNewBranch.Visible = False
             txtOldBranch.Visible = False
@@ -775,7 +785,7 @@ Public Class frmDataListingReport
 
     ''' <summary>
     ''' Same flow as Preview. It differs only in clearing both mode flags so the worker's result is
-    ''' printed, and in which button it disables.
+    ''' printed.
     ''' </summary>
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim myCommand As New SqlServerCe.SqlCeCommand()
@@ -941,13 +951,16 @@ Public Class frmDataListingReport
         TotalDSRecords = ds.Tables("LoanData").Rows.Count
         If strRecordBy = "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records.")
+            lblWait.Visible = False
             Exit Sub
 
         ElseIf strRecordBy <> "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
+            lblWait.Visible = False
             Exit Sub
         ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in printing the report, enter a range that select less than 50000 loan records.")
+            lblWait.Visible = False
             Exit Sub
         Else
             Panel2.Visible = False
@@ -959,12 +972,13 @@ Public Class frmDataListingReport
             isExport = False
             BackgroundDatalisting.RunWorkerAsync(ds)
         End If
+        btnPreview.Enabled = False
         btnPrint.Enabled = False
+        btnExport.Enabled = False
     End Sub
 
     ''' <summary>
-    ''' Same flow as Preview. It differs only in setting isExport, the wording of the size message,
-    ''' and which button it disables.
+    ''' Same flow as Preview. It differs only in setting isExport and the wording of the size message.
     ''' </summary>
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         Dim myCommand As New SqlServerCe.SqlCeCommand()
@@ -1130,13 +1144,16 @@ Public Class frmDataListingReport
         TotalDSRecords = ds.Tables("LoanData").Rows.Count
         If strRecordBy = "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records.")
+            lblWait.Visible = False
             Exit Sub
 
         ElseIf strRecordBy <> "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
+            lblWait.Visible = False
             Exit Sub
         ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in exporting the report, enter a range that select less than 50000 loan records.")
+            lblWait.Visible = False
             Exit Sub
         Else
             Panel2.Visible = False
@@ -1149,6 +1166,8 @@ Public Class frmDataListingReport
             BackgroundDatalisting.RunWorkerAsync(ds)
 
         End If
+        btnPreview.Enabled = False
+        btnPrint.Enabled = False
         btnExport.Enabled = False
     End Sub
 
