@@ -94,7 +94,12 @@ Public Class frmEditError
                 If ErrNum = "" Then
                     Continue For
                 End If
-                lc = Legend.Tables(0).Rows.Find(ErrNum).Item(2)
+                ' Local edit codes missing from the legend are silently left out of the list.
+                Dim LegendRow As DataRow = Legend.Tables(0).Rows.Find(ErrNum)
+                If LegendRow Is Nothing Then
+                    Continue For
+                End If
+                lc = LegendRow.Item(2)
                 dgvErrorMessage.Rows.Add(New Object() {ErrNum, lc})
             Next
         End If
