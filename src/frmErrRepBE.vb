@@ -40,11 +40,12 @@ Public Class frmErrRepBE
 
     Private Sub bw_RunWorkerCompleted(ByVal sender As Object, _
         ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.RunWorkerCompleted
-        If e.Result = 2 Or e.Result = 0 Then ' canceled/error
-            File.Copy("betemp", classDESApp.submission.Filename, True)
+        Dim failed As Boolean = e.Error IsNot Nothing OrElse e.Result = 2 OrElse e.Result = 0
+        If failed Then ' canceled/error
+            If File.Exists("betemp") Then File.Copy("betemp", classDESApp.submission.Filename, True)
         End If
         File.Delete("betemp")
-        If e.Result = 2 Or e.Result = 0 Then ' canceled/error
+        If failed Then ' canceled/error
             Me.DialogResult = DialogResult.Abort
         Else ' success
             Me.DialogResult = DialogResult.OK
