@@ -40,7 +40,7 @@ Public Class frmErrReport
         e.Result = prepareData(CType(e.Argument, DataSet), worker, e)
         ' The loop in prepareData never checks for cancellation, so a stop requested while rows
         ' are walked only takes effect here, after the report has already been built.
-        If worker.CancellationPending = True Then
+        If worker.CancellationPending = True AndAlso dl <> DialogResult.No Then
             e.Cancel = True
         End If
     End Sub
@@ -104,6 +104,7 @@ Public Class frmErrReport
                     reportLegend = Me.prepareLegend()
 
                     If reportLegend Is Nothing Then
+                        frmView.Dispose()
                         Exit Sub
                     Else
 
@@ -163,6 +164,7 @@ Public Class frmErrReport
                     Dim reportLegend As rptErrorlegend = New rptErrorlegend()
                     reportLegend = Me.prepareLegend()
                     If reportLegend Is Nothing Then
+                        frmView.Dispose()
                         Exit Sub
                     Else
                         reportLegend.Run()
@@ -190,6 +192,7 @@ Public Class frmErrReport
         btnPreview.Enabled = True
         btnPrint.Enabled = True
         btnExport.Enabled = True
+        frmView.Dispose()
     End Sub
 
 #Region "Form Events"
@@ -262,6 +265,7 @@ Public Class frmErrReport
         Dim index As Integer = 0
 
         CancelFlag = False
+        dl = DialogResult.None
         ' Cancellation is checked only once, on entry, before any report data is set up.
         If (worker.CancellationPending = True) Then
             dl = MessageBox.Show("Are you sure you want to cancel all scheduled reports?", _
@@ -569,8 +573,8 @@ Public Class frmErrReport
 
 
     ''' <summary>
-    ''' Preview, Print and Export differ only in the isPreview and isExport flags and in which
-    ''' button is disabled during the run.
+    ''' Preview, Print and Export differ only in the isPreview and isExport flags. Each disables all
+    ''' three during the run.
     ''' </summary>
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
 
@@ -635,6 +639,8 @@ Public Class frmErrReport
         ' from there, not from a field.
         BackgroundError.RunWorkerAsync(ds)
         btnPreview.Enabled = False
+        btnPrint.Enabled = False
+        btnExport.Enabled = False
 
     End Sub
 
@@ -698,7 +704,9 @@ Public Class frmErrReport
         isPreview = False
         isExport = False
         BackgroundError.RunWorkerAsync(ds)
+        btnPreview.Enabled = False
         btnPrint.Enabled = False
+        btnExport.Enabled = False
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
@@ -759,6 +767,8 @@ Public Class frmErrReport
         isPreview = False
         isExport = True
         BackgroundError.RunWorkerAsync(ds)
+        btnPreview.Enabled = False
+        btnPrint.Enabled = False
         btnExport.Enabled = False
     End Sub
 
