@@ -101,6 +101,7 @@ Public Class frmExportStatus
                 End Select
             End If ' If Cancelled...
         End If
+        frmEnInProc.Dispose()
     End Sub
 
     Private Sub cancelAsyncButton_Click(ByVal sender As System.Object, _
