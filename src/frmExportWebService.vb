@@ -158,10 +158,12 @@ Public Class frmExportWebService
             'Error
             MessageBox.Show("A web transmission file error has occurred." & Environment.NewLine & Environment.NewLine & "Export and/or web transmission will now cancel.", _
                     "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DeleteExportFile()
             Me.Close()
         ElseIf e.Cancelled Then
             'Transmissin canceled
             MessageBox.Show("Web transmission canceled", "N O T I C E", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            DeleteExportFile()
             Me.Close()
         Else
             lblStatus1.ForeColor = Color.Green
@@ -237,6 +239,7 @@ Public Class frmExportWebService
                         MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
+            DeleteExportFile()
             Me.Close()
         Else
             'Transmission complete
@@ -302,6 +305,14 @@ Public Class frmExportWebService
             End Try
             Me.Close()
         End If
+    End Sub
+
+    Private Sub DeleteExportFile()
+        Try
+            If IO.File.Exists(exFileName) Then IO.File.Delete(exFileName)
+        Catch ex As Exception
+            COMMON.classSubmission.LogError("ExportWebServiceForm - " & ex.Message)
+        End Try
     End Sub
 #End Region
 
