@@ -15,7 +15,7 @@ Public Class frmFindLoan
     Protected Overrides Sub Find_Click(sender As Object, e As EventArgs)
         MyBase.Find_Click(sender, e)
 
-        Dim sqlcmd As SqlCeCommand
+        Dim sqlcmd As SqlCeCommand = Nothing
         Dim sqlconn As SqlCeConnection = Nothing
         Dim result As String
         Dim index As Integer
@@ -32,7 +32,9 @@ Public Class frmFindLoan
             MessageBox.Show("Database Error.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Finally
+            If sqlcmd IsNot Nothing Then sqlcmd.Dispose()
             sqlconn.Close()
+            sqlconn.Dispose()
         End Try
         ' Looks up the number as stored in the database, not as typed. The query compares
         ' upper-cased values, so "ab12" finds a row stored as "AB12".

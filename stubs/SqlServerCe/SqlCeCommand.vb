@@ -7,6 +7,8 @@ Namespace System.Data.SqlServerCe
     ''' they were added, each "@name" the parameter of that name.
     ''' </summary>
     Public Class SqlCeCommand
+        Implements IDisposable
+
         Private _commandText As String = ""
 
         Public Sub New()
@@ -95,6 +97,10 @@ Namespace System.Data.SqlServerCe
             Next
             Return c
         End Function
+
+        ''' <summary>Holds nothing to release: each run makes and disposes its own SQLite command.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
     End Class
 
