@@ -322,11 +322,11 @@ Public Class frmGlobalModify
                                         conString.Close()
                                         File.Copy(TempFileName, SourceFileName, True)
                                     End If
-                                    ' Leaving here still runs Finally, which deletes the backup.
-                                    ' RunWorkerCompleted then sees CancelFlag and reports the
-                                    ' cancel.
-                                    Exit Sub
                                 End If
+                                ' Leaving here still runs Finally, which deletes the backup.
+                                ' RunWorkerCompleted then sees CancelFlag and reports the
+                                ' cancel.
+                                Exit Sub
                             Else
                                 CancelFlag = False
                             End If
@@ -335,7 +335,7 @@ Public Class frmGlobalModify
                     ' Blank on all records sets the field to an empty string on every row read.
                     If ChangeAllFlag And BlankFlag Then
                         SQLString2 = "Update Lar Set " & SelectFieldType & " = '' " & _
-                            "Where loannumber = @LoanNumber"
+                            ", Status = '" & RecordState & "' Where loannumber = @LoanNumber"
                     ElseIf ChangeAllFlag And Not BlankFlag Then
                         Select Case SelectFieldType
                             Case "LoanType", "PropertyType", "LoanPurpose", "OwnerOccupancy", _
@@ -505,11 +505,14 @@ Public Class frmGlobalModify
             ErrorFlag = True
             classSubmission.LogError(" Global Modify Error: - " & ex.Message)
             ExceptionFlag = True
+            If conString.State = ConnectionState.Open Then
+                conString.Close()
+            End If
             ' The backup is copied over the database here, before Finally deletes it.
             File.Copy(TempFileName, SourceFileName, True)
         Finally
             ' The reader is closed only when the connection is still open at this point. After a
-            ' confirmed cancel the connection is already closed.
+            ' confirmed cancel past the first record, or an error, the connection is already closed.
             If conString.State = ConnectionState.Open Then
                 conString.Close()
                 If Not IsNothing(rdr) Then
@@ -1366,8 +1369,10 @@ Public Class frmGlobalModify
     ''' Typing a new value unchecks Change to Blank and keeps TextToValue in step for the update.
     ''' </summary>
     Private Sub txtToValue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtToValue.TextChanged
-        chkBlank.Checked = False
-        BlankFlag = False
+        If txtToValue.Text <> "" Then
+            chkBlank.Checked = False
+            BlankFlag = False
+        End If
         TextToValue = txtToValue.Text
     End Sub
 
