@@ -27,7 +27,7 @@ Public Class frmIRSReport
 
         ' A stop requested after getReport's opening check is picked up here, so the run still
         ' ends as cancelled.
-        If MyWorker.CancellationPending Then
+        If MyWorker.CancellationPending AndAlso dl <> Windows.Forms.DialogResult.No Then
             e.Cancel = True
         End If
     End Sub
@@ -210,6 +210,7 @@ Public Class frmIRSReport
         Dim report As New rptIRS
         Dim reportClass As New ClassReport
         CancelFlag = False
+        dl = Windows.Forms.DialogResult.None
         ' Cancellation is checked only here, before any report fields are filled. A No answer lets
         ' the run continue.
         If worker.CancellationPending Then
@@ -260,6 +261,9 @@ Public Class frmIRSReport
             MsaCmd.CommandType = CommandType.Text
             MsaCmd.CommandText = ("select * from Msa")
             msaReader = MsaCmd.ExecuteReader
+            msaReader.Dispose()
+            MsaCmd.Dispose()
+            sqlMsaConn.Dispose()
 
 
             ' DataMember must match the table name used for the row count and in the click
@@ -288,6 +292,7 @@ Public Class frmIRSReport
     End Function
 
     Private Sub btnPreview_Click(sender As Object, e As EventArgs) Handles btnPreview.Click
+        If BackgroundIRSRpt.IsBusy Then Exit Sub
         Dim sqlCmd As New SqlServerCe.SqlCeCommand
         Dim sqlConn As New SqlServerCe.SqlCeConnection("Data Source=" + classDESApp.submission.Filename + " ;" +
                                                         "Max Database Size = 4000;")
@@ -329,6 +334,7 @@ Public Class frmIRSReport
     End Sub
 
     Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
+        If BackgroundIRSRpt.IsBusy Then Exit Sub
         Dim sqlCmd As New SqlServerCe.SqlCeCommand
         Dim sqlConn As New SqlServerCe.SqlCeConnection("Data Source=" + classDESApp.submission.Filename + " ;" +
                                                         "Max Database Size = 4000;")
@@ -364,6 +370,7 @@ Public Class frmIRSReport
 
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
+        If BackgroundIRSRpt.IsBusy Then Exit Sub
         Dim sqlCmd As New SqlServerCe.SqlCeCommand
         Dim sqlConn As New SqlServerCe.SqlCeConnection("Data Source=" + classDESApp.submission.Filename + " ;" +
                                                         "Max Database Size = 4000;")
