@@ -12,11 +12,11 @@ Public Class frmImportOptions
       If COMMON.classDESApp.submission.Transmittal Is Nothing Then
          Select Case True
             Case optExternal.Checked
-               frmExportHMDA.StartPosition = FormStartPosition.CenterParent
+               frmImportExternal.StartPosition = FormStartPosition.CenterParent
                Call frmImportExternal.ShowDialog(Me)
                Me.Close()
             Case optBranch.Checked
-               frmExportHMDA.StartPosition = FormStartPosition.CenterParent
+               frmImportBranch.StartPosition = FormStartPosition.CenterParent
                Call frmImportBranch.ShowDialog(Me)
                Me.Close()
          End Select
@@ -26,7 +26,7 @@ Public Class frmImportOptions
          ' before this dialog closes.
          Select Case True
             Case optExternal.Checked
-               frmExportHMDA.StartPosition = FormStartPosition.CenterParent
+               frmImportExternal.StartPosition = FormStartPosition.CenterParent
                frmFrontPage.Hide()
                frmMain.msMainMenu.Enabled = False
                Call frmImportExternal.ShowDialog(Me)
@@ -35,7 +35,7 @@ Public Class frmImportOptions
 
                Me.Close()
             Case optBranch.Checked
-               frmExportHMDA.StartPosition = FormStartPosition.CenterParent
+               frmImportBranch.StartPosition = FormStartPosition.CenterParent
                frmFrontPage.Hide()
                frmMain.msMainMenu.Enabled = False
                Call frmImportBranch.ShowDialog(Me)
