@@ -37,6 +37,8 @@ Public Class frmImportStatus
         ' and observe cancellation.
         If classImportHMDA.ImportLARs(sFilePath, importStyle, duplicateBehavior, bBranchImport, bAuditTrail, bw1, e) Then
             classImportHMDA.manageOutcome = True
+        Else
+            classImportHMDA.manageOutcome = False
         End If
     End Sub
 
