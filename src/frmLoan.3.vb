@@ -239,6 +239,8 @@ Partial Public Class frmLoan
 
                 If CurrentLoan Is Nothing Then
                     MsgBox("An error has occurred in the database.", MsgBoxStyle.OkOnly, "E R R O R")
+                    Common.classDESApp.blnAutoTab = savAuto
+                    formSetting = False
                     Return False
                 End If
 
