@@ -138,6 +138,7 @@ Public Class frmRateBatch
             Exit Sub
         End Try
 
+        Try
         ' loop through each record in the input stream
         Do While sr.Peek <> -1
             ' The APR and term are written as parsed values, so an APR of "6.50" comes out as
@@ -236,10 +237,12 @@ Public Class frmRateBatch
             End Try
         Loop
 
+        Finally
         sr.Close()
         fsInput.Close()
         sw.Close()
         fsOutput.Close()
+        End Try
         resultMsg = "Number of records read: " & readCtr.ToString & Environment.NewLine & _
                     "Number of records processed: " & (readCtr - errorCtr).ToString & Environment.NewLine & _
                     "Number of records with errors: " & errorCtr.ToString
@@ -256,6 +259,9 @@ Public Class frmRateBatch
         btnClose.Enabled = True
         lblInProgress.Visible = False
         pbIndicator.Visible = False
+        If e.Error IsNot Nothing Then
+            resultMsg = "There was an error performing the batch rate spread calculation." & Environment.NewLine & e.Error.Message
+        End If
         lblResults.Text = resultMsg
         lblResults.Visible = True
         If errorFlag = True Then
