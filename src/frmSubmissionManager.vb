@@ -33,8 +33,10 @@ Public Class frmSubmissionManager
         classDESApp.mode = classDESApp.UserMode.ModeAddSubmission
         Dim newTS As Object = New frmNewTS
         If newTS.ShowDialog(Me) = DialogResult.Cancel Then
+            newTS.Dispose()
             Exit Sub
         End If
+        newTS.Dispose()
         ' Only after OK does this manager close and the transmittal form open.
         Me.Close()
         frmTransmittal.Show()
@@ -98,6 +100,7 @@ Public Class frmSubmissionManager
             Me.btnDelete.Enabled = False
             lblSelectedInstName.Text = ""
         End If
+        advancedDialogBox.Dispose()
     End Sub
 
 End Class
