@@ -100,6 +100,20 @@ Public Class UtilityTests
             Dim trail = Spooled("HMDA Global Modify Audit Trail Report")
             Assert.Contains("Changing the  'App/Loan Type'  field to '3' where it contains  '1'", trail)
             Assert.Contains("CHANGED LAR RECORD: A3  PREVIOUS VALUE 1", trail)
+
+            ' Blank ticked after a new value was typed stays ticked; blanked loans are marked for editing.
+            OnSubmission(Sub2016, Driver.Choose(Function() Main.GlobalModifyToolStripMenuItem),
+                         Driver.UseWindow(Of frmGlobalModify)(Sub(form)
+                                                                  form.cboFieldType.SelectedValue = "State_Code"
+                                                                  form.txtToValue.Text = "07"
+                                                                  form.chkBlank.Checked = True
+                                                                  form.chkAllRecord.Checked = True
+                                                                  Assert.True(form.chkBlank.Checked)
+                                                                  Driver.Click(form.btnBegin)
+                                                              End Sub),
+                         Closed(Of frmGlobalModify)())
+
+            Assert.Equal("A1  3,A2  3,A3  3", Query(Sub2016, "select group_concat(LoanNumber || ' ' || State_Code || ' ' || Status) from LAR"))
         End Using
     End Sub
 
