@@ -146,7 +146,8 @@ Public Class ReportTests
                    Driver.Choose(Function() Driver.Forms.frmFrontPage.btnDataListingReport),
                    Driver.UseWindow(Of frmDataListingReport)(Sub(form)
                                                                  form.chkPrintTS.Checked = True
-                                                                 Driver.Click(form.btnPreview)
+                                                                 form.btnPreview.PerformClick()
+                                                                 Assert.False(form.btnPrint.Enabled OrElse form.btnExport.Enabled, "Print or Export offered while the preview runs")
                                                              End Sub),
                    PrintFromViewer(),
                    PrintFromViewer())
@@ -188,7 +189,8 @@ Public Class ReportTests
                    Driver.UseWindow(Of frmErrReport)(Sub(form)
                                                          form.optErrNumAndLeg.Checked = True
                                                          form.optValidity.Checked = True
-                                                         Driver.Click(form.btnPreview)
+                                                         form.btnPreview.PerformClick()
+                                                         Assert.False(form.btnPrint.Enabled OrElse form.btnExport.Enabled, "Print or Export offered while the preview runs")
                                                      End Sub),
                    PrintFromViewer(),
                    PrintFromViewer())
