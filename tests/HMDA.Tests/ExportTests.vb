@@ -165,7 +165,8 @@ Public Class ExportTests
 
     ''' <summary>
     ''' Runs Submission via Web from the File menu against the filing service stand-in whose panel
-    ''' has that line (Yes to its question); the step result meets the window the outcome opens.
+    ''' has that line (with no panel, no service answers; Yes to its question); the step result meets
+    ''' the window the outcome opens.
     ''' </summary>
     Private Shared Function SubmitViaWeb(ByVal folder As TestFolder, ByVal panel As String, ByVal result As Func(Of Boolean)) As String
         Dim served = Path.Combine(folder.Root, "served")
@@ -177,7 +178,7 @@ Public Class ExportTests
         free.Stop()
         Dim server As New FilingService.Server(port, served)
         Dim settings = Global.HMDA.My.MySettings.Default, url = settings.HMDA_HmdaSubmitService_WeldeFenFileUpload
-        server.Start()
+        If panel IsNot Nothing Then server.Start()
         Try
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = "http://127.0.0.1:" & port & "/HmdaSubmit.asmx"
             Run({Driver.Choose(Function() Driver.Forms.frmMain.SubmissionViaWebToolStripMenuItem),
@@ -187,7 +188,7 @@ Public Class ExportTests
                 Function(text) If(text.StartsWith("Are you sure you are ready to transmit"), DialogResult.Yes, DialogResult.None))
         Finally
             settings("HMDA_HmdaSubmitService_WeldeFenFileUpload") = url
-            server.Stop()
+            If panel IsNot Nothing Then server.Stop()
         End Try
         Return served
     End Function
@@ -229,6 +230,16 @@ Public Class ExportTests
                                                                 End Sub))
             Assert.True(notice)
             Assert.Equal({"2", "2"}, Statuses())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Web_submission_that_cannot_reach_the_service_says_so_and_keeps_no_export()
+        Using folder As New TestFolder()
+            MakeData(folder, 1)
+            SubmitViaWeb(folder, Nothing, Function() Driver.Shown(Of Global.HMDA.frmExportWebService)() Is Nothing)
+            Assert.Equal({"2", "2"}, Statuses())
+            Assert.Empty(Directory.GetFiles(classDESApp.strEncSubDir))
         End Using
     End Sub
 
