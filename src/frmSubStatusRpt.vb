@@ -199,11 +199,10 @@ Skip:
         lblYear.Text = submission.Transmittal.year
         lblName.Text = submission.Transmittal.institutionName
 
-        Dim IncompleteCode As Integer = 0
-        Dim CompleteCode As Integer = 1
-        Dim ErrorCode As Integer = 2
-        Dim ExportCode As Integer = 3
-        Dim TotalCode As Integer = 4
+        Dim ErrorCode As Integer = Utilities.rowStatus.Error
+        Dim CompleteCode As Integer = Utilities.rowStatus.Complete
+        Dim IncompleteCode As Integer = Utilities.rowStatus.Incomplete
+        Dim ExportCode As Integer = Utilities.rowStatus.Exported
 
 
         Dim myDataSet As New DataSet
@@ -231,25 +230,25 @@ Skip:
 
             myCommand.CommandText = "select Count(*) from Lar"
 
-            Dim EditCodeIncomplete As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
-            EditCodeIncomplete.CommandText = "select count(*) as TotalLars from Lar where status = '" & CompleteCode & "'"
+            Dim ErrorCommand As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
+            ErrorCommand.CommandText = "select count(*) as TotalLars from Lar where status = '" & ErrorCode & "'"
 
-            Dim MyCommandIncomplete As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
-            MyCommandIncomplete.CommandText = "select count(*) as TotalLars from Lar where status = '" & ErrorCode & "'"
+            Dim CompleteCommand As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
+            CompleteCommand.CommandText = "select count(*) as TotalLars from Lar where status = '" & CompleteCode & "'"
 
 
-            Dim myCommandExport As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
-            myCommandExport.CommandText = "select count(*) as TotalLars from Lar where status = '" & ExportCode & "'"
+            Dim IncompleteCommand As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
+            IncompleteCommand.CommandText = "select count(*) as TotalLars from Lar where status = '" & IncompleteCode & "'"
 
-            Dim EditCodeCommandExport As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
-            EditCodeCommandExport.CommandText = "select count(*) as TotalLars from Lar where status = '" & TotalCode & "'"
+            Dim ExportCommand As SqlServerCe.SqlCeCommand = myConnection.CreateCommand()
+            ExportCommand.CommandText = "select count(*) as TotalLars from Lar where status = '" & ExportCode & "'"
 
 
             TotalCount = Convert.ToInt32(myCommand.ExecuteScalar())
-            ErrorCount = Convert.ToInt32(EditCodeIncomplete.ExecuteScalar())
-            CompleteCount = Convert.ToInt32(MyCommandIncomplete.ExecuteScalar())
-            IncompleteCount = Convert.ToInt32(myCommandExport.ExecuteScalar())
-            ExportCount = Convert.ToInt32(EditCodeCommandExport.ExecuteScalar())
+            ErrorCount = Convert.ToInt32(ErrorCommand.ExecuteScalar())
+            CompleteCount = Convert.ToInt32(CompleteCommand.ExecuteScalar())
+            IncompleteCount = Convert.ToInt32(IncompleteCommand.ExecuteScalar())
+            ExportCount = Convert.ToInt32(ExportCommand.ExecuteScalar())
 
 
 
