@@ -28,10 +28,10 @@ Public Class ClassReport
 
     ''' <summary>
     ''' Table "LoanData" with the LAR columns, selected by recordBy ("All", "TakenDate": takenBegin..takenEnd,
-    ''' "ReceivedDate": p5..p6, "Loan": p7..p8) and sorted by sortBy ("EntryDate", "LoanNum", "Property", "ActionDate").
+    ''' "ReceivedDate": receivedBegin..receivedEnd, "Loan": loanBegin..loanEnd) and sorted by sortBy ("EntryDate", "LoanNum", "Property", "ActionDate").
     ''' </summary>
     Public Function getDataListingData(ByVal sortBy As String, ByVal recordBy As String, ByVal takenBegin As String, ByVal takenEnd As String,
-                                       ByVal p5 As String, ByVal p6 As String, ByVal p7 As String, ByVal p8 As String) As DataSet
+                                       ByVal receivedBegin As String, ByVal receivedEnd As String, ByVal loanBegin As String, ByVal loanEnd As String) As DataSet
         Dim sql As String = "Select * from LAR"
         Dim values As New List(Of String)
         Select Case recordBy
@@ -40,10 +40,10 @@ Public Class ClassReport
                 values.AddRange({StoredDate(takenBegin), StoredDate(takenEnd)})
             Case "ReceivedDate"
                 sql &= " where AppReceivedDate >= ? and AppReceivedDate <= ?"
-                values.AddRange({StoredDate(p5), StoredDate(p6)})
+                values.AddRange({StoredDate(receivedBegin), StoredDate(receivedEnd)})
             Case "Loan"
                 sql &= " where LoanNumber >= ? and LoanNumber <= ?"
-                values.AddRange({p7, p8})
+                values.AddRange({loanBegin, loanEnd})
         End Select
         Select Case sortBy
             Case "LoanNum"

@@ -321,10 +321,10 @@ Public Class frmDataListingReport
 
         Dim dtBegin As String = ""
         Dim dtEnd As String = ""
-        Dim lnNumBegin As String = ""
-        Dim lnNumEnd As String = ""
-        Dim rcNew As String = ""
-        Dim rcEnd As String = ""
+        Dim receivedBegin As String = ""
+        Dim receivedEnd As String = ""
+        Dim loanBegin As String = ""
+        Dim loanEnd As String = ""
 
         Dim rtype As String = ""
         Dim rby As String = ""
@@ -345,54 +345,52 @@ Public Class frmDataListingReport
                 rsortby = "EntryDate"
         End Select
 
-        ' Only the argument pair for the chosen range is filled and the rest stay empty. The
-        ' received-date text is passed in the lnNumBegin/lnNumEnd positions and the loan-number
-        ' text in the rcNew/rcEnd positions of getDataListingData.
+        ' Only the argument pair for the chosen range is filled and the rest stay empty.
         Select Case strRecordBy
             Case "All"
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "TakenDate"
                 rby = "TakenDate"
                 dtBegin = txtBeginValue.Text
                 dtEnd = txtEndValue.Text
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "ReceivedDate"
                 rby = "ReceivedDate"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = txtBeginValue.Text
-                lnNumEnd = txtEndValue.Text
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = txtBeginValue.Text
+                receivedEnd = txtEndValue.Text
+                loanBegin = ""
+                loanEnd = ""
 
             Case "Loan"
                 rby = "Loan"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = txtBeginValue.Text
-                rcEnd = txtEndValue.Text
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = txtBeginValue.Text
+                loanEnd = txtEndValue.Text
 
             Case Else
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
         End Select
 
         Select Case strReportType
@@ -413,7 +411,7 @@ Public Class frmDataListingReport
         Me.Refresh()
 
         Dim ds As New DataSet
-        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, lnNumBegin, lnNumEnd, rcNew, rcEnd)
+        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, receivedBegin, receivedEnd, loanBegin, loanEnd)
         TotalDSRecords = ds.Tables("LoanData").Rows.Count
         ' An empty result gets a different message for All than for a range. More than 50000 rows
         ' is refused, and exactly 50000 still runs.
@@ -861,10 +859,10 @@ Public Class frmDataListingReport
 
         Dim dtBegin As String = ""
         Dim dtEnd As String = ""
-        Dim lnNumBegin As String = ""
-        Dim lnNumEnd As String = ""
-        Dim rcNew As String = ""
-        Dim rcEnd As String = ""
+        Dim receivedBegin As String = ""
+        Dim receivedEnd As String = ""
+        Dim loanBegin As String = ""
+        Dim loanEnd As String = ""
 
         Dim rtype As String = ""
         Dim rby As String = ""
@@ -888,46 +886,46 @@ Public Class frmDataListingReport
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "TakenDate"
                 rby = "TakenDate"
                 dtBegin = txtBeginValue.Text
                 dtEnd = txtEndValue.Text
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "ReceivedDate"
                 rby = "ReceivedDate"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = txtBeginValue.Text
-                lnNumEnd = txtEndValue.Text
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = txtBeginValue.Text
+                receivedEnd = txtEndValue.Text
+                loanBegin = ""
+                loanEnd = ""
 
             Case "Loan"
                 rby = "Loan"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = txtBeginValue.Text
-                rcEnd = txtEndValue.Text
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = txtBeginValue.Text
+                loanEnd = txtEndValue.Text
 
             Case Else
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
         End Select
 
         Select Case strReportType
@@ -947,7 +945,7 @@ Public Class frmDataListingReport
         Me.Refresh()
 
         Dim ds As New DataSet
-        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, lnNumBegin, lnNumEnd, rcNew, rcEnd)
+        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, receivedBegin, receivedEnd, loanBegin, loanEnd)
         TotalDSRecords = ds.Tables("LoanData").Rows.Count
         If strRecordBy = "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records.")
@@ -1054,10 +1052,10 @@ Public Class frmDataListingReport
 
         Dim dtBegin As String = ""
         Dim dtEnd As String = ""
-        Dim lnNumBegin As String = ""
-        Dim lnNumEnd As String = ""
-        Dim rcNew As String = ""
-        Dim rcEnd As String = ""
+        Dim receivedBegin As String = ""
+        Dim receivedEnd As String = ""
+        Dim loanBegin As String = ""
+        Dim loanEnd As String = ""
 
         Dim rtype As String = ""
         Dim rby As String = ""
@@ -1081,46 +1079,46 @@ Public Class frmDataListingReport
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "TakenDate"
                 rby = "TakenDate"
                 dtBegin = txtBeginValue.Text
                 dtEnd = txtEndValue.Text
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
 
             Case "ReceivedDate"
                 rby = "ReceivedDate"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = txtBeginValue.Text
-                lnNumEnd = txtEndValue.Text
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = txtBeginValue.Text
+                receivedEnd = txtEndValue.Text
+                loanBegin = ""
+                loanEnd = ""
 
             Case "Loan"
                 rby = "Loan"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = txtBeginValue.Text
-                rcEnd = txtEndValue.Text
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = txtBeginValue.Text
+                loanEnd = txtEndValue.Text
 
             Case Else
                 rby = "All"
                 dtBegin = ""
                 dtEnd = ""
-                lnNumBegin = ""
-                lnNumEnd = ""
-                rcNew = ""
-                rcEnd = ""
+                receivedBegin = ""
+                receivedEnd = ""
+                loanBegin = ""
+                loanEnd = ""
         End Select
 
         Select Case strReportType
@@ -1140,7 +1138,7 @@ Public Class frmDataListingReport
         Me.Refresh()
 
         Dim ds As New DataSet
-        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, lnNumBegin, lnNumEnd, rcNew, rcEnd)
+        ds = clsr.getDataListingData(rsortby, rby, dtBegin, dtEnd, receivedBegin, receivedEnd, loanBegin, loanEnd)
         TotalDSRecords = ds.Tables("LoanData").Rows.Count
         If strRecordBy = "All" And ds.Tables("LoanData").Rows.Count < 1 Then
             MsgBox("This submission does not contain any application/loan records.")
