@@ -153,12 +153,12 @@ Public Class frmBatchMSA
     ''' rollback and for the audit trail.
     ''' </summary>
     Sub BatchMSAMD()
-        Dim TempKey As String
+        Dim IncompleteStatus As String
         Dim KeyRange As String
         Dim sqlCmd As SqlCeCommand
 
         Dim LoanNum As String
-        Dim CurrentPct As Object
+        Dim CensusMsa As Object
         Dim CurrentCnt As Integer = 0
         Dim PctCompleted As Object = 0 'Integer
         Dim RecordUpdated As Integer
@@ -173,12 +173,12 @@ Public Class frmBatchMSA
 
         Dim MsaCmd As SqlCeCommand
 
-        Dim tmpMsa As String
+        Dim TractCode As String
         ' Both flags are reset here so that a later run does not inherit the outcome of an earlier
         ' one.
         ErrorFlag = False
         RolledBack = False
-        TempKey = "3"
+        IncompleteStatus = CStr(CInt(Utilities.rowStatus.Incomplete))
         sqlCmd = New SqlCeCommand
         Cn = New SqlCeConnection("Data Source=" & COMMON.classDESApp.submission.Filename & " ;" & "Max Database Size = 4000;")
         MsaConnection = New SqlCeConnection("Data Source=" & COMMON.classDESApp.submission.CensusFilename & ";Max Database Size = 4000;")
@@ -263,7 +263,7 @@ Public Class frmBatchMSA
                     ' A new command is made for each row so that parameters from the previous row
                     ' do not pile up on it.
                     MsaCmd = MsaConnection.CreateCommand
-                    tmpMsa = ""
+                    TractCode = ""
                     ' The parameters are positional "?" markers, so they must be added in State,
                     ' County, Tract order to match this text.
                     MsaCmd.CommandText = "Select MSA_Code from Census where State_code = ? and County_Code = ? and Tract_Code = ?"
@@ -273,24 +273,24 @@ Public Class frmBatchMSA
                     'tractcode needs to be treated as an integer since the DES evidently treats it that way
                     'if a 1 byte char ascii is passed, it is recognized as an 4 byte int and incorrect data is
                     'inserted into the database.
-                    tmpMsa = Format(CDbl(r("Tract_Code")), "0000.00")
-                    MsaCmd.Parameters.AddWithValue("tract_code", tmpMsa)
+                    TractCode = Format(CDbl(r("Tract_Code")), "0000.00")
+                    MsaCmd.Parameters.AddWithValue("tract_code", TractCode)
 
-                    CurrentPct = Convert.ToString(MsaCmd.ExecuteScalar())
+                    CensusMsa = Convert.ToString(MsaCmd.ExecuteScalar())
 
                     ' An empty string means no census match, because Convert.ToString turns
                     ' Nothing or DBNull into "". A census value of "00000" is also treated as no
                     ' usable MSA, so the loan is left as NA. All three tests are evaluated,
                     ' because And does not short-circuit.
-                    If Not CurrentPct Is Nothing And CurrentPct <> "00000" And CurrentPct <> "" Then
+                    If Not CensusMsa Is Nothing And CensusMsa <> "00000" And CensusMsa <> "" Then
                         cmd = Cn.CreateCommand
-                        ' TempKey is joined into the SQL text as the Status value. The MSA and
+                        ' IncompleteStatus is joined into the SQL text as the Status value. The MSA and
                         ' loan number go in as parameters.
                         cmd.CommandText = "Update Lar " & _
                                           "Set Msa_Code = ?, " & _
-                                          "Status = '" & TempKey & _
+                                          "Status = '" & IncompleteStatus & _
                                           "' where LoanNumber = ?"
-                        cmd.Parameters.AddWithValue("msaCode", CurrentPct)
+                        cmd.Parameters.AddWithValue("msaCode", CensusMsa)
                         cmd.Parameters.AddWithValue("loanNum", r("LoanNumber"))
                         cmd.ExecuteScalar()
                         Dim tmpLoanObject As New TempLoanObject
@@ -298,7 +298,7 @@ Public Class frmBatchMSA
                         tmpLoanObject.MSA = r("MSA_Code")
                         tmpLoanObject.Status = r("Status")
                         tmpLoanObject.UpdateFlag = 1
-                        tmpLoanObject.NewMSA = CurrentPct
+                        tmpLoanObject.NewMSA = CensusMsa
                         UpdateCount += 1
                         TempDataObjArray.Add(tmpLoanObject)
                     End If
