@@ -186,18 +186,18 @@ Public Class frmGlobalModify
 
         Dim arl As New ArrayList
 
-        Dim RecordState As String = CStr(3)
+        Dim RecordState As String = CStr(CInt(Utilities.rowStatus.Incomplete))
 
         Dim objCmd As SqlCeCommand
 
         objCmd = New SqlCeCommand
         ' Max Database Size is given in megabytes.
-        Dim conString As New SqlCeConnection("Data Source=" & _
+        Dim connection As New SqlCeConnection("Data Source=" & _
                 classDESApp.submission.Filename.ToString & _
                 ";Max Database Size = 4000;")
 
-        conString.Open()
-        objCmd.Connection = conString
+        connection.Open()
+        objCmd.Connection = connection
         CancelFlag = False
         ExceptionFlag = False
 
@@ -267,14 +267,14 @@ Public Class frmGlobalModify
             End Select
         End If
 
-        tmpLar = New SqlCeCommand(SQLString1, conString)
-        tmpBCount = New SqlCeCommand(SQLCountString1, conString)
+        tmpLar = New SqlCeCommand(SQLString1, connection)
+        tmpBCount = New SqlCeCommand(SQLCountString1, connection)
         rdr = tmpLar.ExecuteReader()
         ' RowAffect counts only the matching rows and drives progress. TotalRecords counts the
         ' whole table and is the figure shown as records found.
         RowAffect = Convert.ToInt32(tmpBCount.ExecuteScalar)
 
-        conString.Close()
+        connection.Close()
 
         Try
 
@@ -294,7 +294,7 @@ Public Class frmGlobalModify
             TempFileName = StartupFolder & "\" & "temp" & TranXID
             'pass value for use temp File - 10-26-2015
             File.Copy(SourceFileName, TempFileName, True)
-            conString.Open()
+            connection.Open()
 
             ' The loop uses the reader opened here, after the backup copy. The copy is made while
             ' the connection is closed.
@@ -316,10 +316,10 @@ Public Class frmGlobalModify
                             If MsgBox("Are you sure you want to cancel the Global Modify process?", _
                                     MsgBoxStyle.YesNo, "Move-Lar") = MsgBoxResult.Yes Then
                                 If CurrentRecord > 1 Then
-                                    If conString.State = ConnectionState.Open Then
+                                    If connection.State = ConnectionState.Open Then
                                         ' The connection is closed before the backup is copied
                                         ' back over the database file.
-                                        conString.Close()
+                                        connection.Close()
                                         File.Copy(TempFileName, SourceFileName, True)
                                     End If
                                 End If
@@ -342,7 +342,7 @@ Public Class frmGlobalModify
                                     "HoepaStatus", "ActionType", "Preapproval", "DenialReason1", _
                                     "DenialReason2", "DenialReason3", "LienStatus", "PurchaserType", _
                                     "AppEthnicity", "CoAppEthnicity"
-                                ' RecordState, "3", is written to Status together with the new
+                                ' RecordState, the incomplete status, is written to Status together with the new
                                 ' value.
                                 SQLString2 = "Update Lar Set " & SelectFieldType & " = '" & _
                                     SelectToValue & "' " & _
@@ -385,7 +385,7 @@ Public Class frmGlobalModify
                                     TextFromValue & "' And loannumber = @LoanNumber"
                         End Select
                     End If
-                    cmdUpdate = New SqlCeCommand(SQLString2, conString)
+                    cmdUpdate = New SqlCeCommand(SQLString2, connection)
                     ' The row is addressed by its loan number. In the when-equal modes the update
                     ' also repeats the from-value test.
                     cmdUpdate.Parameters.AddWithValue("@LoanNumber", rdr.Item("LoanNumber"))
@@ -505,16 +505,16 @@ Public Class frmGlobalModify
             ErrorFlag = True
             classSubmission.LogError(" Global Modify Error: - " & ex.Message)
             ExceptionFlag = True
-            If conString.State = ConnectionState.Open Then
-                conString.Close()
+            If connection.State = ConnectionState.Open Then
+                connection.Close()
             End If
             ' The backup is copied over the database here, before Finally deletes it.
             File.Copy(TempFileName, SourceFileName, True)
         Finally
             ' The reader is closed only when the connection is still open at this point. After a
             ' confirmed cancel past the first record, or an error, the connection is already closed.
-            If conString.State = ConnectionState.Open Then
-                conString.Close()
+            If connection.State = ConnectionState.Open Then
+                connection.Close()
                 If Not IsNothing(rdr) Then
                     rdr.Close()
                     rdr.Dispose()
@@ -980,11 +980,11 @@ Public Class frmGlobalModify
     Private Sub btnBegin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBegin.Click
         Dim objCmd As SqlCeCommand
         objCmd = New SqlCeCommand
-        Dim conString As New SqlCeConnection("Data Source=" + _
+        Dim connection As New SqlCeConnection("Data Source=" + _
                                              classDESApp.submission.Filename + " ;" + _
                                              "Max Database Size = 4000;")
-        conString.Open()
-        objCmd.Connection = conString
+        connection.Open()
+        objCmd.Connection = connection
         Try
             Dim LarCount As Integer
             Dim tmpcmd As SqlCeCommand
@@ -992,9 +992,9 @@ Public Class frmGlobalModify
             'Check to make sure the is a least one record to Globally Modify
 
             SQLString1 = "select count(*) from LAR"
-            tmpcmd = New SqlCeCommand(SQLString1, conString)
+            tmpcmd = New SqlCeCommand(SQLString1, connection)
             LarCount = Convert.ToInt32(tmpcmd.ExecuteScalar())
-            conString.Close()
+            connection.Close()
             ' An empty LAR table closes the dialog before validation or the worker starts.
             If Not LarCount > 0 Then
                 MsgBox("No LAR record found in the current submission" + System.Environment.NewLine + _
