@@ -459,7 +459,7 @@ Public Class frmMoveLar
         Dim finfo As FileInfo
         Dim tempstr As String
         Dim ActnDateTemp As String
-        Dim Tfilename As String = ""
+        Dim FromFileName As String = ""
         Dim statusStr As String
         Dim totalrecs As Integer
         Dim recordCount As Object
@@ -486,7 +486,7 @@ Public Class frmMoveLar
         Dim iLoanNumber As String
         Dim actCounter As Integer
         Dim LoanList As ArrayList
-        Dim ulh As String = ""
+        Dim ToFileName As String = ""
 
         recordCount = 0
         ErrorFlag = False
@@ -575,8 +575,8 @@ Public Class frmMoveLar
             'databases are stored in .sdf files. the Command Object is ".sdf" file
             ' which is Sql Server Compact
 
-            Tfilename = "data/" & FromSubMission & ".sdf"
-            ulh = "data/" & ToSubMission & ".sdf"
+            FromFileName = "data/" & FromSubMission & ".sdf"
+            ToFileName = "data/" & ToSubMission & ".sdf"
 
             'creates a temp backup of the .sdf database. 
 
@@ -584,13 +584,13 @@ Public Class frmMoveLar
             ' The backups go to the working directory, not under data/, named after the submission
             ' plus "temp.sdf". The Finally below deletes them, so any restore must happen before
             ' it runs.
-            File.Copy(ulh, TempToFileName, True)
+            File.Copy(ToFileName, TempToFileName, True)
             TempFromFileName = FromSubMission & "temp.sdf"
-            File.Copy(Tfilename, TempFromFileName, True)
+            File.Copy(FromFileName, TempFromFileName, True)
             '--------------------
             FromSubCon.Open()
             ' The To connection opens only after both backups exist.
-            ToSubCon = New SqlCeConnection("Data Source=" & ulh & ";Max Database Size = 4000;")
+            ToSubCon = New SqlCeConnection("Data Source=" & ToFileName & ";Max Database Size = 4000;")
             ToSubCon.Open()
 
             Dim InsauthCmd As SqlCeCommand
@@ -677,11 +677,11 @@ Public Class frmMoveLar
                                 ' backups.
                                 If FromSubCon.State = ConnectionState.Open Then
                                     FromSubCon.Close()
-                                    File.Copy(TempFromFileName, Tfilename, True)
+                                    File.Copy(TempFromFileName, FromFileName, True)
                                 End If
                                 If ToSubCon.State = ConnectionState.Open Then
                                     ToSubCon.Close()
-                                    File.Copy(TempToFileName, ulh, True)
+                                    File.Copy(TempToFileName, ToFileName, True)
                                 End If
                                 Exit Sub
                             End If
@@ -801,8 +801,8 @@ Public Class frmMoveLar
             ' Copying the backups back undoes both the inserts and the deletes made before the
             ' failure. ExceptionFlag makes the completion handler report the error and close the
             ' form.
-            File.Copy(TempFromFileName, Tfilename, True)
-            File.Copy(TempToFileName, ulh, True)
+            File.Copy(TempFromFileName, FromFileName, True)
+            File.Copy(TempToFileName, ToFileName, True)
         Finally
             If FromSubCon.State = ConnectionState.Open Then
                 FromSubCon.Close()
@@ -859,8 +859,8 @@ Public Class frmMoveLar
         Dim ActnDateCmd As SqlCeCommand
         Dim FromSubCon As SqlCeConnection
         Dim ToSubCon As SqlCeConnection
-        Dim Tfilename As String = ""
-        Dim Ifilename As String = ""
+        Dim FromFileName As String = ""
+        Dim ToFileName As String = ""
         Dim tLarReader As SqlCeDataReader
         Dim TImportTotal As Integer
         Dim ATotal As Integer
@@ -962,18 +962,18 @@ Public Class frmMoveLar
             'databases are stored in .sdf files. the Command Object is ".sdf" file
             ' which is Sql Server Compact
 
-            Tfilename = "data/" & FromSubMission & ".sdf"
-            Ifilename = "data/" & ToSubMission & ".sdf"
+            FromFileName = "data/" & FromSubMission & ".sdf"
+            ToFileName = "data/" & ToSubMission & ".sdf"
 
             'creates a temp backup of the .sdf database. 
 
             TempToFileName = ToSubMission & "temp.sdf"
-            File.Copy(Ifilename, TempToFileName, True)
+            File.Copy(ToFileName, TempToFileName, True)
             TempFromFileName = FromSubMission & "temp.sdf"
-            File.Copy(Tfilename, TempFromFileName, True)
+            File.Copy(FromFileName, TempFromFileName, True)
 
             FromSubCon.Open()
-            ToSubCon = New SqlCeConnection("Data Source=" & Ifilename & ";Max Database Size = 4000;")
+            ToSubCon = New SqlCeConnection("Data Source=" & ToFileName & ";Max Database Size = 4000;")
             ToSubCon.Open()
 
             Dim InsauthCmd As SqlCeCommand
@@ -1049,11 +1049,11 @@ Public Class frmMoveLar
                                     ' Dispose releases the file just as Close does before the
                                     ' backup is copied over it.
                                     FromSubCon.Dispose()
-                                    File.Copy(TempFromFileName, Tfilename, True)
+                                    File.Copy(TempFromFileName, FromFileName, True)
                                 End If
                                 If ToSubCon.State = ConnectionState.Open Then
                                     ToSubCon.Dispose()
-                                    File.Copy(TempToFileName, Ifilename, True)
+                                    File.Copy(TempToFileName, ToFileName, True)
                                 End If
                                 Exit Sub
                             End If
@@ -1167,8 +1167,8 @@ Public Class frmMoveLar
 
             ExceptionFlag = True
 
-            File.Copy(TempFromFileName, Tfilename, True)
-            File.Copy(TempToFileName, Ifilename, True)
+            File.Copy(TempFromFileName, FromFileName, True)
+            File.Copy(TempToFileName, ToFileName, True)
         Finally
             If FromSubCon.State = ConnectionState.Open Then
                 FromSubCon.Close()
