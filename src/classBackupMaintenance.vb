@@ -311,7 +311,7 @@ Public Class classBackupMaintenance
         'Handle 'Database Needs to be closed' Error
 
         Dim str300Bytes As String = ""
-        Const intConst As Integer = 300000000
+        Const TargetFileSize As Integer = 300000000
         Dim FileLen As Double
         Dim sdfEncrypted As Boolean
 
@@ -323,10 +323,10 @@ Public Class classBackupMaintenance
 
 
             'Increase File size
-            If FileLen < intConst AndAlso Not sdfEncrypted Then
+            If FileLen < TargetFileSize AndAlso Not sdfEncrypted Then
                 ' 300000000 / 300 = 1000000, and the loop bounds are inclusive, so 1,000,001
                 ' rows of 300 characters are added before the delete.
-                For x As Integer = 0 To CInt(intConst / 300)
+                For x As Integer = 0 To CInt(TargetFileSize / 300)
                     fctAddRecord(tbl_ERROR_LOG, "MISCE1", str300Bytes)
                 Next
                 fctDelRecord(tbl_ERROR_LOG, "MISCE")

@@ -463,8 +463,8 @@ Public Class frmMain
     Private Sub BatchEditToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BatchEditToolStripMenuItem.Click
 
         Me.ActiveControl = Nothing 'Needed to "force" save
-        Dim posYLBatchEdit As frmBatchEdit = New frmBatchEdit()
-        posYLBatchEdit.ShowDialog(Me)
+        Dim batchEditForm As frmBatchEdit = New frmBatchEdit()
+        batchEditForm.ShowDialog(Me)
     End Sub
 
     Private Sub ContentsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContentsToolStripMenuItem.Click
