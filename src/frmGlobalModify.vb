@@ -961,18 +961,17 @@ Public Class frmGlobalModify
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles GotFocus: entering the new-value list unchecks Change to
-    ''' Blank.
+    ''' Entering the new-value list unchecks Change to Blank.
     ''' </summary>
-    Private Sub cboToValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboToValue.GotFocus
+    Private Sub cboToValue_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboToValue.GotFocus
         chkBlank.Checked = False
         BlankFlag = False
     End Sub
 
     ''' <summary>
-    ''' Handles GotFocus: entering the when-equal list unchecks Change on all records.
+    ''' Entering the when-equal list unchecks Change on all records.
     ''' </summary>
-    Private Sub cboFromValue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFromValue.GotFocus
+    Private Sub cboFromValue_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFromValue.GotFocus
         chkAllRecord.Checked = False
         ChangeAllFlag = False
     End Sub

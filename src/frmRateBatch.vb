@@ -20,7 +20,7 @@ Public Class frmRateBatch
     Private Shared errFile As String = Path.Combine(Application.StartupPath, "RSCErrorLog.txt")
     Private Shared errorFlag As Boolean
 
-    Private Sub btnBegin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
+    Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
 
         ' The warning does not stop the run; processing continues after it.
         If classRateSpread.CheckDate(DateTime.Today) = False Then
