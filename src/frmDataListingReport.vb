@@ -424,7 +424,7 @@ Public Class frmDataListingReport
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
             lblWait.Visible = False
             Exit Sub
-        ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
+        ElseIf ds.Tables("LoanData").Rows.Count > 50000 Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in previewing the report, enter a range that select less than 50000 loan records.")
             lblWait.Visible = False
             Exit Sub
@@ -956,7 +956,7 @@ Public Class frmDataListingReport
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
             lblWait.Visible = False
             Exit Sub
-        ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
+        ElseIf ds.Tables("LoanData").Rows.Count > 50000 Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in printing the report, enter a range that select less than 50000 loan records.")
             lblWait.Visible = False
             Exit Sub
@@ -1149,7 +1149,7 @@ Public Class frmDataListingReport
             MsgBox("This submission does not contain any application/loan records which fall in the range selected.")
             lblWait.Visible = False
             Exit Sub
-        ElseIf ds.Tables("LoanData").Rows.Count > CInt(50000) Then
+        ElseIf ds.Tables("LoanData").Rows.Count > 50000 Then
             MsgBox("Your LAR count exceeds 50000 rocords. To avoid a long delay in exporting the report, enter a range that select less than 50000 loan records.")
             lblWait.Visible = False
             Exit Sub

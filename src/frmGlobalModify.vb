@@ -283,10 +283,10 @@ Public Class frmGlobalModify
             Dim TranXID As String
             Dim StartupFolder As String
 
-            SourceFileName = CStr(classDESApp.submission.Filename)
-            TranXID = CStr(classDESApp.submission.Transmittal.RID & "-" & _
+            SourceFileName = classDESApp.submission.Filename
+            TranXID = classDESApp.submission.Transmittal.RID & "-" & _
                         classDESApp.submission.Transmittal.agencyCode & "-" & _
-                        classDESApp.submission.Transmittal.year & ".sdf")
+                        classDESApp.submission.Transmittal.year & ".sdf"
 
             StartupFolder = System.Windows.Forms.Application.StartupPath
             ' Example: transmittal parts R, A and Y give StartupPath\tempR-A-Y.sdf. A later run
@@ -404,10 +404,10 @@ Public Class frmGlobalModify
                             ' The old value comes from the row as the reader returned it, and the
                             ' audit trail prints it as the previous value.
                             LoanChange.OldValue = CStr(rdr.Item(SelectFieldType))
-                            LoanChange.NewValue = CStr(SelectToValue)
+                            LoanChange.NewValue = SelectToValue
                         Case "Msa_Code", "State_Code", "County_Code", "Tract_Code"
                             LoanChange.OldValue = CStr(rdr.Item(SelectFieldType))
-                            LoanChange.NewValue = CStr(TextToValue)
+                            LoanChange.NewValue = TextToValue
 
                     End Select
 
@@ -417,7 +417,7 @@ Public Class frmGlobalModify
                     ' Integer division against the count of matching rows. Example: record 3 of 8
                     ' gives 300 \ 8 = 37. The result stays within the bar's 0 to 100 range as long
                     ' as CurrentRecord does not exceed RowAffect.
-                    BackgroundModify.ReportProgress((CInt(CurrentRecord * 100) \ RowAffect))
+                    BackgroundModify.ReportProgress(CurrentRecord * 100 \ RowAffect)
                 End While
             End If
             Select Case SelectFieldType
@@ -426,12 +426,12 @@ Public Class frmGlobalModify
                        "DenialReason2", "DenialReason3", "LienStatus", "PurchaserType", _
                        "AppEthnicity", "CoAppEthnicity"
                     ' use for message box only
-                    FromValuestr = CStr(SelectFromValue)
-                    ToValuestr = CStr(SelectToValue)
+                    FromValuestr = SelectFromValue
+                    ToValuestr = SelectToValue
 
                 Case "Msa_Code", "State_Code", "County_Code", "Tract_Code"
-                    FromValuestr = CStr(TextFromValue)
-                    ToValuestr = CStr(TextToValue)
+                    FromValuestr = TextFromValue
+                    ToValuestr = TextToValue
             End Select
 
             ' The audit trail needs the box checked and at least one installed printer. Without a
@@ -442,9 +442,9 @@ Public Class frmGlobalModify
                     MsgBox("There is no printer defined for this computer." & vbLf & vbCr & _
                             "The Audit Trail cannot be printed.", MsgBoxStyle.OkOnly, "Printer Error")
                 Else
-                    Dim strTranXID As String = CStr(classDESApp.submission.Transmittal.RID & "-" & _
+                    Dim strTranXID As String = classDESApp.submission.Transmittal.RID & "-" & _
                                                 classDESApp.submission.Transmittal.agencyCode & "-" & _
-                                                classDESApp.submission.Transmittal.year)
+                                                classDESApp.submission.Transmittal.year
 
                     'create Table for Audit Trail
                     Dim dtAuditTrail As DataTable = New DataTable("dtAuditTrail")
