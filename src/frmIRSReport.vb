@@ -149,7 +149,7 @@ Public Class frmIRSReport
 
         sqlConn.Open()
         sqlcmd.Connection = sqlConn
-        Dim sql As String = "select count(status) from LAR where status ='" & 3 & "'"
+        Dim sql As String = "select count(status) from LAR where status ='" & CInt(Utilities.rowStatus.Incomplete) & "'"
         sqlTempCmd = New SqlServerCe.SqlCeCommand(sql, sqlConn)
         inclCount = Convert.ToInt32(sqlTempCmd.ExecuteScalar())
         sqlConn.Close()

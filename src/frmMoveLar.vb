@@ -503,9 +503,9 @@ Public Class frmMoveLar
             File.Delete(errorFile)
         End If
 
-        ' Assigning an integer to a String gives "3", which becomes the status of every moved
-        ' record; the four edit-code columns are written empty.
-        statusStr = 3
+        ' The incomplete status becomes the status of every moved record; the four edit-code
+        ' columns are written empty.
+        statusStr = CStr(CInt(Utilities.rowStatus.Incomplete))
 
         LoanList = New ArrayList
         LarScmd = New SqlCeCommand
@@ -896,7 +896,7 @@ Public Class frmMoveLar
         scmd.Connection = FromSubCon
         '-------------------------------------------------------------------
         CancelFlag = False
-        statusStr = 3
+        statusStr = CStr(CInt(Utilities.rowStatus.Incomplete))
         'the TOTAL command counts all of the LAR records and displays the amount
         'the SqlCeCommand is an ADO.NET Class that represents a SQL statement 
         'or a stored procedure to execute against the data source

@@ -33,7 +33,7 @@ Public Class frmYearEnd
                         Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits"
                             value = ""
                         Case "status"
-                            value = "3"
+                            value = CStr(CInt(Utilities.rowStatus.Incomplete))
                     End Select
                     tsCmd.Parameters.AddWithValue(field, value)
                 Next
@@ -60,7 +60,7 @@ Public Class frmYearEnd
                             Case "syntaxEdits", "validityEdits", "qualityEdits", "localEdits"
                                 value = ""
                             Case "status"
-                                value = "3"
+                                value = CStr(CInt(Utilities.rowStatus.Incomplete))
                         End Select
                         larCmd.Parameters.AddWithValue(classSubmission.LarColumns(i, 0), value)
                     Next

@@ -48,7 +48,7 @@ Namespace Global.COMMON
         Public validityEdits As String = ""
         Public qualityEdits As String = ""
         Public localEdits As String = ""
-        Public status As String = "3"
+        Public status As String = CStr(CInt(Utilities.rowStatus.Incomplete))
 
     End Class
 End Namespace

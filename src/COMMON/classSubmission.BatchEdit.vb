@@ -75,9 +75,9 @@ Namespace Global.COMMON
                         cmd.Parameters.AddWithValue("LoanNumber", loan.loanNumber)
                         loan.validityEdits = String.Join(" ", CStr(cmd.ExecuteScalar()).Split({","c, " "c}, StringSplitOptions.RemoveEmptyEntries))
                         If loan.syntaxEdits <> "" Or loan.validityEdits <> "" Then
-                            loan.status = "1"
+                            loan.status = CStr(CInt(Utilities.rowStatus.Error))
                         Else
-                            loan.status = "2"
+                            loan.status = CStr(CInt(Utilities.rowStatus.Complete))
                         End If
                     Next
                     If Not Progress(worker, 6) Then
