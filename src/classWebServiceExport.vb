@@ -97,9 +97,9 @@ Public Class classWebServiceExport
 
     Protected Overrides Function GetInstData() As ExportResult
         Dim datFile As New FileStream(datFilePath, FileMode.Open, System.IO.FileAccess.Read)
-        Dim sWrite As New StreamReader(datFile)
-        Dim s As String = sWrite.ReadLine
-        sWrite.Close()
+        Dim reader As New StreamReader(datFile)
+        Dim s As String = reader.ReadLine
+        reader.Close()
         ' Fields are fixed-width, zero-based, and skip the first character. A line shorter than 76
         ' characters throws here.
         rid = s.Substring(1, 10)
@@ -127,13 +127,13 @@ Public Class classWebServiceExport
         memStream.Position = 0
 
         Dim compBuffer As New MemoryStream()
-        Dim test As Byte() = New Byte(CInt(memStream.Length - 1)) {}
-        memStream.Read(test, 0, test.Length)
+        Dim compressedBytes As Byte() = New Byte(CInt(memStream.Length - 1)) {}
+        memStream.Read(compressedBytes, 0, compressedBytes.Length)
 
-        ' VB array bounds are upper indexes, so this holds test.Length + 4 bytes.
-        Dim newArray As Byte() = New Byte(test.Length + 3) {}
+        ' VB array bounds are upper indexes, so this holds compressedBytes.Length + 4 bytes.
+        Dim newArray As Byte() = New Byte(compressedBytes.Length + 3) {}
 
-        System.Buffer.BlockCopy(test, 0, newArray, 4, test.Length)
+        System.Buffer.BlockCopy(compressedBytes, 0, newArray, 4, compressedBytes.Length)
 
         System.Buffer.BlockCopy(BitConverter.GetBytes(argBuffer.Length), 0, newArray, 0, 4)
 

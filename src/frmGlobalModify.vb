@@ -210,9 +210,9 @@ Public Class frmGlobalModify
         SQLString1 = ""
         SQLCountString1 = ""
         SQLString2 = ""
-        Dim tmpLar As SqlCeCommand
+        Dim selectCmd As SqlCeCommand
         Dim cmdUpdate As SqlCeCommand
-        Dim tmpBCount As SqlCeCommand
+        Dim countCmd As SqlCeCommand
         Dim rdr As SqlCeDataReader
 
         ' Both change-all modes read every row; only the update statement differs. The when-equal
@@ -267,12 +267,12 @@ Public Class frmGlobalModify
             End Select
         End If
 
-        tmpLar = New SqlCeCommand(SQLString1, connection)
-        tmpBCount = New SqlCeCommand(SQLCountString1, connection)
-        rdr = tmpLar.ExecuteReader()
+        selectCmd = New SqlCeCommand(SQLString1, connection)
+        countCmd = New SqlCeCommand(SQLCountString1, connection)
+        rdr = selectCmd.ExecuteReader()
         ' RowAffect counts only the matching rows and drives progress. TotalRecords counts the
         ' whole table and is the figure shown as records found.
-        RowAffect = Convert.ToInt32(tmpBCount.ExecuteScalar)
+        RowAffect = Convert.ToInt32(countCmd.ExecuteScalar)
 
         connection.Close()
 
@@ -298,7 +298,7 @@ Public Class frmGlobalModify
 
             ' The loop uses the reader opened here, after the backup copy. The copy is made while
             ' the connection is closed.
-            rdr = tmpLar.ExecuteReader()
+            rdr = selectCmd.ExecuteReader()
 
             ' With no matching rows the loop is skipped, so RowAffect is never used as a zero
             ' divisor for progress.
@@ -1255,10 +1255,10 @@ Public Class frmGlobalModify
     Public Function isValidData(ByVal FieldType As String, ByVal Text As String) As Boolean
         Try
             Dim loop1 As Integer
-            Dim dblcnt As Integer
+            Dim requiredLength As Integer
             Select Case FieldType
                 Case "Msa_Code"
-                    dblcnt = 5
+                    requiredLength = 5
                     ' "NA" is accepted as it stands. The text boxes force upper case, so a typed
                     ' "na" arrives here as "NA".
                     If Text = "NA" Then
@@ -1267,7 +1267,7 @@ Public Class frmGlobalModify
                     If Text <> "NA" And Len(Text) <> 5 Then
                         Return False
                     Else
-                        For loop1 = 1 To dblcnt
+                        For loop1 = 1 To requiredLength
                             ' Characters are compared as strings, so only "0" to "9" pass.
                             ' Example: "12345" passes and "1234A" fails.
                             If Mid(Text, loop1, 1) < "0" Or Mid(Text, loop1, 1) > "9" Then
@@ -1276,28 +1276,28 @@ Public Class frmGlobalModify
                         Next
                     End If
                 Case "State_Code"
-                    dblcnt = 2
+                    requiredLength = 2
                     If Text = "NA" Then
                         Return True
                     End If
                     If Text <> "NA" And Len(Text) <> 2 Then
                         Return False
                     Else
-                        For loop1 = 1 To dblcnt
+                        For loop1 = 1 To requiredLength
                             If Mid(Text, loop1, 1) < "0" Or Mid(Text, loop1, 1) > "9" Then
                                 Return False
                             End If
                         Next
                     End If
                 Case "County_Code"
-                    dblcnt = 3
+                    requiredLength = 3
                     If Text = "NA" Then
                         Return True
                     End If
                     If Text <> "NA" And Len(Text) <> 3 Then
                         Return False
                     Else
-                        For loop1 = 1 To dblcnt
+                        For loop1 = 1 To requiredLength
                             If Mid(Text, loop1, 1) < "0" Or Mid(Text, loop1, 1) > "9" Then
                                 Return False
                             End If
@@ -1305,7 +1305,7 @@ Public Class frmGlobalModify
                     End If
                 Case "Tract_Code"
                     'length with decimal included
-                    dblcnt = 7
+                    requiredLength = 7
                     If Text = "NA" Then
                         Return True
                     End If
@@ -1314,7 +1314,7 @@ Public Class frmGlobalModify
                     Else
                         ' Seven characters with a dot at position 5, as in "1234.56". Every other
                         ' position must be a digit.
-                        For loop1 = 1 To dblcnt
+                        For loop1 = 1 To requiredLength
                             If loop1 = 5 Then
                                 If Not Mid(Text, loop1, 1) = "." Then
                                     Return False

@@ -141,9 +141,9 @@ Public Class frmIRSReport
     ''' </summary>
     Private Function CheckIfSubReady() As Boolean
         Dim sqlcmd As New SqlServerCe.SqlCeCommand
-        Dim str As String = "Data Source=" + classDESApp.submission.Filename + " ;" +
+        Dim connectionString As String = "Data Source=" + classDESApp.submission.Filename + " ;" +
                 "Max Database Size = 4000;"
-        Dim sqlConn As New SqlServerCe.SqlCeConnection(str)
+        Dim sqlConn As New SqlServerCe.SqlCeConnection(connectionString)
         Dim sqlTempCmd As SqlServerCe.SqlCeCommand
         Dim inclCount As Integer
 
@@ -177,9 +177,9 @@ Public Class frmIRSReport
                 Me.Close()
                 Return False
             End If
-            Dim err As frmErrRepBE = New frmErrRepBE
-            err.StartPosition = FormStartPosition.CenterParent
-            If err.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then
+            Dim batchEdit As frmErrRepBE = New frmErrRepBE
+            batchEdit.StartPosition = FormStartPosition.CenterParent
+            If batchEdit.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then
                 MessageBox.Show("There was an error performing the Batch Edit. An IRS cannot be generated at this time.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
