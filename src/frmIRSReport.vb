@@ -329,7 +329,7 @@ Public Class frmIRSReport
         highestPercentageReached = 0
         isPreview = True
         isExport = False
-        ' RunWorkerAsync throws if the worker is still busy with an earlier run.
+        ' The IsBusy check on entry keeps a second click from starting the busy worker again.
         BackgroundIRSRpt.RunWorkerAsync(ds)
     End Sub
 
