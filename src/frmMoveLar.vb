@@ -31,7 +31,7 @@ Public Class frmMoveLar
     ''' </summary>
     Dim BgnActvYear As String = Strings.Left(classDESApp.validYears, 4)
     Dim EndActvYear As String = Strings.Right(classDESApp.validYears, 4)
-    Dim cboActYear As String
+    Dim ActionYear As String
 
     '=========================================================================
     '   UPDATE LAR BACKGROUND WORKER EVENTS 
@@ -327,14 +327,14 @@ Public Class frmMoveLar
         ' starting the worker. The move routines read the fields set here, not the text boxes and
         ' combo boxes.
         Dim TotalCmd As SqlCeCommand
-        Dim AccepTotalCmd As SqlCeCommand
+        Dim YearTotalCmd As SqlCeCommand
 
         Dim Temp As String
         Dim AccepTemp As String
         Dim ActnDateTemp As String
         Dim lNumTemp As String
         Dim LarTotal As Integer
-        Dim AcceptTotal As Integer
+        Dim YearTotal As Integer
 
         ' set the progress bar minimum value
         pgbMoveLar.Minimum = 0
@@ -344,7 +344,7 @@ Public Class frmMoveLar
         ToSubMission = cboSubmissionTo.Text
         FromLoanNumText = txtOldLoanNumber.Text
         ToLoanNumText = txtNewLoanNumber.Text
-        cboActYear = cboActionTakenYear.Text
+        ActionYear = cboActionTakenYear.Text
 
         'Validate Transmittal Number Values
         If FromSubMission = "" Then
@@ -394,13 +394,13 @@ Public Class frmMoveLar
             ActnDateTemp = "select count(*) from LAR where actiondate >=@BeginDate and actiondate <=@EndDate"
 
             TotalCmd = New SqlCeCommand(Temp, LarCon)
-            AccepTotalCmd = New SqlCeCommand(ActnDateTemp, LarCon)
+            YearTotalCmd = New SqlCeCommand(ActnDateTemp, LarCon)
             ' This uses the same yyyy0101 to yyyy1231 text range as the move, so the count matches
             ' what MoveAllLoans will stage.
-            AccepTotalCmd.Parameters.AddWithValue("@BeginDate", cboActYear & "0101")
-            AccepTotalCmd.Parameters.AddWithValue("@EndDate", cboActYear & "1231")
+            YearTotalCmd.Parameters.AddWithValue("@BeginDate", ActionYear & "0101")
+            YearTotalCmd.Parameters.AddWithValue("@EndDate", ActionYear & "1231")
             LarTotal = Convert.ToInt32(TotalCmd.ExecuteScalar())
-            AcceptTotal = Convert.ToInt32(AccepTotalCmd.ExecuteScalar())
+            YearTotal = Convert.ToInt32(YearTotalCmd.ExecuteScalar())
             LarCon.Close()
 
             ' An empty From submission stops both modes. The year count gates only All Loans mode,
@@ -409,7 +409,7 @@ Public Class frmMoveLar
                 MessageBox.Show("No LAR record found in the current submission.", "W A R N I N G",
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
-            ElseIf radiobtnAllLoans.Checked And AcceptTotal < 1 Then
+            ElseIf radiobtnAllLoans.Checked And YearTotal < 1 Then
                 MessageBox.Show("There are no LAR records in the from submission for the year selected.", "W A R N I N G",
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
@@ -550,8 +550,8 @@ Public Class frmMoveLar
         ' Action dates are compared as text, so this relies on ActionDate holding eight-digit
         ' yyyymmdd values. For the year 2016 the range is "20160101" to "20161231", and
         ' fixed-width digits sort correctly as text.
-        TScmd2.Parameters.AddWithValue("@BeginDate", cboActYear & "0101")
-        TScmd2.Parameters.AddWithValue("@EndDate", cboActYear & "1231")
+        TScmd2.Parameters.AddWithValue("@BeginDate", ActionYear & "0101")
+        TScmd2.Parameters.AddWithValue("@EndDate", ActionYear & "1231")
         ActnDateCmd = New SqlCeCommand(sqlTemp, FromSubCon)
         tScmd = New SqlCeCommand(ActnDateTemp, FromSubCon)
         TtotalCmd = New SqlCeCommand(scmdTemp, FromSubCon)
@@ -734,12 +734,12 @@ Public Class frmMoveLar
                     InsauthCmd.Parameters("Local_Edits").Value = ""
                     InsauthCmd.Parameters("STATUS").Value = statusStr
 
-                    Dim LoanNumIns As SqlCeCommand
-                    LoanNumIns = ToSubCon.CreateCommand
-                    LoanNumIns.CommandText = ("Select LoanNumber from Lar where LoanNumber = @LoanNumber")
-                    LoanNumIns.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                    Dim FindLoanCmd As SqlCeCommand
+                    FindLoanCmd = ToSubCon.CreateCommand
+                    FindLoanCmd.CommandText = ("Select LoanNumber from Lar where LoanNumber = @LoanNumber")
+                    FindLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
                     Dim scalarValue As String = ""
-                    scalarValue = Convert.ToString(LoanNumIns.ExecuteScalar())
+                    scalarValue = Convert.ToString(FindLoanCmd.ExecuteScalar())
 
                     'if duplicate record detected during INSERT write the record to the log file.
                     If scalarValue IsNot Nothing And scalarValue <> "" Then
@@ -780,11 +780,11 @@ Public Class frmMoveLar
                         InsauthCmd.ExecuteNonQuery()
                         UpdateCount = UpdateCount + 1
 
-                        Dim TranCmd As SqlCeCommand
-                        TranCmd = FromSubCon.CreateCommand
-                        TranCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
-                        TranCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
-                        TranCmd.ExecuteNonQuery()
+                        Dim DeleteLoanCmd As SqlCeCommand
+                        DeleteLoanCmd = FromSubCon.CreateCommand
+                        DeleteLoanCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
+                        DeleteLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                        DeleteLoanCmd.ExecuteNonQuery()
                     End If
 
                     ' This is the integer percent of staged rows done; for example 3 of 8 rows
@@ -1107,20 +1107,20 @@ Public Class frmMoveLar
                     InsauthCmd.Parameters("Local_Edits").Value = ""
                     InsauthCmd.Parameters("STATUS").Value = statusStr
 
-                    Dim LoanNumIns As SqlCeCommand
-                    Dim LoanNumFrom As SqlCeCommand
+                    Dim FindLoanCmd As SqlCeCommand
+                    Dim FindNewLoanCmd As SqlCeCommand
                     ' Both lookups run against the To submission: one for the original number, one
                     ' for the requested new number.
-                    LoanNumIns = ToSubCon.CreateCommand
-                    LoanNumFrom = ToSubCon.CreateCommand
-                    LoanNumIns.CommandText = ("Select LoanNumber from Lar where LoanNumber = @LoanNumber")
-                    LoanNumIns.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
-                    LoanNumFrom.CommandText = ("Select LoanNumber from Lar where LoanNumber = @NewLoanNumber")
-                    LoanNumFrom.Parameters.AddWithValue("@NewLoanNumber", ToLoanNumText)
+                    FindLoanCmd = ToSubCon.CreateCommand
+                    FindNewLoanCmd = ToSubCon.CreateCommand
+                    FindLoanCmd.CommandText = ("Select LoanNumber from Lar where LoanNumber = @LoanNumber")
+                    FindLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                    FindNewLoanCmd.CommandText = ("Select LoanNumber from Lar where LoanNumber = @NewLoanNumber")
+                    FindNewLoanCmd.Parameters.AddWithValue("@NewLoanNumber", ToLoanNumText)
                     Dim scalarValue As String = ""
                     Dim scalarValue2 As String = ""
-                    scalarValue = Convert.ToString(LoanNumIns.ExecuteScalar())
-                    scalarValue2 = Convert.ToString(LoanNumFrom.ExecuteScalar())
+                    scalarValue = Convert.ToString(FindLoanCmd.ExecuteScalar())
+                    scalarValue2 = Convert.ToString(FindNewLoanCmd.ExecuteScalar())
                     ' With no new number, the original number must be free in the To submission.
                     ' With a new number, only that new number is checked, so a record can move
                     ' under a new number even when its original number already exists there. A
@@ -1149,11 +1149,11 @@ Public Class frmMoveLar
                         InsauthCmd.ExecuteNonQuery()
                         UpdateCount = UpdateCount + 1
 
-                        Dim TranCmd As SqlCeCommand
-                        TranCmd = FromSubCon.CreateCommand
-                        TranCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
-                        TranCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
-                        TranCmd.ExecuteNonQuery()
+                        Dim DeleteLoanCmd As SqlCeCommand
+                        DeleteLoanCmd = FromSubCon.CreateCommand
+                        DeleteLoanCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
+                        DeleteLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                        DeleteLoanCmd.ExecuteNonQuery()
                     End If
 
                     ' ATotal is above 0 here; with a single matching row, progress goes straight
@@ -1207,7 +1207,7 @@ Public Class frmMoveLar
         ToSubMission = cboSubmissionTo.SelectedItem
     End Sub
     Private Sub cboActionTakenYear_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
-        cboActYear = cboActionTakenYear.SelectedItem
+        ActionYear = cboActionTakenYear.SelectedItem
     End Sub
     Private Sub btnStop_Click(sender As System.Object, e As System.EventArgs) Handles btnStop.Click
 
