@@ -297,12 +297,7 @@ Public Class frmExportWebService
             End If
 
             'general
-            Try
-                'Delete file
-                If IO.File.Exists(exFileName) Then IO.File.Delete(exFileName)
-            Catch ex As Exception
-                COMMON.classSubmission.LogError("ExportWebServiceForm - " & ex.Message)
-            End Try
+            DeleteExportFile()
             Me.Close()
         End If
     End Sub
