@@ -48,8 +48,8 @@ Public Class frmMain
 
         'Get HKEY value from the registry
         regKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing", True)
-        ' A missing "State" value reads as Nothing, and CInt(Nothing) is 0, so nothing is changed.
-        origRegKeyState = CInt(regKey.GetValue("State"))
+        ' A missing key or "State" value reads as Nothing, and CInt(Nothing) is 0, so nothing is changed.
+        origRegKeyState = CInt(regKey?.GetValue("State"))
 
         'If HKEY = 146432 then set it to 146944 (no CRL check)
         If origRegKeyState = 146432 Then

@@ -34,11 +34,16 @@ Public Class Driver
     End Sub
 
     ''' <summary>
-    ''' Starts the program as the start command does (with the registry key Windows has) and takes
-    ''' the steps; returns the texts of the message boxes shown.
+    ''' Starts the program as the start command does (with the registry key Windows has, or
+    ''' without it when trustKey is False) and takes the steps; returns the texts of the message boxes shown.
     ''' </summary>
-    Public Shared Function Start(ByVal steps As Func(Of Boolean)(), Optional ByVal answer As Func(Of String, DialogResult) = Nothing) As List(Of String)
-        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing").SetValue("State", 146432)
+    Public Shared Function Start(ByVal steps As Func(Of Boolean)(), Optional ByVal answer As Func(Of String, DialogResult) = Nothing, Optional ByVal trustKey As Boolean = True) As List(Of String)
+        Const key = "Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing"
+        If trustKey Then
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey(key).SetValue("State", 146432)
+        Else
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(key, False)
+        End If
         Dim main = Forms.frmMain
         ' The loop runs without a main form: Mono ends the loop of a main form by a quit message
         ' sent to the window as it goes, which may be lost or left behind for the next loop.

@@ -18,6 +18,15 @@ Public Class StartTests
                                                                     End Sub)})
 
             Assert.Equal({"1234567890-7-2016"}, listed)
+
+            ' Where the user has no trust provider key, the start goes on to the same list.
+            listed = Nothing
+            Driver.Start({Driver.UseWindow(Of frmSubmissionManager)(Sub(manager)
+                                                                        listed = manager.lbSubmissions.Items.Cast(Of String)().ToArray()
+                                                                        manager.Close()
+                                                                    End Sub)}, trustKey:=False)
+
+            Assert.Equal({"1234567890-7-2016"}, listed)
         End Using
     End Sub
 
