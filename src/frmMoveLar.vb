@@ -526,12 +526,12 @@ Public Class frmMoveLar
 
         Temp2 = "Delete from templar"
 
-        Temp = "insert into tempLar (LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
+        Temp = "insert into tempLar (EntryOrder, LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
                         "OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, " &
                         "Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, AppRace2, AppRace3, AppRace4, AppRace5, " &
                         "CoAppRace1, CoAppRace2, CoAppRace3, CoAppRace4, CoAppRace5, AppSex, CoAppSex, ApplicantIncome, " &
                         "PurchaserType, DenialReason1, DenialReason2, DenialReason3, RateSpread, HOEPAStatus, lienStatus, status) " &
-            "(Select LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
+            "(Select EntryOrder, LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
                         "OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, " &
                         "Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, AppRace2, AppRace3, AppRace4, AppRace5, " &
                         "CoAppRace1, CoAppRace2, CoAppRace3, CoAppRace4, CoAppRace5, AppSex, CoAppSex, ApplicantIncome, " &
@@ -782,8 +782,10 @@ Public Class frmMoveLar
 
                         Dim DeleteLoanCmd As SqlCeCommand
                         DeleteLoanCmd = FromSubCon.CreateCommand
-                        DeleteLoanCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
-                        DeleteLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                        ' The staged EntryOrder picks out this record alone, so another record with
+                        ' the same loan number stays in the From submission.
+                        DeleteLoanCmd.CommandText = ("Delete from Lar where EntryOrder = @EntryOrder")
+                        DeleteLoanCmd.Parameters.AddWithValue("@EntryOrder", tLarReader.Item("EntryOrder"))
                         DeleteLoanCmd.ExecuteNonQuery()
                     End If
 
@@ -903,12 +905,12 @@ Public Class frmMoveLar
 
         Temp2 = "Delete from templar"
 
-        Temp = "insert into tempLar (LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
+        Temp = "insert into tempLar (EntryOrder, LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
                          "OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, " &
                          "Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, AppRace2, AppRace3, AppRace4, AppRace5, " &
                          "CoAppRace1, CoAppRace2, CoAppRace3, CoAppRace4, CoAppRace5, AppSex, CoAppSex, ApplicantIncome, " &
                          "PurchaserType, DenialReason1, DenialReason2, DenialReason3, RateSpread, HOEPAStatus, lienStatus, status) " &
-                         "(Select LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
+                         "(Select EntryOrder, LoanNumber, AppReceivedDate, LoanType, PropertyType, LoanPurpose, " &
                          "OwnerOccupancy, LoanAmount, Preapproval, ActionType, ActionDate, MSA_Code, State_Code, County_Code, " &
                          "Tract_Code, AppEthnicity, CoAppEthnicity, AppRace1, AppRace2, AppRace3, AppRace4, AppRace5, " &
                          "CoAppRace1, CoAppRace2, CoAppRace3, CoAppRace4, CoAppRace5, AppSex, CoAppSex, ApplicantIncome, " &
@@ -1139,8 +1141,8 @@ Public Class frmMoveLar
                     Else
                         'if Text is not blank insert it as LoanNumber
                         If ToLoanNumText <> "" And ToLoanNumText IsNot Nothing Then
-                            ' Only the inserted copy is renumbered. The delete below still matches
-                            ' the original number in the From submission.
+                            ' Only the inserted copy is renumbered. The delete below removes the
+                            ' record from the From submission by its entry order.
                             InsauthCmd.Parameters("LOAN_NUMBER").Value = ToLoanNumText
                         Else
                             'else put the original loannumberback in
@@ -1151,8 +1153,10 @@ Public Class frmMoveLar
 
                         Dim DeleteLoanCmd As SqlCeCommand
                         DeleteLoanCmd = FromSubCon.CreateCommand
-                        DeleteLoanCmd.CommandText = ("Delete from Lar where LoanNumber = @LoanNumber")
-                        DeleteLoanCmd.Parameters.AddWithValue("@LoanNumber", tLarReader.Item("LoanNumber"))
+                        ' The staged EntryOrder picks out this record alone, so another record with
+                        ' the same loan number stays in the From submission.
+                        DeleteLoanCmd.CommandText = ("Delete from Lar where EntryOrder = @EntryOrder")
+                        DeleteLoanCmd.Parameters.AddWithValue("@EntryOrder", tLarReader.Item("EntryOrder"))
                         DeleteLoanCmd.ExecuteNonQuery()
                     End If
 

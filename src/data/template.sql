@@ -75,6 +75,7 @@ CREATE TABLE LAR (
 
 -- Working copy of LAR rows: loans being moved, and the edit codes of a batch edit.
 CREATE TABLE TempLar (
+    EntryOrder INTEGER,
     LoanNumber NVARCHAR(25) NOT NULL,
     AppReceivedDate NVARCHAR(8),
     LoanType NVARCHAR(1),

@@ -55,7 +55,8 @@ Public Class UtilityTests
     Public Sub Move_LARs_logs_a_duplicate_loan_number_and_leaves_it_in_the_source()
         Using folder As New TestFolder()
             MakeSubmission(folder, Sub2017, "A1|20160101|4|NA|06|001|4001.00")
-            MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20161201|1|NA|06|001|4001.00")
+            ' The second A2 meets the first one, just moved, in the target.
+            MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A2|20161201|1|NA|06|001|4001.00", "A2|20161202|3|NA|06|001|4001.00")
             OnSubmission(Sub2016, Driver.Choose(Function() Main.MoveLARsToolStripMenuItem),
                          Driver.UseWindow(Of frmMoveLar)(Sub(form)
                                                              form.cboSubmissionTo.Text = Sub2017
@@ -65,9 +66,31 @@ Public Class UtilityTests
                          Closed(Of frmMoveLar)())
 
             Assert.Equal("A1 4,A2 1", Query(Sub2017, "select group_concat(LoanNumber || ' ' || LoanType) from LAR"))
-            Assert.Equal("A1", Query(Sub2016, "select group_concat(LoanNumber) from LAR"))
+            Assert.Equal("A1 1,A2 3", Query(Sub2016, "select group_concat(LoanNumber || ' ' || LoanType) from LAR"))
             Dim log = File.ReadAllText(Path.Combine(Application.StartupPath, "duplog.txt"))
-            Assert.Matches("^Duplicate loan number encountered: A1\r\nA1,,1,[^\n]*\r\n$", log)
+            Assert.Matches("^Duplicate loan number encountered: A1\r\nA1,,1,[^\n]*\r\nDuplicate loan number encountered: A2\r\nA2,,3,[^\n]*\r\n$", log)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Move_LARs_of_one_loan_under_a_new_number_leaves_a_second_record_of_that_number_in_the_source()
+        Using folder As New TestFolder()
+            MakeSubmission(folder, Sub2017)
+            MakeSubmission(folder, Sub2016, "A1|20160301|1|NA|06|001|4001.00", "A1|20160302|3|NA|06|001|4001.00", "A2|20160303|1|NA|06|001|4001.00")
+            Dim texts = OnSubmission(Sub2016, Driver.Choose(Function() Main.MoveLARsToolStripMenuItem),
+                                     Driver.UseWindow(Of frmMoveLar)(Sub(form)
+                                                                         form.radiobtnIndividualLoans.Checked = True
+                                                                         form.cboSubmissionTo.Text = Sub2017
+                                                                         form.txtOldLoanNumber.Text = "A1"
+                                                                         form.txtNewLoanNumber.Text = "C9"
+                                                                         Driver.Click(form.btnBegin)
+                                                                     End Sub),
+                                     Closed(Of frmMoveLar)())
+
+            Assert.Equal("New loan number: C9 already exists.", texts(0))
+            Assert.StartsWith("1 loan record was moved successfully.", texts(1))
+            Assert.Equal("C9 1 3", Query(Sub2017, "select group_concat(LoanNumber || ' ' || LoanType || ' ' || Status) from LAR"))
+            Assert.Equal("A1 3,A2 1", Query(Sub2016, "select group_concat(LoanNumber || ' ' || LoanType) from LAR"))
         End Using
     End Sub
 
