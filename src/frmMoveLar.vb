@@ -802,8 +802,11 @@ Public Class frmMoveLar
 
             ' Copying the backups back undoes both the inserts and the deletes made before the
             ' failure. ExceptionFlag makes the completion handler report the error and close the
-            ' form.
+            ' form. As on cancel, each connection is closed before its file is copied back,
+            ' because SQL Server Compact holds the .sdf open while connected.
+            FromSubCon.Close()
             File.Copy(TempFromFileName, FromFileName, True)
+            If ToSubCon IsNot Nothing Then ToSubCon.Close()
             File.Copy(TempToFileName, ToFileName, True)
         Finally
             If FromSubCon.State = ConnectionState.Open Then
@@ -1171,7 +1174,10 @@ Public Class frmMoveLar
 
             ExceptionFlag = True
 
+            ' Each connection is closed before its backup is copied back over its file.
+            FromSubCon.Close()
             File.Copy(TempFromFileName, FromFileName, True)
+            If ToSubCon IsNot Nothing Then ToSubCon.Close()
             File.Copy(TempToFileName, ToFileName, True)
         Finally
             If FromSubCon.State = ConnectionState.Open Then
