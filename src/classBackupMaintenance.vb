@@ -322,6 +322,10 @@ Public Class classBackupMaintenance
             Next
 
 
+            ' The size of the database that CONN_STRING opens. It has no password, so it is never
+            ' encrypted, and sdfEncrypted stays False.
+            FileLen = New FileInfo("HMDA.sdf").Length
+
             'Increase File size
             If FileLen < TargetFileSize AndAlso Not sdfEncrypted Then
                 ' 300000000 / 300 = 1000000, and the loop bounds are inclusive, so 1,000,001
